@@ -1,0 +1,122 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmDrinksStatistic
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmDrinksStatistic))
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.Grid3 = New System.Windows.Forms.DataGridView
+        Me.Grid2 = New System.Windows.Forms.DataGridView
+        Me.Grid1 = New System.Windows.Forms.DataGridView
+        CType(Me.Grid3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Grid2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Grid1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(15, 10)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(167, 16)
+        Me.Label1.TabIndex = 3
+        Me.Label1.Text = "Drinks Types:"
+        '
+        'Label2
+        '
+        Me.Label2.Location = New System.Drawing.Point(266, 9)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(173, 16)
+        Me.Label2.TabIndex = 4
+        Me.Label2.Text = "Drinks Countries:"
+        '
+        'Label3
+        '
+        Me.Label3.Location = New System.Drawing.Point(517, 9)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(174, 16)
+        Me.Label3.TabIndex = 5
+        Me.Label3.Text = "Drinks Language:"
+        '
+        'Grid3
+        '
+        Me.Grid3.AllowUserToAddRows = False
+        Me.Grid3.AllowUserToDeleteRows = False
+        Me.Grid3.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Grid3.Location = New System.Drawing.Point(520, 29)
+        Me.Grid3.Name = "Grid3"
+        Me.Grid3.Size = New System.Drawing.Size(245, 511)
+        Me.Grid3.TabIndex = 21
+        '
+        'Grid2
+        '
+        Me.Grid2.AllowUserToAddRows = False
+        Me.Grid2.AllowUserToDeleteRows = False
+        Me.Grid2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Grid2.Location = New System.Drawing.Point(269, 29)
+        Me.Grid2.Name = "Grid2"
+        Me.Grid2.Size = New System.Drawing.Size(245, 511)
+        Me.Grid2.TabIndex = 20
+        '
+        'Grid1
+        '
+        Me.Grid1.AllowUserToAddRows = False
+        Me.Grid1.AllowUserToDeleteRows = False
+        Me.Grid1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.Grid1.Location = New System.Drawing.Point(18, 29)
+        Me.Grid1.Name = "Grid1"
+        Me.Grid1.Size = New System.Drawing.Size(245, 511)
+        Me.Grid1.TabIndex = 19
+        '
+        'frmDrinksStatistic
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.AliceBlue
+        Me.ClientSize = New System.Drawing.Size(774, 549)
+        Me.Controls.Add(Me.Grid3)
+        Me.Controls.Add(Me.Grid2)
+        Me.Controls.Add(Me.Grid1)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmDrinksStatistic"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Drinks Statistics"
+        CType(Me.Grid3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Grid2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Grid1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Grid3 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid2 As System.Windows.Forms.DataGridView
+    Friend WithEvents Grid1 As System.Windows.Forms.DataGridView
+End Class
