@@ -24,7 +24,7 @@ Public Class MDIRecipe
     ''' comparison is exact and untrimmed on the table side. The loop exits as soon as a row
     ''' matches, which leaves the cursor on that row for Me_Activate to read the title from.
     ''' </summary>
-    Private Sub ReadText()
+    Friend Sub ReadText()
         ' Under Resume Next, a missing column or a null value skips only that one caption and the
         ' rest are still set.
         On Error Resume Next
@@ -142,7 +142,7 @@ Public Class MDIRecipe
             ChildForm.Close()
         Next
 
-        Dim frm As New frmWines
+        Dim frm As frmWines = frmWines
         frm.MdiParent = Me
         frm.WindowState = FormWindowState.Maximized
         frm.Show()
@@ -214,7 +214,7 @@ Public Class MDIRecipe
 
             ' Only registered users get the recipe window opened at startup and the Food Recipes
             ' menu made visible. The designer hides that menu by default.
-            Dim frm As New frmRecipe
+            Dim frm As frmRecipe = frmRecipe
             frm.MdiParent = Me
             frm.WindowState = FormWindowState.Maximized
             frm.Show()
@@ -372,7 +372,7 @@ Public Class MDIRecipe
             ChildForm.Close()
         Next
 
-        Dim frm As New frmRecipe
+        Dim frm As frmRecipe = frmRecipe
         frm.MdiParent = Me
         frm.WindowState = FormWindowState.Maximized
         frm.Show()

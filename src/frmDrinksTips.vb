@@ -94,7 +94,7 @@ Public Class frmDrinksTips
             strSql = "SELECT * FROM DrinkTips WHERE CLng(CategoryNo) ="
             ' For category 3 this gives: SELECT * FROM DrinkTips WHERE CLng(CategoryNo) ="3" ORDER
             ' BY CategoryText.
-            strSql = strSql & Chr$(34) & CLng(lstCategory0.SelectedItem) & Chr$(34)
+            strSql = strSql & Chr(34) & CLng(lstCategory0.SelectedItem) & Chr(34)
             strSql = strSql & " ORDER BY CategoryText"
             rsDrinkTips.Open(strSql, m_ConDrinks, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             rsDrinkTips.MoveFirst()
@@ -319,7 +319,7 @@ Public Class frmDrinksTips
             strSql = "SELECT * FROM DrinkTips WHERE CLng(DrinkNo) ="
             ' The hidden List1_1 holds DrinkNo at the same index as the name in List1. For DrinkNo
             ' 7 this gives: SELECT * FROM DrinkTips WHERE CLng(DrinkNo) ="7".
-            strSql = strSql & Chr$(34) & CLng(Me.List1_1.SelectedItem) & Chr$(34)
+            strSql = strSql & Chr(34) & CLng(Me.List1_1.SelectedItem) & Chr(34)
             rsDrinkTips.Open(strSql, m_ConDrinks, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             rsDrinkTips.MoveFirst()
             SelectTip = True
@@ -423,7 +423,7 @@ Public Class frmDrinksTips
         Try
             If rsDrinksTipsCategory2.State <> ADODB.ObjectStateEnum.adStateClosed Then rsDrinksTipsCategory2.Close()
             strSql = "SELECT * FROM DrinksTipsCategory WHERE CLng(CategoryNo) ="
-            strSql = strSql & Chr$(34) & CLng(Me.List2_1.SelectedItem) & Chr$(34)
+            strSql = strSql & Chr(34) & CLng(Me.List2_1.SelectedItem) & Chr(34)
             rsDrinksTipsCategory2.Open(strSql, m_ConDrinks, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             rsDrinksTipsCategory2.MoveFirst()
             SelectLanguage2 = True

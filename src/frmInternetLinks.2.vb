@@ -350,15 +350,14 @@ Partial Public Class frmInternetLinks
 
     End Function
 
-    Private Function SelectLinksWoType() As Boolean
+    Private Function SelectLinksGroup() As Boolean
 
         Try
 
             If rsInternetLinks.State <> 0 Then rsInternetLinks.Close()
             strSql = "SELECT * FROM InternetLinks WHERE CLng(LinkGroupID) ="
-            ' The group comes from the current record of rsInternetGroup rather than from any list
-            ' selection, so the caller must have that recordset on the wanted group.
-            strSql = strSql + Chr(34) & CLng(rsInternetGroup.Fields("GroupNumber").Value) & Chr(34)
+            ' The group comes from listGroup0, the number list kept parallel to cboGroup_0.
+            strSql = strSql + Chr(34) & CLng(listGroup0.SelectedItem) & Chr(34)
             strSql = strSql + " ORDER BY LinkName"
 
             With rsInternetLinks

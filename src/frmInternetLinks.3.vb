@@ -207,7 +207,7 @@ Partial Public Class frmInternetLinks
         End If
 
         With rsInternetType
-            .Fields("GroupID").Value = CLng(rsInternetGroup.Fields("GroupNumber").Value)
+            .Fields("GroupNumber").Value = CLng(rsInternetGroup.Fields("GroupNumber").Value)
             .Fields("TypeTextEnglish").Value = Trim(txtType_0.Text)
             .Fields("TypeTextYourLanguage").Value = Trim(txtType_1.Text)
             .Update()
@@ -450,7 +450,8 @@ Partial Public Class frmInternetLinks
 
         If intResponse = 6 Then
             rsInternetType.Delete(ADODB.AffectEnum.adAffectCurrent)
-            lstType.Items.Remove(lstType.SelectedIndex)
+            lstType_1.Items.RemoveAt(lstType.SelectedIndex)
+            lstType.Items.RemoveAt(lstType.SelectedIndex)
             lstType.SelectedIndex = 0
         End If
     End Sub
@@ -467,7 +468,8 @@ Partial Public Class frmInternetLinks
 
         If intResponse = 6 Then
             rsInternetGroup.Delete(ADODB.AffectEnum.adAffectCurrent)
-            lstGroup.Items.Remove(lstGroup.SelectedIndex)
+            lstGroup_1.Items.RemoveAt(lstGroup.SelectedIndex)
+            lstGroup.Items.RemoveAt(lstGroup.SelectedIndex)
             lstGroup.SelectedIndex = 0
         End If
     End Sub
@@ -557,6 +559,8 @@ Partial Public Class frmInternetLinks
         Text1_6.Text = ""
         Check1.Checked = False
         Check2.Checked = False
+        txtGroup1.Text = ""
+        txtType1.Text = ""
     End Sub
 
 End Class

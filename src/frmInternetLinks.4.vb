@@ -18,9 +18,9 @@ Partial Public Class frmInternetLinks
         rs = rsInternetLinks
         ' IDs are written only when the text is numeric, so an empty or non-numeric box leaves the
         ' stored ID unchanged.
-        If IsNumeric(txtGroup_1.Text) Then rs.Fields("LinkGroupID").Value = CLng(txtGroup_1.Text)
+        If IsNumeric(txtGroup1.Text) Then rs.Fields("LinkGroupID").Value = CLng(txtGroup1.Text)
         rs.Fields("LinkGroupName").Value = cboGroup_1.Text
-        If IsNumeric(txtType_1.Text) Then rs.Fields("LinkTypeID").Value = CLng(txtType_1.Text)
+        If IsNumeric(txtType1.Text) Then rs.Fields("LinkTypeID").Value = CLng(txtType1.Text)
         rs.Fields("LinkTypeName").Value = cboType_1.Text
         rs.Fields("LinkLanguage").Value = cboLanguage_1.Text
         rs.Fields("LinkCountry").Value = cboCountry_1.Text

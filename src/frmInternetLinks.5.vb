@@ -49,6 +49,59 @@ Partial Public Class frmInternetLinks
             End If
         End With
     End Sub
+    Private Sub PrintHeading()
+        With cPrint
+            .FontSize = 10
+            .FontBold = True
+            .pPrint(rsLanguage.Fields("Label11").Value, 30, True)
+            .pPrint(rsLanguage.Fields("Label6").Value, 190, True)
+            .pPrint(rsLanguage.Fields("Label8").Value, 252, True)
+            .pPrint(rsLanguage.Fields("Label12").Value, 354, True)
+            .pPrint(rsLanguage.Fields("Label16").Value, 500, True)
+            .pPrint(rsLanguage.Fields("Label17").Value, 600, False)
+            .FontBold = False
+            .pDoubleLine(-1, -1, 1, True)
+            .pPrint("", -1, False)
+        End With
+    End Sub
+    Private Sub WriteShown()
+        mRecipe.m_wdApp = CreateObject("word.application")
+        With mRecipe.m_wdApp
+            .Documents.Add()
+            .Application.Visible = True
+
+            .ActiveWindow.Selection.Font.Size = 12
+            .ActiveWindow.Selection.Font.Bold = True
+            .Selection.TypeText(Text:=rsLanguage.Fields("Label11").Value & Chr(9) & Chr(9) & rsInternetLinks.Fields("LinkName").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=rsLanguage.Fields("Label6").Value & Chr(9) & Chr(9) & rsInternetLinks.Fields("LinkLanguage").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=rsLanguage.Fields("Label5").Value & Chr(9) & Chr(9) & rsInternetLinks.Fields("LinkCountry").Value & "")
+            .ActiveWindow.Selection.Font.Bold = False
+            .ActiveWindow.Selection.TypeParagraph()
+            .ActiveWindow.Selection.TypeParagraph()
+
+            .ActiveWindow.Selection.Font.Size = 10
+            .Selection.TypeText(Text:=rsLanguage.Fields("Label12").Value & Chr(9) & Chr(9) & rsInternetLinks.Fields("LinkHyper").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=rsLanguage.Fields("Label13").Value & Chr(9) & Chr(9) & rsInternetLinks.Fields("LinkUserName").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=rsLanguage.Fields("Label14").Value & Chr(9) & Chr(9) & rsInternetLinks.Fields("LinkPassWord").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=rsLanguage.Fields("Label16").Value & Chr(9) & Chr(9))
+            If IsDate(rsInternetLinks.Fields("LinkInDatabase").Value) Then .Selection.TypeText(Text:=Format(rsInternetLinks.Fields("LinkInDatabase").Value, "dd.MM.yyyy"))
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=rsLanguage.Fields("Label17").Value & Chr(9) & Chr(9))
+            If IsDate(rsInternetLinks.Fields("LinkLastUsed").Value) Then .Selection.TypeText(Text:=Format(rsInternetLinks.Fields("LinkLastUsed").Value, "dd.MM.yyyy"))
+            .ActiveWindow.Selection.TypeParagraph()
+            .ActiveWindow.Selection.TypeParagraph()
+
+            .Selection.TypeText(Text:=rsLanguage.Fields("Label15").Value)
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Trim(rsInternetLinks.Fields("LinkNote").Value & ""))
+        End With
+        mRecipe.m_wdApp = Nothing
+    End Sub
     Private Sub WriteAll()
         Dim oDoc As Word.Document ' Word document
         Dim oTable As Word.Table ' Word table object
@@ -428,13 +481,13 @@ Partial Public Class frmInternetLinks
     Private Sub cboGroup_1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboGroup_1.SelectedIndexChanged
         ' The combo, the ID list and the text box are matched by index, so the lists must be in
         ' the same order.
-        Me.lstGroup_1.SelectedIndex = Me.cboGroup_1.SelectedIndex
-        Me.txtGroup_1.Text = CLng(Me.lstGroup_1.SelectedItem)
+        Me.ListGroup1.SelectedIndex = Me.cboGroup_1.SelectedIndex
+        Me.txtGroup1.Text = CLng(Me.ListGroup1.SelectedItem)
 
     End Sub
     Private Sub cboType_1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboType_1.SelectedIndexChanged
-        Me.lstType_1.SelectedIndex = Me.cboType_1.SelectedIndex
-        Me.txtType_1.Text = CLng(Me.lstType1.SelectedItem)
+        Me.lstType1.SelectedIndex = Me.cboType_1.SelectedIndex
+        Me.txtType1.Text = CLng(Me.lstType1.SelectedItem)
 
     End Sub
 End Class

@@ -200,8 +200,9 @@ Partial Public Class frmParty
                 End If
                 ' This runs on every pass, including guests without an address, so the party is
                 ' flagged as sent even when no mail went out.
+                chkSend.Checked = True
                 With rsPartyHeading
-                    .Fields("PartyHeadingSend").Value = True
+                    .Fields("PartyInvitationSend").Value = True
                     .Update()
                 End With
             Next

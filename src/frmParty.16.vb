@@ -450,14 +450,14 @@ Partial Public Class frmParty
 
 	End Sub
 
-	Private Sub txtAnswerBack_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub txtAnswerBack_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtAnswerBack.MouseDown
 
 		txtAnswerBack.Visible = False
 		dpAnswerBack.Visible = True
 
 	End Sub
 
-	Private Sub dpAnswerBack_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub dpAnswerBack_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpAnswerBack.CloseUp
 
 		txtAnswerBack.Text = dpAnswerBack.Value
 		txtAnswerBack.Text = Format(CDate(txtAnswerBack.Text), m_strDateFormat)

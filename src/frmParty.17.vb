@@ -38,7 +38,7 @@ Partial Public Class frmParty
 			.Show()
 		End With
 	End Sub
-	Private Sub txtFontHead_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub txtFontHead_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtFontHead.MouseDown
 		With FontDialog1
 			' The ShowDialog result is not checked, so Cancel still writes the dialog's current
 			' font name.
@@ -46,13 +46,13 @@ Partial Public Class frmParty
 			txtFontHead.Text = (FontDialog1.Font.Name)
 		End With
 	End Sub
-	Private Sub txtFontRest_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+	Private Sub txtFontRest_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txtFontRest.MouseDown
 		With FontDialog1
 			.ShowDialog()
 			txtFontRest.Text = (FontDialog1.Font.Name)
 		End With
 	End Sub
-	Private Sub cmdNewLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmdNewLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNewLocation.Click
 		UpdateLocation()
 		ClearLocation()
 		m_NewRecord = True
@@ -112,7 +112,7 @@ Partial Public Class frmParty
 			txtLocationAddress.Focus()
 		End If
 	End Sub
-	Private Sub lstLocation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub lstLocation_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstLocation.SelectedIndexChanged
 		UpdateLocation()
 		ClearLocation()
 		' Mirror the visible selection into the hidden ID list so SelectLocation can read the
@@ -120,7 +120,7 @@ Partial Public Class frmParty
 		lstLocation_1.SelectedIndex = lstLocation.SelectedIndex
 		If SelectLocation() Then ShowLocation()
 	End Sub
-	Private Sub cmdDeleteLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmdDeleteLocation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteLocation.Click
 		On Error Resume Next
 		Dim Common, Custom, Ans, Title
 		' 292 is 4 + 32 + 256: Yes/No buttons, question icon, and No as the default button.
@@ -142,13 +142,13 @@ Partial Public Class frmParty
 	''' Clearing chkCook re-enters its handler, which does nothing for an unchecked box, so the two
 	''' boxes cannot loop.
 	''' </summary>
-	Private Sub chkCatering_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub chkCatering_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCatering.CheckedChanged
 		If chkCatering.Checked Then
 			chkCook.Checked = False
 			TabControl3.Visible = False
 		End If
 	End Sub
-	Private Sub chkCook_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub chkCook_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCook.CheckedChanged
 		If chkCook.Checked Then
 			chkCatering.Checked = False
 			TabControl3.Visible = True

@@ -404,7 +404,7 @@ ErrorHandler:
         ListParticipants_1.Items.Clear()
         If SelectParticipants() Then
             LoadListParticipants()
-            ListParticipants.SelectedIndex = 1
+            ListParticipants.SelectedIndex = 0
         End If
 
 
@@ -475,7 +475,7 @@ ErrorHandler:
 
         ListSecurity.Items.Clear()
         ListSecurity_1.Items.Clear()
-        txtLodgingSumCost.Text = 0
+        txtSecuritySumCost.Text = 0
 
         If SelectSecurities() Then
             ShowListSecurity()

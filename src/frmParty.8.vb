@@ -79,7 +79,7 @@ Partial Public Class frmParty
             End If
 
 
-            If SelectLocation() Then
+            If SelectLocations() Then
                 With rsPartyLocation
                     .MoveFirst()
                     While Not .EOF
@@ -203,6 +203,11 @@ Partial Public Class frmParty
                 End With
             End If
 
+            If SelectSecurities() Then DeletePartyRows(rsPartySecurity)
+            If SelectFoods() Then DeletePartyRows(rsPartyFood)
+            If SelectBeverages() Then DeletePartyRows(rsPartyBeverage)
+            If SelectDrinks() Then DeletePartyRows(rsPartyDrinks)
+            If SelectPartyToDos() Then DeletePartyRows(rsPartyToDo)
             ' The heading row goes last, after every table that refers to the party. LoadList then
             ' rebuilds the party list without it.
             rsPartyHeading.Delete()
@@ -210,6 +215,14 @@ Partial Public Class frmParty
 
         End If
 
+    End Sub
+
+    ' Deletes every row of rs from its current row on, as cmdPartyDelete_Click does per table.
+    Private Sub DeletePartyRows(ByVal rs As ADODB.Recordset)
+        While Not rs.EOF
+            rs.Delete()
+            rs.MoveNext()
+        End While
     End Sub
 
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click

@@ -45,9 +45,6 @@ Partial Public Class frmParty
 	Friend WithEvents lstLocation As System.Windows.Forms.ListBox
 	Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
 	Friend WithEvents Label250 As System.Windows.Forms.Label
-	''' <summary>
-	''' chkCook and chkCatering are independent CheckBoxes, so both can be checked together.
-	''' </summary>
 	Friend WithEvents chkCook As System.Windows.Forms.CheckBox
 	Friend WithEvents Label249 As System.Windows.Forms.Label
 	Friend WithEvents chkCatering As System.Windows.Forms.CheckBox

@@ -107,4 +107,83 @@ Partial Public Class frmPrintParty
 
 #End Region
 
+#Region "Word"
+    ''' <summary>
+    ''' Builds a landscape Word document in the form of WriteDecorations: the page header holds the
+    ''' title, the heading and a one-row table of column titles, the body one row per audio-visual
+    ''' booking and the total.
+    ''' </summary>
+    Private Sub WriteAV()
+
+        Dim sum As Double = 0
+
+        m_wdApp = CreateObject("word.application")
+        ' From here on, a failing statement is skipped and the sub continues with the next one.
+        On Error Resume Next
+
+        Dim app As Object = m_wdApp
+        Dim doc As Word.Document
+        doc = app.Documents.Add
+        app.Application.Visible = True
+
+        app.ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView
+        app.ActiveDocument.PageSetup.Orientation = Word.WdOrientation.wdOrientLandscape
+        app.ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekCurrentPageHeader
+
+        app.Selection.TypeText(GroupBox4.Text)
+        app.ActiveWindow.Selection.TypeParagraph()
+        app.Selection.TypeText(strHeading)
+        app.ActiveWindow.Selection.TypeParagraph()
+
+        Range = doc.Paragraphs.Add().Range
+        oTable1 = Range.Tables.Add(app.Selection.Range, 1, 8)
+        oTable1.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
+        oTable1.Borders.InsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
+
+        oTable1.Cell(1, 1).Range.Text = rsLanguage.Fields("PrintHead1").Value
+        oTable1.Cell(1, 2).Range.Text = rsLanguage.Fields("PrintSupplier").Value
+        oTable1.Cell(1, 3).Range.Text = rsLanguage.Fields("PrintHead3").Value
+        oTable1.Cell(1, 4).Range.Text = rsLanguage.Fields("PrintHead2").Value
+        oTable1.Cell(1, 5).Range.Text = rsLanguage.Fields("PrintHead4").Value
+        oTable1.Cell(1, 6).Range.Text = rsLanguage.Fields("PrintSupDate").Value
+        oTable1.Cell(1, 7).Range.Text = rsLanguage.Fields("PrintSupTime").Value
+        oTable1.Cell(1, 8).Range.Text = rsLanguage.Fields("PrintHead5").Value
+
+        app.ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekMainDocument
+
+        rsPartyAudioVisual.MoveLast()
+        rsPartyAudioVisual.MoveFirst()
+
+        Range = doc.Paragraphs.Add().Range
+        ' The two extra rows hold a blank spacer and the total.
+        oTable2 = Range.Tables.Add(app.Selection.Range, rsPartyAudioVisual.RecordCount + 2, 8)
+        oTable2.Borders.OutsideLineStyle = False
+        oTable2.Borders.InsideLineStyle = False
+        intLine = 0
+
+        While Not rsPartyAudioVisual.EOF
+            intLine = intLine + 1
+
+            oTable2.Cell(intLine, 1).Range.Text = rsPartyAudioVisual.Fields("AudioVisualName").Value
+            oTable2.Cell(intLine, 2).Range.Text = rsPartyAudioVisual.Fields("AudioVisualSupplier").Value
+            oTable2.Cell(intLine, 3).Range.Text = Format(rsPartyAudioVisual.Fields("AudioVisualPrice").Value, "###,##0.00")
+            oTable2.Cell(intLine, 4).Range.Text = rsPartyAudioVisual.Fields("AudioVisualQuantity").Value
+            oTable2.Cell(intLine, 5).Range.Text = Format(rsPartyAudioVisual.Fields("AudioVisualSumPrice").Value, "###,##0.00")
+            If IsDate(rsPartyAudioVisual.Fields("AudioVisualArrivalDate").Value) Then oTable2.Cell(intLine, 6).Range.Text = Format(rsPartyAudioVisual.Fields("AudioVisualArrivalDate").Value, m_strDateFormat)
+            If IsDate(rsPartyAudioVisual.Fields("AudioVisualArrivalTime").Value) Then oTable2.Cell(intLine, 7).Range.Text = Format(rsPartyAudioVisual.Fields("AudioVisualArrivalTime").Value, m_strTimeFormat)
+            oTable2.Cell(intLine, 8).Range.Text = rsPartyAudioVisual.Fields("AudioVisualNote").Value & ""
+
+            sum = sum + rsPartyAudioVisual.Fields("AudioVisualSumPrice").Value
+            rsPartyAudioVisual.MoveNext()
+        End While
+        app = Nothing
+        intLine = intLine + 2
+        oTable2.Cell(intLine, 1).Range.Text = rsLanguage.Fields("PrintHeadSum").Value
+        oTable2.Cell(intLine, 5).Range.Text = Format(sum, "###,##0.00")
+
+        m_wdApp = Nothing
+
+    End Sub
+#End Region
+
 End Class

@@ -210,12 +210,12 @@ Partial Public Class frmPrintParty
             wrdSelection.TypeText(rsPartyHeading.Fields("PartyAddress").Value)
             wrdSelection.TypeParagraph()
             wrdSelection.TypeParagraph()
-            wrdSelection.TypeText(rsPartyText.Fields("DressCode").Value & vbVerticalTab & _
+            wrdSelection.TypeText(rsPartyText.Fields("txtDressCode").Value & vbVerticalTab & _
                                   rsPartyHeading.Fields("PartyDressCode").Value)
             wrdSelection.TypeParagraph()
             wrdSelection.TypeParagraph()
             wrdSelection.TypeParagraph()
-            wrdSelection.TypeText(rsPartyText.Fields("RSVP").Value & " " & rsPartyHeading.Fields("PartyAnswerBack").Value & "")
+            wrdSelection.TypeText(rsPartyText.Fields("txtRSPV").Value & " " & rsPartyHeading.Fields("PartyAnswerBack").Value & "")
             wrdSelection.TypeParagraph()
             wrdSelection.TypeParagraph()
 

@@ -7,7 +7,7 @@ Imports Microsoft.Office.Interop.Word
 Partial Public Class frmPrintParty
     Inherits System.Windows.Forms.Form
 
-    Dim cPrint As cPrintClass
+    Dim cPrint As New cPrintClass
 
     Dim rsPartyBakery As ADODB.Recordset
 

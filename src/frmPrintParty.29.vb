@@ -79,7 +79,7 @@ Partial Public Class frmPrintParty
                 ' Appending "" turns a Null field into an empty string before it is written to the
                 ' cell.
                 oTable2.Cell(intLine, 1).Range.Text = rsPartyParticipants.Fields("ParticipantFirstName").Value & "  " & rsPartyParticipants.Fields("ParticipantLastName").Value & ""
-                oTable2.Cell(intLine, 2).Range.Text = rsPartyParticipants.Fields("ParticipantAddress").Value & ""
+                oTable2.Cell(intLine, 2).Range.Text = rsPartyParticipants.Fields("ParticipantAddress1").Value & ""
                 oTable2.Cell(intLine, 3).Range.Text = rsPartyParticipants.Fields("ParticipantMail").Value & ""
                 oTable2.Cell(intLine, 4).Range.Text = rsPartyParticipants.Fields("ParticipantPhone").Value & ""
                 oTable2.Cell(intLine, 5).Range.Text = rsPartyParticipants.Fields("ParticipantAttention").Value & ""

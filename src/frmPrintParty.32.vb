@@ -106,7 +106,7 @@ Partial Public Class frmPrintParty
             Document = .Documents.Add
             .Application.Visible = True
             .ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView
-            .ActiveDocument.PageSetup.Orientation = Word.WdOrientation.wdPortrait
+            .ActiveDocument.PageSetup.Orientation = Word.WdOrientation.wdOrientPortrait
             ' The title, heading and column headings go into the page header, so they repeat on
             ' every printed page.
             .ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekCurrentPageHeader

@@ -29,8 +29,8 @@ Partial Public Class frmPrintParty
                     x.pRightJust(Format(.Fields("DrinksItemSumPrice").Value, "###,##0.00"), 450, True)
                     ' Appending an empty string turns a null notes field into text before it
                     ' reaches pPrintM.
-                    x.pPrintM(.Fields("BeverageNotes").Value & "", 500, 900, False, False)
-                    curSum = curSum + .Fields("DrinksNotes").Value
+                    x.pPrintM(.Fields("DrinksNotes").Value & "", 500, 900, False, False)
+                    curSum = curSum + .Fields("DrinksItemSumPrice").Value
                     If x.pEndOfPage Then
                         x.pFooter("")
                         ' The record is advanced before leaving and MoveFirst is skipped, so the

@@ -597,4 +597,108 @@ Partial Public Class frmPrintParty
         End If
     End Sub
 
+    ''' <summary>
+    ''' The body of the RadioButton2 to RadioButton22 handlers, in the form of
+    ''' RadioButton1_CheckedChanged: when rb is checked, iPrint and strHeading are set for report i,
+    ''' only the outputs that report has (printer, Word, Excel) are enabled, and every other report
+    ''' button is cleared, in both group boxes.
+    ''' </summary>
+    Private Sub ChooseReport(ByVal rb As RadioButton, ByVal i As Integer, ByVal bPrinter As Boolean, ByVal bWord As Boolean, ByVal bExcel As Boolean)
+        If rb.Checked = True Then
+            iPrint = i
+            strHeading = rsLanguage.Fields("RadioButton" & i).Value
+            chkDefault.Enabled = bPrinter
+            chkWord.Enabled = bWord
+            chkExcel.Enabled = bExcel
+            chkInternet.Enabled = False
+            For n As Integer = 1 To 24
+                If n <> i Then CType(GroupBox4.Controls.Find("RadioButton" & n, True)(0), RadioButton).Checked = False
+            Next
+        End If
+    End Sub
+
+    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
+        ChooseReport(RadioButton2, 2, False, True, False)
+    End Sub
+
+    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton3.CheckedChanged
+        ChooseReport(RadioButton3, 3, True, True, True)
+    End Sub
+
+    Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged
+        ChooseReport(RadioButton4, 4, True, True, True)
+    End Sub
+
+    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton5.CheckedChanged
+        ChooseReport(RadioButton5, 5, True, True, True)
+    End Sub
+
+    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.CheckedChanged
+        ChooseReport(RadioButton6, 6, True, True, True)
+    End Sub
+
+    Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.CheckedChanged
+        ChooseReport(RadioButton7, 7, True, True, True)
+    End Sub
+
+    Private Sub RadioButton8_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton8.CheckedChanged
+        ChooseReport(RadioButton8, 8, True, True, False)
+    End Sub
+
+    Private Sub RadioButton9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton9.CheckedChanged
+        ChooseReport(RadioButton9, 9, True, True, True)
+    End Sub
+
+    Private Sub RadioButton10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton10.CheckedChanged
+        ChooseReport(RadioButton10, 10, True, True, True)
+    End Sub
+
+    Private Sub RadioButton11_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton11.CheckedChanged
+        ChooseReport(RadioButton11, 11, True, True, True)
+    End Sub
+
+    Private Sub RadioButton12_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton12.CheckedChanged
+        ChooseReport(RadioButton12, 12, True, True, True)
+    End Sub
+
+    Private Sub RadioButton13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton13.CheckedChanged
+        ChooseReport(RadioButton13, 13, True, True, True)
+    End Sub
+
+    Private Sub RadioButton14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton14.CheckedChanged
+        ChooseReport(RadioButton14, 14, True, True, True)
+    End Sub
+
+    Private Sub RadioButton15_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton15.CheckedChanged
+        ChooseReport(RadioButton15, 15, True, True, True)
+    End Sub
+
+    Private Sub RadioButton16_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton16.CheckedChanged
+        ChooseReport(RadioButton16, 16, True, True, True)
+    End Sub
+
+    Private Sub RadioButton17_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton17.CheckedChanged
+        ChooseReport(RadioButton17, 17, True, True, True)
+    End Sub
+
+    Private Sub RadioButton18_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton18.CheckedChanged
+        ChooseReport(RadioButton18, 18, True, True, True)
+    End Sub
+
+    Private Sub RadioButton19_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton19.CheckedChanged
+        ChooseReport(RadioButton19, 19, True, True, True)
+    End Sub
+
+    Private Sub RadioButton20_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton20.CheckedChanged
+        ChooseReport(RadioButton20, 20, True, True, True)
+    End Sub
+
+    Private Sub RadioButton21_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton21.CheckedChanged
+        ChooseReport(RadioButton21, 21, True, True, True)
+    End Sub
+
+    Private Sub RadioButton22_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton22.CheckedChanged
+        ChooseReport(RadioButton22, 22, False, False, True)
+    End Sub
+
 End Class

@@ -90,8 +90,8 @@ Partial Public Class frmPrintParty
             Range = oWordDoc.Paragraphs.Add.Range()
             ' Each present section uses its label row, its item rows, one blank row and a
             ' subtotal row, which is three rows beyond its items. For example, four food items
-            ' fill rows 1 to 7.
-            oTable2 = Range.Tables.Add(.Selection.Range, CInt(FoodCount + 9), 5)
+            ' fill rows 1 to 7. The grand total takes two rows more.
+            oTable2 = Range.Tables.Add(.Selection.Range, CInt(FoodCount + 11), 5)
             oTable2.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleNone
             oTable2.Borders.InsideLineStyle = Word.WdLineStyle.wdLineStyleNone
 

@@ -10,8 +10,7 @@ Partial Public Class frmPrintParty
 #Region "Word"
     ''' <summary>
     ''' Builds a Word document from the venue records in rsPartyLocation, labelled from the current
-    ''' row of rsLanguage2. Both recordsets and strHeading must be set before the call. With no
-    ''' venue records, the table is still added, with 12 empty rows.
+    ''' row of rsLanguage2. Both recordsets and strHeading must be set before the call.
     ''' </summary>
     Private Sub WriteLocation()
         m_wdApp = CreateObject("word.application")
@@ -35,57 +34,58 @@ Partial Public Class frmPrintParty
         m_wdApp.ActiveWindow.Selection.TypeParagraph()
 
         Range = doc.Paragraphs.Add.Range
-        ' Twelve rows, one for each label and value pair written below. Adding a field means
-        ' raising this count.
-        oTable2 = Range.Tables.Add(m_wdApp.Selection.Range, 12, 2)
+        ' Twelve rows per venue, one for each label and value pair written below. Adding a field
+        ' means raising this count.
+        oTable2 = Range.Tables.Add(m_wdApp.Selection.Range, 12 * rsPartyLocation.RecordCount, 2)
         oTable2.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleNone
         oTable2.Borders.InsideLineStyle = Word.WdLineStyle.wdLineStyleNone
+        intLine = 0
         Do Until rsPartyLocation.EOF
-            intLine = 1
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label94").Value
             ' Appending "" turns a Null field into an empty string.
             oTable2.Cell(intLine, 2).Range.Text = rsPartyLocation.Fields("LocationName").Value & ""
-            intLine = 2
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label95").Value
             oTable2.Cell(intLine, 2).Range.Text = rsPartyLocation.Fields("LokationAddress").Value & ""
-            intLine = 3
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label102").Value
             oTable2.Cell(intLine, 2).Range.Text = rsPartyLocation.Fields("LocationLessor").Value & ""
-            intLine = 4
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label103").Value
             oTable2.Cell(intLine, 2).Range.Text = rsPartyLocation.Fields("LocationLessorMail").Value & ""
-            intLine = 5
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label104").Value
             oTable2.Cell(intLine, 2).Range.Text = rsPartyLocation.Fields("LocationLessorPhone").Value & ""
-            intLine = 6
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label105").Value
             oTable2.Cell(intLine, 2).Range.Text = rsPartyLocation.Fields("LocationLessorContact").Value & ""
-            intLine = 7
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label96").Value
             ' The cell stays as it is when the value is Null or not a date.
             If IsDate((rsPartyLocation.Fields("LokationRentDateFrom").Value)) Then
                 oTable2.Cell(intLine, 2).Range.Text = Format(rsPartyLocation.Fields("LokationRentDateFrom").Value, m_strDateFormat)
             End If
-            intLine = 8
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label99").Value
             If IsDate((rsPartyLocation.Fields("LocationRentTimeFrom").Value)) Then
                 oTable2.Cell(intLine, 2).Range.Text = Format(rsPartyLocation.Fields("LocationRentTimeFrom").Value, m_strTimeFormat)
             End If
-            intLine = 9
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label97").Value
             If IsDate((rsPartyLocation.Fields("LocationRentDateTo").Value)) Then
                 oTable2.Cell(intLine, 2).Range.Text = Format(rsPartyLocation.Fields("LocationRentDateTo").Value, m_strDateFormat)
             End If
-            intLine = 10
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label98").Value
             If IsDate((rsPartyLocation.Fields("LocationRentTimeTo").Value)) Then
                 oTable2.Cell(intLine, 2).Range.Text = Format(rsPartyLocation.Fields("LocationRentTimeTo").Value, m_strTimeFormat)
             End If
-            intLine = 11
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label101").Value
             ' For example, 1234.5 prints as 1,234.50, using the current culture's separators.
             oTable2.Cell(intLine, 2).Range.Text = Format(rsPartyLocation.Fields("LocationCost").Value, "###,##0.00")
-            intLine = 12
+            intLine = intLine + 1
             oTable2.Cell(intLine, 1).Range.Text = rsLanguage2.Fields("Label100").Value
             oTable2.Cell(intLine, 2).Range.Text = rsPartyLocation.Fields("LocationNote").Value & ""
 

@@ -3,6 +3,7 @@ Imports Microsoft.Office.Interop
 Imports System.Runtime.InteropServices
 Imports ADODB
 
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmPrintParty
     Inherits System.Windows.Forms.Form
 
@@ -39,13 +40,15 @@ Partial Public Class frmPrintParty
     Friend WithEvents RadioButton23 As System.Windows.Forms.RadioButton
     Friend WithEvents RadioButton24 As System.Windows.Forms.RadioButton
 
-    Private WithEvents mPD As PrintDocument
+    Private WithEvents mPD As New PrintDocument
+    Dim strSql As String
+    Dim boolFirst As Boolean
 
     ''' <summary>
     ''' Activated fires each time the form regains focus, so boolFirst limits this setup to the
     ''' first activation after a successful Load.
     ''' </summary>
-    Private Sub frmPrintParty_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmPrintParty_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
         If boolFirst = False Then
             Exit Sub
@@ -80,7 +83,7 @@ Partial Public Class frmPrintParty
 
     End Sub
 
-    Private Sub frmPrintParty_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmPrintParty_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' A recordset that is Nothing or was never opened throws on Close; resuming lets every
         ' later Close still run, which matters when Load stopped partway through.
@@ -118,7 +121,7 @@ Partial Public Class frmPrintParty
     ''' Needs m_ConParty and m_ConLanguage open before the form loads, because every recordset here
     ''' is opened on one of them by table name.
     ''' </summary>
-    Private Sub frmPrintParty_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmPrintParty_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         Try

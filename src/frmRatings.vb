@@ -151,7 +151,7 @@ Public Class frmRatings
         Msg = "DELETE RECORD"
         myString = "Do you really want to delete this Cigar Rating ?"
         response = MsgBox(myString, Style, Msg)
-        If response = VbMsgBoxResult.Yes Then
+        If response = MsgBoxResult.Yes Then
             If SelectRating() = True Then
                 With rsCigarRatings
                     .Delete()

@@ -78,7 +78,7 @@ Public Class frmRegister
     Private Sub cmdRegister_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdRegister.Click
         Try
             If MatchRegistration() = False Then
-                MsgBox(rsLanguage.Fields("Msg1").Value, Style:=MsgBoxStyle.OkOnly, Title:=Nothing)
+                MsgBox(rsLanguage.Fields("Msg1").Value, Buttons:=MsgBoxStyle.OkOnly, Title:=Nothing)
                 strText = rsMyrecord.Fields("FirstName").Value & "" & " " & rsMyrecord.Fields("LastName").Value & "" & "(" & mRecipe.GetUserName & ")"
                 strText = strText & vbCrLf & "Disk Serial No.: " & GetHDSerial()
                 strText = strText & vbCrLf & "Software Code: " & txtSoftwareCode.Text
@@ -88,7 +88,7 @@ Public Class frmRegister
                 boolSendMail = False
                 m_ProgramInvalid = True
             Else
-                MsgBox(rsLanguage.Fields("Msg2").Value, Style:=MsgBoxStyle.OkOnly, Title:=Nothing)
+                MsgBox(rsLanguage.Fields("Msg2").Value, Buttons:=MsgBoxStyle.OkOnly, Title:=Nothing)
                 With rsMyrecord
                     .Fields("DateRegister").Value = Format(Now, m_strDateFormat)
                     .Fields("RegistrationID").Value = txtSoftwareCode.Text

@@ -17,8 +17,8 @@ Public Class frmTransferCigars
     Dim FromCon As ADODB.Connection
     Dim ToCon As ADODB.Connection
 
-    Dim rsCigarGroupFrom As ADODB.Connection
-    Dim rsCigarGroupTo As ADODB.Connection
+    Dim rsCigarGroupFrom As ADODB.Recordset
+    Dim rsCigarGroupTo As ADODB.Recordset
     Dim rsMyRec As ADODB.Recordset
     Dim rsCigarFrom As ADODB.Recordset
     Dim rsCigarTo As ADODB.Recordset

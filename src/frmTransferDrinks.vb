@@ -13,8 +13,8 @@ Public Class frmTransferDrinks
 
     Private FromCon As ADODB.Connection
     Private ToCon As ADODB.Connection
-    Private rsDrinksGroupFrom As ADODB.Connection
-    Private rsDrinksGroupTo As ADODB.Connection
+    Private rsDrinksGroupFrom As ADODB.Recordset
+    Private rsDrinksGroupTo As ADODB.Recordset
     Private rsMyRec As ADODB.Recordset
     Private rsDrinksFrom As ADODB.Recordset
     Private rsDrinksTo As ADODB.Recordset

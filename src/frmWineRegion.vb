@@ -255,7 +255,7 @@ Public Class frmWineRegion
             .Update()
         End With
         If Len(Text2.Text) = 0 Then Exit Sub
-        With rsWineRegion
+        With rsWineRegionDescription
             .Fields("Description").Value = Text2.Text
             .Update()
         End With
@@ -264,8 +264,10 @@ Public Class frmWineRegion
     Private Sub ClearRegion()
         'clears Region from screen
         Text1.Text = ""
+        Text2.Text = ""
         cboCountry1.Text = ""
-        cboCountry1.Text = ""
+        List2.Items.Clear()
+        List2_1.Items.Clear()
         Picture1.Image = Nothing
     End Sub
     ''' <summary>
@@ -314,6 +316,10 @@ Public Class frmWineRegion
             Err.Clear()
             Me.Close()
         End Try
+    End Sub
+
+    Private Sub frmWineRegion_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        UpdateRegion()
     End Sub
 
     Private Sub btnDeletePic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePic.Click
@@ -366,7 +372,7 @@ Public Class frmWineRegion
                     curPicture.Save(ms, curPicture.RawFormat)
                     bytes = ms.ToArray
                     With rsWineRegion
-                        .Fields("RegionMapc").AppendChunk(bytes)
+                        .Fields("RegionMap").AppendChunk(bytes)
                         .Update()
                     End With
                     Picture1.Image = curPicture
@@ -407,7 +413,7 @@ Public Class frmWineRegion
             ' This removes the current region and then the current description row, then rebuilds
             ' both lists from the recordsets.
             rsWineRegion.Delete(ADODB.AffectEnum.adAffectCurrent)
-            LoadList1()
+            If FindCountry() Then LoadList1()
             rsWineRegionDescription.Delete(ADODB.AffectEnum.adAffectCurrent)
             LoadList2()
         End If
@@ -451,7 +457,8 @@ Public Class frmWineRegion
             Err.Clear()
         End Try
     End Sub
-    Private Sub List2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub List2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List2.SelectedIndexChanged
+        UpdateRegion()
         List2_1.SelectedIndex = List2.SelectedIndex
         ShowDescription()
     End Sub
@@ -476,6 +483,8 @@ Public Class frmWineRegion
     Private Sub btnNewLanguage_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewLanguage.Click
         Dim RS As ADODB.Recordset
         On Error Resume Next
+        UpdateRegion()
+        Text2.Text = ""
         With rsWineRegionDescription
             .AddNew()
             .Fields("LineCounter").Value = CLng(List1_1.SelectedItem)
@@ -484,10 +493,11 @@ Public Class frmWineRegion
             .MoveLast()
             List2.Items.Add(m_FileExt)
             List2_1.Items.Add(CLng(.Fields("Counter").Value))
+            List2.SelectedIndex = List2.Items.Count - 1
         End With
     End Sub
 
-    Private Sub btnNewPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNewPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         UpdateRegion()
         ClearRegion()
         m_NewRecord = True
@@ -518,7 +528,7 @@ Public Class frmWineRegion
                 .MoveLast()
                 List1.Items.Add(Trim(Text1.Text))
                 List1_1.Items.Add(CLng(rsWineRegion.Fields("LineCounter").Value))
-                List1.SelectedIndex = List1.Items.Count
+                List1.SelectedIndex = List1.Items.Count - 1
                 cboCountry1.Text = m_FileExt
                 m_NewRecord = False
             End With

@@ -61,8 +61,25 @@ Public Class frmWineyardShow
 
                 LoadRegionData = True
 
-                If Not .Fields("RegionMap").Value = "" Then
+                Text0.Text = .Fields("Description").Value & ""
+                ' The description written by frmWineRegion for the screen language replaces it.
+                Dim cmdDescription As New ADODB.Command
+                cmdDescription.ActiveConnection = m_ConWine
+                cmdDescription.CommandText = "SELECT * FROM WineRegionDescription WHERE LineCounter = ? AND Descriptionlanguage = ?"
+                cmdDescription.Parameters.Append(cmdDescription.CreateParameter("LineCounter", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, , CLng(.Fields("LineCounter").Value)))
+                cmdDescription.Parameters.Append(cmdDescription.CreateParameter("Descriptionlanguage", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, m_FileExt))
+                Dim rsDescription As New Recordset
+                rsDescription.Open(cmdDescription, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
+                If Not rsDescription.EOF Then Text0.Text = rsDescription.Fields("Description").Value & ""
+                rsDescription.Close()
+
+                If Not IsDBNull(.Fields("RegionMap").Value) Then
+                    Dim inByte() As Byte = .Fields("RegionMap").Value
+                    Dim curPicture As New Bitmap(Image.FromStream(New System.IO.MemoryStream(inByte)))
+                    Image0.Image = curPicture
+                    StretchSourcePictureFromPicture(curPicture, Image0)
                 Else
+                    Image0.Image = Nothing
                 End If
 
             End With
@@ -89,8 +106,14 @@ Public Class frmWineyardShow
             .MoveFirst()
             LoadWineyard = True
             BoolrsNotvalid = False
-            If Not .Fields("WineryMap").Value = "" Then
+            Text1.Text = .Fields("WineryDescription").Value & ""
+            If Not IsDBNull(.Fields("WineryMap").Value) Then
+                Dim inByte() As Byte = .Fields("WineryMap").Value
+                Dim curPicture As New Bitmap(Image.FromStream(New System.IO.MemoryStream(inByte)))
+                Image1.Image = curPicture
+                StretchSourcePictureFromPicture(curPicture, Image1)
             Else
+                Image1.Image = Nothing
             End If
         End With
         Exit Function
@@ -105,12 +128,12 @@ Errhandle:
     End Sub
 
     ''' <summary>
-    ''' Activated fires every time the form regains focus. Each time, the name is appended to the
-    ''' caption again and both recordsets are requeried.
+    ''' Activated fires every time the form regains focus. Each time, the caption is rebuilt from the
+    ''' language row and both recordsets are requeried.
     ''' </summary>
     Private Sub frmWineyardShow_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         On Error Resume Next
-        Me.Text = Me.Text & ": " & Trim(frmWines.cboWineyard.Text)
+        Me.Text = rsLanguage.Fields("Form").Value & ": " & Trim(frmWines.cboWineyard.Text)
         Label1.Text = frmWines.Label8.Text & " " & Trim(frmWines.cboRegion_1.Text)
         Label2.Text = frmWines.Label11.Text & " " & Trim(frmWines.cboWineyard.Text)
         LoadRegionData()

@@ -63,7 +63,7 @@ Partial Public Class frmWineyards
 
             ' Overnight Stay
             cPrint.FontBold = True
-            cPrint.pPrint(Frame1.Text, 30, False)
+            cPrint.pPrint(Frame2.Text, 30, False)
             cPrint.FontBold = False
 
             cPrint.pPrint(Label14.Text, 30, True)
@@ -79,7 +79,7 @@ Partial Public Class frmWineyards
             cPrint.pPrint(.Fields("OvernightStayPrice").Value & " " & .Fields("OvernightStayCurrency").Value & "", 200, False)
 
             ' Holiday Home
-            cPrint.pPrint(Frame2.Text, 30, False)
+            cPrint.pPrint(Frame3.Text, 30, False)
 
             cPrint.pPrint(Label23.Text, 30, True)
             If .Fields("Holiday").Value Then
@@ -94,7 +94,7 @@ Partial Public Class frmWineyards
             cPrint.pPrint("", -1, False)
             ' Wine Taste
             cPrint.FontBold = True
-            cPrint.pPrint(Frame3.Text, 30, False)
+            cPrint.pPrint(Frame4.Text, 30, False)
             cPrint.FontBold = False
 
             cPrint.pPrint(Label28.Text, 30, True)

@@ -110,4 +110,77 @@ Partial Public Class frmWineyards
 
     End Sub
 
+	Private Sub WriteWineyard()
+
+        m_wdApp = CreateObject("word.application")
+
+        With m_wdApp
+
+            .Documents.Add()
+            .Application.Visible = True
+
+            .ActiveWindow.Selection.Font.Size = 12
+            .ActiveWindow.Selection.Font.Bold = True
+            .Selection.TypeText(Text:=Label6.Text & Chr(9) & rsWineyards.Fields("WineryName").Value & " (" & rsWineyards.Fields("WineryCountry").Value & ")")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label1.Text & Chr(9) & rsWineyards.Fields("WineryCountry").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label5.Text & Chr(9) & rsWineyards.Fields("WineRegion").Value & "")
+            .ActiveWindow.Selection.Font.Bold = False
+            .ActiveWindow.Selection.TypeParagraph()
+            .ActiveWindow.Selection.TypeParagraph()
+
+            .ActiveWindow.Selection.Font.Size = 10
+            .Selection.TypeText(Text:=Label8.Text)
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=rsWineyards.Fields("WineryAddress").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label9.Text & Chr(9) & rsWineyards.Fields("WineryContact").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label10.Text & Chr(9) & rsWineyards.Fields("WineryPhone").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label11.Text & Chr(9) & rsWineyards.Fields("WineryFax").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label12.Text & Chr(9) & rsWineyards.Fields("WineryEmail").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label13.Text & Chr(9) & rsWineyards.Fields("WineryInternet").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .ActiveWindow.Selection.TypeParagraph()
+
+            .ActiveWindow.Selection.Font.Bold = True
+            .Selection.TypeText(Text:=Frame2.Text)
+            .ActiveWindow.Selection.Font.Bold = False
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label14.Text & Chr(9) & IIf(rsWineyards.Fields("OvernightStay").Value, "Yes", "No"))
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label15.Text & Chr(9) & rsWineyards.Fields("OvernightStayPrice").Value & " " & rsWineyards.Fields("OvernightStayCurrency").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .ActiveWindow.Selection.TypeParagraph()
+
+            .Selection.TypeText(Text:=Frame3.Text)
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label23.Text & Chr(9) & IIf(rsWineyards.Fields("Holiday").Value, "Yes", "No"))
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label22.Text & Chr(9) & rsWineyards.Fields("HolidayPrice").Value & " " & rsWineyards.Fields("HolidayCurrency").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .ActiveWindow.Selection.TypeParagraph()
+
+            .ActiveWindow.Selection.Font.Bold = True
+            .Selection.TypeText(Text:=Frame4.Text)
+            .ActiveWindow.Selection.Font.Bold = False
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label28.Text & Chr(9) & IIf(rsWineyards.Fields("WineTaste").Value, "Yes", "No"))
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=Label27.Text & Chr(9) & rsWineyards.Fields("WineTastePrice").Value & " " & rsWineyards.Fields("WineTasteCurrency").Value & "")
+            .ActiveWindow.Selection.TypeParagraph()
+            .ActiveWindow.Selection.TypeParagraph()
+
+            .Selection.TypeText(Text:=Label7.Text)
+            .ActiveWindow.Selection.TypeParagraph()
+            .Selection.TypeText(Text:=rsWineyards.Fields("WineryDescription").Value & "")
+
+        End With
+
+    End Sub
+
 End Class

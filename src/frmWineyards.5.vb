@@ -54,6 +54,7 @@ Partial Public Class frmWineyards
 	End Sub
 	
 	Private Sub List3_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles List3.Click
+		rsWines.AbsolutePosition = List3.SelectedIndex + 1
 		frmWines.ShowWine(CLng(rsWines.Fields("WineCounter").Value))
 		Me.Close()
 	End Sub
@@ -189,7 +190,7 @@ GoToExit:
 	
 	Private Sub cboCountry_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboCountry.SelectedIndexChanged
 		If SelectCountry() Then
-			cboRegion.SelectedItem = 0
+			cboRegion.SelectedIndex = 0
 			
 		End If
 		

@@ -154,7 +154,7 @@ End Sub
 ''' Option0 picks the current record versus all records, and Option2 picks printing versus export.
 ''' Both all-record paths sort first.
 ''' </summary>
-Private Sub btnStartPrinting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+Private Sub btnStartPrinting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStartPrinting.Click
     If Option0.Checked Then
         If Option2.Checked Then
             'there should be printed only one reord
