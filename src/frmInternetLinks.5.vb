@@ -23,8 +23,8 @@ Partial Public Class frmInternetLinks
                 .pPrint(rsInternetLinks!LinkGroupName & "", 252, True)
                 .pPrintM(rsInternetLinks!LinkHyper & "", 354, 490, False, True)
                 .CurrentY = lKeep
-                If IsDate(rsInternetLinks!LinkInDatabase) = True Then .pPrint(rsInternetLinks!LinkInDatabase, 500, True)
-                If IsDate(rsInternetLinks!LinkLastUsed) = True Then
+                If IsDate(rsInternetLinks!LinkInDatabase.Value) = True Then .pPrint(rsInternetLinks!LinkInDatabase, 500, True)
+                If IsDate(rsInternetLinks!LinkLastUsed.Value) = True Then
                     .pPrint(rsInternetLinks!LinkLastUsed, 600, False)
                 Else
                     .pPrint("", -1, False)
@@ -178,10 +178,10 @@ Partial Public Class frmInternetLinks
                 oTable1.Cell(i, 4).Range.Text = rsInternetLinks!LinkHyper
                 ' Cells for dates that are missing or not valid are left empty, so every row still
                 ' has six columns.
-                If IsDate(rsInternetLinks!LinkInDatabase) = True Then
+                If IsDate(rsInternetLinks!LinkInDatabase.Value) = True Then
                     oTable1.Cell(i, 5).Range.Text = rsInternetLinks!LinkInDatabase
                 End If
-                If IsDate(rsInternetLinks!LinkLastUsed) = True Then
+                If IsDate(rsInternetLinks!LinkLastUsed.Value) = True Then
                     oTable1.Cell(i, 6).Range.Text = rsInternetLinks!LinkLastUsed
                 End If
                 i = i + 1
@@ -254,17 +254,17 @@ Partial Public Class frmInternetLinks
 
             Do While Not .EOF
                 If mRecipe.m_FileExt = "English" Then
-                    Me.lstType.Items.Add(!TypeTextEnglish)
-                    Me.lstType_1.Items.Add(!TypeID)
+                    Me.lstType.Items.Add(!TypeTextEnglish.Value)
+                    Me.lstType_1.Items.Add(!TypeID.Value)
                 Else
                     ' If the second-language text is null, the English text is shown instead, so
                     ' the row count stays in step with lstType_1.
-                    If IsDBNull(!TypeTextYourLanguage) = False Then
-                        Me.lstType.Items.Add(!TypeTextYourLanguage)
+                    If IsDBNull(!TypeTextYourLanguage.Value) = False Then
+                        Me.lstType.Items.Add(!TypeTextYourLanguage.Value)
                     Else
-                        Me.lstType.Items.Add(!TypeTextEnglish)
+                        Me.lstType.Items.Add(!TypeTextEnglish.Value)
                     End If
-                    Me.lstType_1.Items.Add(!TypeID)
+                    Me.lstType_1.Items.Add(!TypeID.Value)
                 End If
                 .MoveNext()
             Loop
