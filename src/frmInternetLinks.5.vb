@@ -89,10 +89,10 @@ Partial Public Class frmInternetLinks
             .Selection.TypeText(Text:=rsLanguage.Fields("Label14").Value & Chr(9) & Chr(9) & rsInternetLinks.Fields("LinkPassWord").Value & "")
             .ActiveWindow.Selection.TypeParagraph()
             .Selection.TypeText(Text:=rsLanguage.Fields("Label16").Value & Chr(9) & Chr(9))
-            If IsDate(rsInternetLinks.Fields("LinkInDatabase").Value) Then .Selection.TypeText(Text:=Format(rsInternetLinks.Fields("LinkInDatabase").Value, "dd.MM.yyyy"))
+            If IsDate(rsInternetLinks.Fields("LinkInDatabase").Value) Then .Selection.TypeText(Text:=rsInternetLinks.Fields("LinkInDatabase").Value)
             .ActiveWindow.Selection.TypeParagraph()
             .Selection.TypeText(Text:=rsLanguage.Fields("Label17").Value & Chr(9) & Chr(9))
-            If IsDate(rsInternetLinks.Fields("LinkLastUsed").Value) Then .Selection.TypeText(Text:=Format(rsInternetLinks.Fields("LinkLastUsed").Value, "dd.MM.yyyy"))
+            If IsDate(rsInternetLinks.Fields("LinkLastUsed").Value) Then .Selection.TypeText(Text:=rsInternetLinks.Fields("LinkLastUsed").Value)
             .ActiveWindow.Selection.TypeParagraph()
             .ActiveWindow.Selection.TypeParagraph()
 

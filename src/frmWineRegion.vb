@@ -369,7 +369,7 @@ Public Class frmWineRegion
             If My.Computer.Clipboard.ContainsImage Then
                 curPicture = New Bitmap(My.Computer.Clipboard.GetImage)
                 If Not curPicture Is Nothing Then
-                    curPicture.Save(ms, System.Drawing.Imaging.ImageFormat.Bmp)
+                    curPicture.Save(ms, curPicture.RawFormat)
                     bytes = ms.ToArray
                     With rsWineRegion
                         .Fields("RegionMap").AppendChunk(bytes)
