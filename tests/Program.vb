@@ -9,6 +9,8 @@ Public Module Program
     Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.Yes
+    ''' <summary>The page count of each print preview the code showed, in order.</summary>
+    Public ReadOnly Previews As New List(Of Integer)
     Private ReadOnly Ready As New ManualResetEvent(False)
     Private Ui As Control
 
@@ -39,6 +41,23 @@ Public Module Program
                 Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Messages.Add(f.Text & ": " & CStr(fi?.GetValue(f)))
                 f.DialogResult = Answer
+            ElseIf f.GetType().Name = "DialogForm" AndAlso TypeOf f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f) Is PrintDialog Then
+                ' The print dialog is answered OK: the document keeps its default printer.
+                f.DialogResult = DialogResult.OK
+            ElseIf TypeOf f Is PrintPreviewDialog Then
+                ' The preview's pages are made (as its first paint does), counted and the preview
+                ' closed. Mono's preview keeps a document's first preview controller, so a document
+                ' previewed again gives its pages to the first preview: then the controller is
+                ' dropped and the pages made again, as .NET's preview sets its own each time.
+                Dim preview = CType(f, PrintPreviewDialog).PrintPreviewControl
+                Dim pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                If pages.GetValue(preview) Is Nothing OrElse CType(pages.GetValue(preview), Array).Length = 0 Then
+                    preview.Document.PrintController = Nothing
+                    pages.SetValue(preview, Nothing)
+                    GetType(PrintPreviewControl).GetMethod("GeneratePreview", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(preview, Nothing)
+                End If
+                Previews.Add(CType(pages.GetValue(preview), Array).Length)
+                f.DialogResult = DialogResult.Cancel
             End If
         Next
     End Sub
@@ -79,6 +98,7 @@ Public Module Program
                 Next
             End Sub)
         Messages.Clear()
+        Previews.Clear()
         Answer = DialogResult.Yes
         For Each f In Directory.GetFiles(Path.Combine(Folder, "pristine"))
             File.Copy(f, Path.Combine(Folder, Path.GetFileName(f)), True)
