@@ -20,7 +20,7 @@ Public Class frmEditHelp
             End While
             .MoveFirst()
             While Not .EOF
-                If .Fields("Language").Value = "ENG" Then Exit Sub
+                If .Fields("Language").Value = "English" Then Exit Sub
                 .MoveNext()
             End While
         End With

@@ -23,7 +23,7 @@ Public Class frmHelp
             ' English is used only when no row matches the user's language.
             .MoveFirst()
             While Not .EOF
-                If .Fields("Language").Value = "ENG" Then
+                If .Fields("Language").Value = "English" Then
                     Text1.Rtf = rsLanguage.Fields("Help").Value
                     Exit Sub
                 End If

@@ -217,6 +217,9 @@ Partial Public Class frmInternetLinks
     Private Sub lstGroup_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstGroup.SelectedIndexChanged
         Dim bOK As Boolean
 
+        ' Removing the selected group (btnDeleteGroup) leaves no selection for a moment.
+        If Me.lstGroup.SelectedIndex < 0 Then Exit Sub
+
         ' Pending edits are saved to the current group and type rows before those recordsets are
         ' reopened for the new selection. Reversing this order would write the edits to the wrong
         ' rows.
@@ -254,17 +257,17 @@ Partial Public Class frmInternetLinks
 
             Do While Not .EOF
                 If mRecipe.m_FileExt = "English" Then
-                    Me.lstType.Items.Add(!TypeTextEnglish)
-                    Me.lstType_1.Items.Add(!TypeID)
+                    Me.lstType.Items.Add(!TypeTextEnglish.Value)
+                    Me.lstType_1.Items.Add(!TypeID.Value)
                 Else
                     ' If the second-language text is null, the English text is shown instead, so
                     ' the row count stays in step with lstType_1.
-                    If IsDBNull(!TypeTextYourLanguage) = False Then
-                        Me.lstType.Items.Add(!TypeTextYourLanguage)
+                    If IsDBNull(!TypeTextYourLanguage.Value) = False Then
+                        Me.lstType.Items.Add(!TypeTextYourLanguage.Value)
                     Else
-                        Me.lstType.Items.Add(!TypeTextEnglish)
+                        Me.lstType.Items.Add(!TypeTextEnglish.Value)
                     End If
-                    Me.lstType_1.Items.Add(!TypeID)
+                    Me.lstType_1.Items.Add(!TypeID.Value)
                 End If
                 .MoveNext()
             Loop

@@ -445,9 +445,9 @@ Public Class frmUser
     Try
       Dim bo As Boolean
       bo = IsLanguagePresent(rsLanguage, Trim(cboLanguageScreen.Text))
-      ' When IsLanguagePresent returns True, only frmRecipe re-reads its captions. When it returns
-      ' False, this form's captions are re-read as well.
-      If bo Then
+      ' When the language has a row here, this form's captions are re-read as well; when it has
+      ' none, only frmRecipe re-reads its captions.
+      If Not bo Then
         m_FileExt = Trim(cboLanguageScreen.Text)
         frmRecipe.ReadText()
       Else

@@ -5,7 +5,7 @@ Public Class frmWriteToMe
     Dim rsLanguage As ADODB.Recordset
 
     Private Sub ShowText()
-        ' If no row matches, the designer captions stay; the first matching row wins.
+        ' If no row matches, a copy of the English row is added; the first matching row wins.
         On Error Resume Next
         With rsLanguage
             .MoveFirst()
@@ -16,7 +16,7 @@ Public Class frmWriteToMe
                     btnSend.Text = .Fields("btnSend").Value
                     .Update()
 
-                    Exit Do
+                    Exit Sub
                 End If
                 .MoveNext()
             Loop

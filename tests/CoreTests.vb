@@ -1,0 +1,268 @@
+''' <summary>Main window jobs: Internet links, help, user record, purchase, mail to supplier, the new File forms.</summary>
+Public Class CoreTests
+    Private Shared Sub AddLinks()
+        Sql("Main", "INSERT INTO InternetLinks (LinkGroupID, LinkTypeID, LinkGroupName, LinkTypeName, LinkLanguage, LinkCountry, LinkName, LinkHyper, LinkFavourite) VALUES " &
+            "(1, 1, 'Food Recipes', 'Recipes', 'English', 'England', 'BBC Food', 'http://food.example/bbc', 1), " &
+            "(1, 1, 'Food Recipes', 'Recipes', 'Norwegian', 'Norway', 'Matprat', 'http://food.example/matprat', 0), " &
+            "(1, 2, 'Food Recipes', 'Cooking Tips', 'English', 'USA', 'Tips Site', 'http://food.example/tips', 0)")
+    End Sub
+
+    ' The window just opened, activated as a window manager would on Show (Xvfb runs none).
+    Private Shared Function Shown(Of T As Form)() As T
+        Dim f = Child(Of T)()
+        Run(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
+        Return f
+    End Function
+
+    ' Mono's shell start (Process.Start of a document) runs the document itself when it is
+    ' executable; Mono 6.8 finds xdg-open but never starts it. So the document a job opens is made
+    ' a script that writes down its own path when started.
+    Private Shared ReadOnly ShellLog As String = Path.Combine(Path.GetTempPath(), "CoreTests-opened.txt")
+
+    Private Shared Sub Opener(document As String)
+        File.Delete(ShellLog)
+        File.WriteAllText(document, "#!/bin/sh" & vbLf & "echo ""$0"" >> """ & ShellLog & """" & vbLf)
+        Process.Start("chmod", "+x """ & document & """").WaitForExit()
+    End Sub
+
+    Private Shared Function Opened() As String
+        For i = 1 To 50
+            If File.Exists(ShellLog) Then Return File.ReadAllText(ShellLog).Trim()
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
+    ' The Word stand-in writes later changes when the program is idle.
+    Private Shared Function Documents(folder As String) As String
+        Threading.Thread.Sleep(500)
+        Return Run(Function() String.Join(vbLf, Directory.GetFiles(folder).OrderBy(Function(f) f).Select(Function(f) File.ReadAllText(f))))
+    End Function
+
+    Private Shared Function OfficeDir() As String
+        Dim d = Path.Combine(Path.GetTempPath(), "CoreTests-office-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", d)
+        Return d
+    End Function
+
+    <Fact>
+    Public Sub InternetLinksAreFoundByGroupTypeLanguageCountryAndFavourite()
+        Dim main = Start(AddressOf AddLinks)
+        Run(Sub() main.InternetToolStripButton.PerformClick())
+        Dim links = Shown(Of frmInternetLinks)()
+        Dim names = Function() Run(Function() String.Join(",", links.List1.Items.Cast(Of Object)()))
+        Run(Sub()
+                links.cboGroup_0.SelectedIndex = 0
+                links.cboType_0.SelectedIndex = links.cboType_0.Items.IndexOf("Recipes")
+            End Sub)
+        Assert.Equal("BBC Food,Matprat", names())
+        Run(Sub()
+                links.cboLanguage_0.Text = "English"
+                links.btnSearch_0.PerformClick()
+            End Sub)
+        Assert.Equal("BBC Food", names())
+        Run(Sub()
+                links.cboCountry_0.Text = "Norway"
+                links.btnSearch_1.PerformClick()
+            End Sub)
+        Assert.Equal("Matprat", names())
+        Run(Sub() links.btnFavourites.PerformClick())
+        Assert.Equal("BBC Food", names())
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub InternetLinksAreAddedEditedOpenedAndDeleted()
+        Dim site = Path.Combine(Path.GetTempPath(), "CoreTests-site.html")
+        Opener(site)
+        Dim main = Start(AddressOf AddLinks)
+        Run(Sub() main.InternetToolStripButton.PerformClick())
+        Dim links = Shown(Of frmInternetLinks)()
+        Run(Sub()
+                links.cboGroup_0.SelectedIndex = 0
+                links.cboType_0.SelectedIndex = links.cboType_0.Items.IndexOf("Recipes")
+                links.btnNew.PerformClick()
+                links.Text1_0.Text = "Ask Chef"
+                links.Text1_1.Focus()
+                links.Text1_1.Text = "http://food.example/chef"
+                links.Check1.Checked = True
+                links.List1.SelectedIndex = links.List1.Items.IndexOf("Matprat")
+                links.btnDelete.PerformClick()
+                links.List1.SelectedIndex = links.List1.Items.IndexOf("BBC Food")
+                links.Text1_2.Text = "Good soups"
+                links.Text1_1.Text = site
+                links.btnConnect.PerformClick()
+            End Sub)
+        Assert.Equal(site, Opened())
+        Run(Sub() links.Close())
+        Assert.Equal("1|1|Food Recipes|Recipes|English|http://food.example/chef|1", Sql("Main", "SELECT LinkGroupID, LinkTypeID, LinkGroupName, LinkTypeName, LinkLanguage, LinkHyper, LinkFavourite FROM InternetLinks WHERE LinkName = 'Ask Chef'"))
+        Assert.Equal("Good soups|" & site & "|1", Sql("Main", "SELECT LinkNote, LinkHyper, LinkLastUsed IS NOT NULL FROM InternetLinks WHERE LinkName = 'BBC Food'"))
+        Assert.Equal("0", Sql("Main", "SELECT COUNT(*) FROM InternetLinks WHERE LinkName = 'Matprat'"))
+    End Sub
+
+    <Fact>
+    Public Sub InternetGroupsAndTypesAreAddedRenamedAndDeleted()
+        Dim main = Start()
+        Run(Sub() main.InternetToolStripButton.PerformClick())
+        Dim links = Shown(Of frmInternetLinks)()
+        Run(Sub()
+                links.Tab1.SelectedIndex = 1
+                links.lstGroup.SelectedIndex = links.lstGroup.Items.IndexOf("Party")
+                links.btnDeleteType.Focus()
+                links.btnDeleteType.PerformClick()
+                links.btnNewGroup.Focus()
+                links.btnNewGroup.PerformClick()
+                links.txtGroup_0.Text = "Cheese"
+                links.txtGroup_1.Focus()
+                links.txtGroup_1.Text = "Ost"
+                links.btnNewType.Focus()
+                links.btnNewType.PerformClick()
+                links.txtType_0.Text = "Cheese Shops"
+                links.txtType_1.Focus()
+                links.txtType_1.Text = "Ostebutikker"
+                links.lstGroup.Focus()
+                links.lstGroup.SelectedIndex = links.lstGroup.Items.IndexOf("Cigars")
+                links.btnDeleteGroup.Focus()
+                links.btnDeleteGroup.PerformClick()
+            End Sub)
+        Run(Sub() links.Close())
+        Assert.Equal("1Food Recipes,2Wines,3Drinks,5Party,6Cheese|Ost", Sql("Main", "SELECT group_concat(GroupNumber || GroupTextEnglish) FROM InternetGroup") & "|" & Sql("Main", "SELECT GroupTextYourLanguage FROM InternetGroup WHERE GroupTextEnglish = 'Cheese'"))
+        Assert.Equal("6|Ostebutikker", Sql("Main", "SELECT GroupNumber, TypeTextYourLanguage FROM InternetType WHERE TypeTextEnglish = 'Cheese Shops'"))
+        Assert.Equal("0", Sql("Main", "SELECT COUNT(*) FROM InternetType WHERE GroupNumber = 5"))
+    End Sub
+
+    <Fact>
+    Public Sub InternetLinksArePrintedToThePreviewAndToWord()
+        Dim office = OfficeDir()
+        Dim main = Start(AddressOf AddLinks)
+        Run(Sub() main.InternetToolStripButton.PerformClick())
+        Dim links = Shown(Of frmInternetLinks)()
+        Run(Sub()
+                links.cboGroup_0.SelectedIndex = 0
+                links.cboType_0.SelectedIndex = links.cboType_0.Items.IndexOf("Recipes")
+                links.List1.SelectedIndex = 0
+                links.btnPrint.PerformClick()
+                links.radPrintShown.Checked = True
+                links.chckDefault.Checked = True
+                links.btnStartPrint.PerformClick()
+                links.btnPrint.PerformClick()
+                links.chckWord.Checked = True
+                links.btnStartPrint.PerformClick()
+            End Sub)
+        Assert.Equal({1}, Previews)
+        Assert.Contains("http://food.example/bbc", Documents(office))
+        Run(Sub()
+                links.btnPrint.PerformClick()
+                links.radPrintAll.Checked = True
+                links.chckDefault.Checked = True
+                links.btnStartPrint.PerformClick()
+            End Sub)
+        Assert.Equal({1, 1}, Previews)
+        Assert.False(Run(Function() links.Visible))
+        Run(Sub() main.InternetToolStripButton.PerformClick())
+        links = Shown(Of frmInternetLinks)()
+        Run(Sub()
+                links.cboGroup_0.SelectedIndex = 0
+                links.btnPrint.PerformClick()
+                links.radPrintAll.Checked = True
+                links.chckWord.Checked = True
+                links.btnStartPrint.PerformClick()
+            End Sub)
+        Dim all = Documents(office)
+        Assert.Contains("Matprat", all)
+        Assert.Contains("Tips Site", all)
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub HelpShowsTheScreensTextFallingBackToEnglishAndKeepsEdits()
+        Dim main = Start(Sub() Sql("Main", "UPDATE MyRec SET LanguageScreen = 'Danish'"))
+        Run(Sub() main.NewToolStripMenuItem.PerformClick())
+        Run(Sub() Shown(Of frmUser)().btnHelp.PerformClick())
+        Dim help = Shown(Of frmHelp)()
+        Run(Sub()
+                Assert.Contains("Your name and address", help.Text1.Text)
+                help.Text1.Text = "Fill in your name."
+                help.Close()
+            End Sub)
+        Assert.Contains("Fill in your name.", Sql("RecipeLang", "SELECT Help FROM frmUser WHERE Language = 'English'"))
+    End Sub
+
+    <Fact>
+    Public Sub UserRecordIsSavedOnCloseAndANewScreenLanguageChangesTheCaptions()
+        Dim main = Start(Sub() Sql("RecipeLang", "INSERT INTO frmUser (Language, Form, Label1) VALUES ('Norwegian', 'Brukeropplysninger', 'Fornavn:')"))
+        Run(Sub() main.NewToolStripMenuItem.PerformClick())
+        Dim user = Shown(Of frmUser)()
+        Run(Sub()
+                Assert.Equal("England", user.Text6.Text)
+                user.Text0.Text = "Kari"
+                user.Text1.Text = "Nordmann"
+                user.Text2.Text = "Storgata 1"
+                user.Text5.Text = "Oslo"
+                user.cboCurrency.Text = "NOK"
+                user.Check1.Checked = False
+                user.Check5.Checked = False
+                user.Text10.Text = "smtp.example"
+                user.Check4.Checked = True
+                user.Text16.Text = "kari"
+                user.Text18.Text = "587"
+                user.cboLanguageScreen.SelectedItem = "Norwegian"
+                Assert.Equal("Fornavn:", user.Label1.Text)
+                Assert.Equal("Brukeropplysninger", user.Text)
+                user.Close()
+            End Sub)
+        Assert.Equal("Kari|Nordmann|Storgata 1|Oslo|NOK|0|0|smtp.example|1|kari|587|Norwegian",
+                     Sql("Main", "SELECT FirstName, LastName, Adress1, Town, Currency, UseWord, UseOutlook, SMTPserver, SMPTLogON, UserName, Port, LanguageScreen FROM MyRec"))
+        Assert.Equal("Norwegian", m_FileExt)
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseOpensTheEditionsPageAndHelpTheHelpFile()
+        Dim main = Start()
+        Opener(Path.Combine(Folder, "Recipe_German.html"))
+        Run(Sub() main.ToolStripMenuItem7.PerformClick())
+        Run(Sub()
+                Dim purchase = Child(Of frmDownLoadFile)()
+                purchase.lstRecipe.SelectedItem = "Recipe_German.zip"
+                purchase.cmdPurchaseRecipe.PerformClick()
+            End Sub)
+        Assert.Equal(Path.Combine(Folder, "Recipe_German.html"), Opened())
+        Opener(Path.Combine(Folder, "TheGoodLife_Net_e.pdf"))
+        Run(Sub() main.HelpToolStripButton.PerformClick())
+        Assert.Equal(Path.Combine(Folder, "TheGoodLife_Net_e.pdf"), Opened())
+        Assert.Empty(Messages)
+    End Sub
+
+    ' The SMTP sink on localhost:25 writes each mail it takes as a file.
+    Private Shared Function Mail(text As String) As String
+        Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
+        For i = 1 To 50
+            If Directory.Exists(dir) Then
+                For Each f In Directory.GetFiles(dir)
+                    Dim m = File.ReadAllText(f)
+                    If m.Contains(text) Then Return m
+                Next
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
+    <Fact>
+    Public Sub MailToTheSupplierArrives()
+        Dim text = "Please add a wine cellar " & Guid.NewGuid().ToString("N")
+        Dim main = Start()
+        Run(Sub() main.ToolStripMenuItem6.PerformClick())
+        Run(Sub()
+                Dim writer = Child(Of frmWriteToMe)()
+                writer.Tex1.Text = text
+                writer.btnSend.PerformClick()
+            End Sub)
+        Dim m = Mail(text)
+        Assert.Contains("support@localhost", m)
+        Assert.Contains("Mail from a TheGoodLife_Net user", m)
+        Assert.Contains(Messages, Function(x) x.EndsWith("Mail Send !"))
+        Assert.Equal("1", Sql("RecipeLang", "SELECT COUNT(*) FROM frmWriteToMe"))
+    End Sub
+End Class
