@@ -265,4 +265,109 @@ Public Class CoreTests
         Assert.Contains(Messages, Function(x) x.EndsWith("Mail Send !"))
         Assert.Equal("1", Sql("RecipeLang", "SELECT COUNT(*) FROM frmWriteToMe"))
     End Sub
+
+    <Fact>
+    Public Sub ANewLanguageIsStoredAndTheMainWindowsCaptionsFollow()
+        Dim main = Start(Sub() Sql("RecipeLang", "INSERT INTO MDIRecipe SELECT * FROM MDIRecipe WHERE Language = 'English'; " &
+                                                 "UPDATE MDIRecipe SET Language = 'Norwegian', RecipeToolStripButton = 'Oppskrifter' WHERE rowid = (SELECT max(rowid) FROM MDIRecipe)"))
+        Run(Sub() main.OpenToolStripMenuItem.PerformClick())
+        Run(Sub()
+                Dim country = Child(Of frmCountry)()
+                country.cboLanguage.SelectedItem = "Norwegian"
+                country.btnOK.PerformClick()
+                Assert.Equal("Oppskrifter", main.RecipeToolStripButton.Text)
+            End Sub)
+        Assert.Equal("Norwegian", m_FileExt)
+        Assert.Equal("Norwegian", Sql("Main", "SELECT LanguageScreen FROM MyRec"))
+    End Sub
+
+    <Fact>
+    Public Sub ScreenTextIsEditedAndSavedForTheCurrentLanguage()
+        Dim main = Start(Sub() Sql("Main", "UPDATE MyRec SET LanguageScreen = 'Danish'"))
+        Run(Sub() main.SaveToolStripMenuItem.PerformClick())
+        Run(Sub()
+                Dim texts = Child(Of frmScreenText)()
+                texts.cboTable.SelectedItem = "frmWriteToMe"
+                Dim row = texts.Grid1.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(0).Value) = "btnSend")
+                row.Cells(1).Value = "Send det"
+                texts.btnSave.PerformClick()
+            End Sub)
+        Assert.Equal("Danish|Send det", Sql("RecipeLang", "SELECT Language, btnSend FROM frmWriteToMe WHERE Language <> 'English'"))
+        Assert.NotEqual("Send det", Sql("RecipeLang", "SELECT btnSend FROM frmWriteToMe WHERE Language = 'English'"))
+    End Sub
+
+    <Fact>
+    Public Sub TheConversionTableConvertsWeightsAndOvenTemperatures()
+        Dim main = Start()
+        Run(Sub() main.CalcToolStripButton.PerformClick())
+        Run(Sub()
+                Dim table = Child(Of frmConversionTable)()
+                table.cboUnit.SelectedItem = "kg"
+                table.txtAmount.Text = "1"
+                Assert.Contains("1000 g", table.List1.Items.Cast(Of String)())
+                table.cboUnit.SelectedIndex = 15
+                table.txtAmount.Text = "180"
+                Assert.Contains("356 " & ChrW(176) & "F", table.List1.Items.Cast(Of String)())
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub APrintPreviewOfALongTextRunsOverSeveralPages()
+        Dim main = Start(Sub()
+                             Sql("Main", "UPDATE MyRec SET UseWord = 0")
+                             Sql("Main", "INSERT INTO Chef (Language, ChefName, ChefNote) VALUES ('English', 'Ann', '" & String.Join(vbLf, Enumerable.Range(1, 150).Select(Function(i) "Line " & i)) & "')")
+                         End Sub)
+        Run(Sub() main.ChefToolStripMenuItem1.PerformClick())
+        Dim chef = Shown(Of frmChef)()
+        Run(Sub()
+                chef.lstChef.SelectedItem = "Ann"
+                chef.btnPrint.PerformClick()
+                Dim preview = Child(Of frmPrintPreview)()
+                Assert.Contains("Ann", preview.txtDocument.Text)
+                Assert.Contains("Line 150", preview.txtDocument.Text)
+                preview.btnPrint.PerformClick()
+            End Sub)
+        Assert.True(Previews.Single() > 1)
+    End Sub
+
+    <Fact>
+    Public Sub EditedHelpIsSavedIntoTheScreensTable()
+        Dim main = Start()
+        Run(Sub() main.InternetToolStripButton.PerformClick())
+        Run(Sub() Shown(Of frmInternetLinks)().btnHelp.PerformClick())
+        Dim help = Shown(Of frmHelp)()
+        Run(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(help.Label1, {EventArgs.Empty}))
+        Run(Sub()
+                Dim edit = Child(Of frmEditHelp)()
+                Assert.False(help.Visible)
+                Assert.Equal("frmInternetLinks", edit.lblHelp.Text)
+                edit.Text1.Text = "Search, keep and open your links."
+                edit.btnSave.PerformClick()
+            End Sub)
+        Assert.Contains("Search, keep and open your links.", Sql("RecipeLang", "SELECT Help FROM frmInternetLinks WHERE Language = 'English'"))
+    End Sub
+
+    <Fact>
+    Public Sub TheRegistrationApplicationIsMailed()
+        Dim name = "Reg" & Guid.NewGuid().ToString("N")
+        Start(Sub() Sql("Main", "UPDATE MyRec SET FirstName = '" & name & "', Town = 'Bergen'"))
+        Run(Sub() WindowsApplication1.My.MyProject.Forms.frmRegister.cmdSendAplication.PerformClick())
+        Run(Sub()
+                Dim form = Child(Of frmRegistration)()
+                Assert.Equal(name, form.txtFirstName.Text)
+                form.txtLastName.Text = "Hansen"
+                form.btnSend.PerformClick()
+            End Sub)
+        Dim m = Mail(name)
+        Assert.Contains("TheGoodLife_Net Registration Application", m)
+        Assert.Contains("Hansen", m)
+        Assert.Contains("Bergen", m)
+    End Sub
+
+    <Fact>
+    Public Sub CheckForUpdatesOffersANewerVersion()
+        Dim main = Start(Sub() File.WriteAllText(Path.Combine(Folder, "Version.txt"), "99.1.0.0"))
+        Run(Sub() main.ToolStripMenuItem4.PerformClick())
+        Assert.Equal("A newer version 99.1.0.0 is available.", Run(Function() Child(Of frmUpdate)().lblResult.Text))
+    End Sub
 End Class
