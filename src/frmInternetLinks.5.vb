@@ -23,8 +23,8 @@ Partial Public Class frmInternetLinks
                 .pPrint(rsInternetLinks!LinkGroupName & "", 252, True)
                 .pPrintM(rsInternetLinks!LinkHyper & "", 354, 490, False, True)
                 .CurrentY = lKeep
-                If IsDate(rsInternetLinks!LinkInDatabase) = True Then .pPrint(rsInternetLinks!LinkInDatabase, 500, True)
-                If IsDate(rsInternetLinks!LinkLastUsed) = True Then
+                If IsDate(rsInternetLinks!LinkInDatabase.Value) = True Then .pPrint(rsInternetLinks!LinkInDatabase, 500, True)
+                If IsDate(rsInternetLinks!LinkLastUsed.Value) = True Then
                     .pPrint(rsInternetLinks!LinkLastUsed, 600, False)
                 Else
                     .pPrint("", -1, False)
@@ -178,10 +178,10 @@ Partial Public Class frmInternetLinks
                 oTable1.Cell(i, 4).Range.Text = rsInternetLinks!LinkHyper
                 ' Cells for dates that are missing or not valid are left empty, so every row still
                 ' has six columns.
-                If IsDate(rsInternetLinks!LinkInDatabase) = True Then
+                If IsDate(rsInternetLinks!LinkInDatabase.Value) = True Then
                     oTable1.Cell(i, 5).Range.Text = rsInternetLinks!LinkInDatabase
                 End If
-                If IsDate(rsInternetLinks!LinkLastUsed) = True Then
+                If IsDate(rsInternetLinks!LinkLastUsed.Value) = True Then
                     oTable1.Cell(i, 6).Range.Text = rsInternetLinks!LinkLastUsed
                 End If
                 i = i + 1

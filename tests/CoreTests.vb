@@ -1,10 +1,10 @@
 ''' <summary>Main window jobs: Internet links, help, user record, purchase, mail to supplier, the new File forms.</summary>
 Public Class CoreTests
     Private Shared Sub AddLinks()
-        Sql("Main", "INSERT INTO InternetLinks (LinkGroupID, LinkTypeID, LinkGroupName, LinkTypeName, LinkLanguage, LinkCountry, LinkName, LinkHyper, LinkFavourite) VALUES " &
-            "(1, 1, 'Food Recipes', 'Recipes', 'English', 'England', 'BBC Food', 'http://food.example/bbc', 1), " &
-            "(1, 1, 'Food Recipes', 'Recipes', 'Norwegian', 'Norway', 'Matprat', 'http://food.example/matprat', 0), " &
-            "(1, 2, 'Food Recipes', 'Cooking Tips', 'English', 'USA', 'Tips Site', 'http://food.example/tips', 0)")
+        Sql("Main", "INSERT INTO InternetLinks (LinkGroupID, LinkTypeID, LinkGroupName, LinkTypeName, LinkLanguage, LinkCountry, LinkName, LinkHyper, LinkFavourite, LinkInDatabase) VALUES " &
+            "(1, 1, 'Food Recipes', 'Recipes', 'English', 'England', 'BBC Food', 'http://food.example/bbc', 1, '2026-01-15'), " &
+            "(1, 1, 'Food Recipes', 'Recipes', 'Norwegian', 'Norway', 'Matprat', 'http://food.example/matprat', 0, NULL), " &
+            "(1, 2, 'Food Recipes', 'Cooking Tips', 'English', 'USA', 'Tips Site', 'http://food.example/tips', 0, NULL)")
     End Sub
 
     ' The window just opened, activated as a window manager would on Show (Xvfb runs none).
@@ -101,6 +101,27 @@ Public Class CoreTests
     End Sub
 
     <Fact>
+    Public Sub WithTheOwnBrowserSetALinkOpensInTheProgramsBrowser()
+        Dim main = Start(Sub()
+                             AddLinks()
+                             Sql("Main", "UPDATE MyRec SET ShowWebInOwnBrowser = 1")
+                         End Sub)
+        Run(Sub() main.InternetToolStripButton.PerformClick())
+        Dim links = Shown(Of frmInternetLinks)()
+        Run(Sub()
+                links.cboGroup_0.SelectedIndex = 0
+                links.cboType_0.SelectedIndex = links.cboType_0.Items.IndexOf("Recipes")
+                links.List1.SelectedIndex = links.List1.Items.IndexOf("BBC Food")
+                links.btnOpenWeb.PerformClick()
+                Dim web = Child(Of frmWeb)()
+                Assert.Equal("http://food.example/bbc", web.cboURL.Text)
+                Assert.Contains("http://food.example/bbc", web.cboURL.Items.Cast(Of String)())
+            End Sub)
+        Assert.Equal("1", Sql("Main", "SELECT LinkLastUsed IS NOT NULL FROM InternetLinks WHERE LinkName = 'BBC Food'"))
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
     Public Sub InternetGroupsAndTypesAreAddedRenamedAndDeleted()
         Dim main = Start()
         Run(Sub() main.InternetToolStripButton.PerformClick())
@@ -171,6 +192,7 @@ Public Class CoreTests
         Dim all = Documents(office)
         Assert.Contains("Matprat", all)
         Assert.Contains("Tips Site", all)
+        Assert.Contains("http://food.example/bbc" & vbTab & "2026-01-15", all)
         Assert.Empty(Messages)
     End Sub
 
