@@ -339,6 +339,8 @@ Public Class CoreTests
                              Sql("Main", "UPDATE MyRec SET UseWord = 0")
                              Sql("Main", "INSERT INTO Chef (Language, ChefName, ChefNote) VALUES ('English', 'Ann', '" & String.Join(vbLf, Enumerable.Range(1, 150).Select(Function(i) "Line " & i)) & "')")
                          End Sub)
+        ' The recipe window shows the Food Recipes menu.
+        Run(Sub() main.RecipeToolStripButton.PerformClick())
         Run(Sub() main.ChefToolStripMenuItem1.PerformClick())
         Dim chef = Shown(Of frmChef)()
         Run(Sub()
