@@ -217,6 +217,9 @@ Partial Public Class frmInternetLinks
     Private Sub lstGroup_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstGroup.SelectedIndexChanged
         Dim bOK As Boolean
 
+        ' Removing the selected group (btnDeleteGroup) leaves no selection for a moment.
+        If Me.lstGroup.SelectedIndex < 0 Then Exit Sub
+
         ' Pending edits are saved to the current group and type rows before those recordsets are
         ' reopened for the new selection. Reversing this order would write the edits to the wrong
         ' rows.
