@@ -7,11 +7,11 @@ Public Class CoreTests
             "(1, 2, 'Food Recipes', 'Cooking Tips', 'English', 'USA', 'Tips Site', 'http://food.example/tips', 0, NULL)")
     End Sub
 
-    ' The window just opened, activated as a window manager would on Show (Xvfb runs none).
+    ' The window just opened, once the window manager has activated it.
     Private Shared Function Shown(Of T As Form)() As T
-        Dim f = Child(Of T)()
-        Run(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
-        Return f
+        Threading.Thread.Sleep(300)
+        Run(Sub() Application.DoEvents())
+        Return Child(Of T)()
     End Function
 
     ' Mono's shell start (Process.Start of a document) runs the document itself when it is
