@@ -57,6 +57,8 @@ Public Class frmCigars
     ByVal sender As Object, _
     ByVal e As System.EventArgs) _
     Handles Me.Activated
+        ' Mono activates a maximized MDI child before its Load: the activation runs again once loaded.
+        If rsCigars Is Nothing Then BeginInvoke(New EventHandler(AddressOf frmCigars_Activated), sender, e) : Exit Sub
         On Error Resume Next
         MDIRecipe.RecipeMenu.Visible = False
         MDIRecipe.WineMenu.Visible = False
