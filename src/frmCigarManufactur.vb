@@ -375,7 +375,7 @@ Public Class frmCigarManufactur
                 m_myStm.Open()
                 m_myStm.LoadFromFile(.FileName)
                 If rsCigarManufactur.State() = 0 Then
-                    rsCigarManufactur.Open("RecipePictures", m_ConRecipePic, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+                    rsCigarManufactur.Open("CigarManufactur", m_ConCigars, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
                 End If
                 With rsCigarManufactur
                     ' Read with no count returns the whole binary stream that was just loaded from
@@ -423,7 +423,7 @@ Public Class frmCigarManufactur
 #End Region
 #Region "Button Help"
     Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
-        With frmEmail
+        With frmHelp
             .Label1.Text = "frmCigarManufactur"
             .Show()
         End With

@@ -6,7 +6,7 @@ Public Class frmCigarSupplier
     Dim rsLanguage As ADODB.Recordset
 
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
-        With frmEmail
+        With frmHelp
             .Label1.Text = "frmCigarSupplier"
             .Show()
         End With

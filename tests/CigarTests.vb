@@ -5,11 +5,28 @@ Public Class CigarTests
         Return Child(Of frmCigars)()
     End Function
 
+    ' Mono's file dialog is modal: a timer types the file into it and presses its OK button.
+    Private Shared Sub ChooseFileInNextDialog(file As String)
+        Dim tick As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tick.Tick, Sub()
+                                  For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                      Dim dialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                                      GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog).Text = file
+                                      tick.Stop()
+                                      CType(f.AcceptButton, Button).PerformClick()
+                                  Next
+                              End Sub
+        Run(Sub() tick.Start())
+    End Sub
+
     ' Opens a screen of the Cigars menu (shown while the cigar window is open) and waits until the
     ' window manager has activated it, which fills its lists.
-    Private Shared Function OpenFromMenu(Of T As Form)(item As Func(Of MDIRecipe, ToolStripMenuItem)) As T
-        Dim main = Start()
-        OpenCigars(main)
+    Private Shared Function OpenFromMenu(Of T As Form)(item As Func(Of MDIRecipe, ToolStripMenuItem), Optional again As Boolean = False, Optional prepare As Action = Nothing) As T
+        Dim main = WindowsApplication1.My.MyProject.Forms.MDIRecipe
+        If Not again Then
+            main = Start(prepare)
+            OpenCigars(main)
+        End If
         Run(Sub() item(main).PerformClick())
         For i = 1 To 20
             Threading.Thread.Sleep(100)
@@ -89,5 +106,74 @@ Public Class CigarTests
                 Assert.Equal(count, list.Items.Count)
             End Sub)
         Assert.Equal("0", Sql("Cigars", "SELECT count(*) FROM " & table & " WHERE " & table & " = '" & second & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub AManufacturerIsAddedWithAPictureAndFoundByCountry()
+        Dim frm = OpenFromMenu(Of frmCigarManufactur)(Function(m) m.CigarManufacturToolStripMenuItem1)
+        Dim picture = Path.Combine(Path.GetTempPath(), "CigarTests-label.bmp")
+        Using bmp As New Drawing.Bitmap(8, 6)
+            bmp.Save(picture, Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        Run(Sub()
+                frm.btnNew.PerformClick()
+                frm.TextBox1.Text = "Habanos"
+                frm.cboCountry1.Text = "Spain"
+                frm.TextBox5.Text = "info@habanos.example"
+                frm.TextBox8.Text = "Since 1994"
+            End Sub)
+        ChooseFileInNextDialog(picture)
+        Run(Sub()
+                frm.btnNewPic.PerformClick()
+                Assert.NotNull(frm.Picture1.Image)
+                frm.Close()
+            End Sub)
+        Assert.Equal("Habanos|Spain|info@habanos.example|Since 1994|" & New FileInfo(picture).Length,
+                     Sql("Cigars", "SELECT CigarManufactur, CigarManufacturCountry, CigarManufacturEmail, CigarManufacturHistory, length(CigarManufacturPicture) FROM CigarManufactur"))
+        frm = OpenFromMenu(Of frmCigarManufactur)(Function(m) m.CigarManufacturToolStripMenuItem1, again:=True)
+        Run(Sub()
+                frm.cboCountry0.SelectedItem = "Italy"
+                Assert.Empty(frm.List1.Items)
+                frm.cboCountry0.SelectedItem = "Spain"
+                Assert.Equal({"Habanos"}, frm.List1.Items.Cast(Of String)())
+                Assert.Equal("info@habanos.example", frm.TextBox5.Text)
+                Assert.NotNull(frm.Picture1.Image)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASupplierIsAddedEditedAndDeleted()
+        Dim frm = OpenFromMenu(Of frmCigarSupplier)(Function(m) m.CigarSuppliersToolStripMenuItem1, prepare:=Sub() Sql("Cigars", "INSERT INTO CigarSupplier (SupplierName) VALUES ('Tabak Shop')"))
+        Run(Sub()
+                Assert.Equal({"Tabak Shop"}, frm.List1.Items.Cast(Of String)())
+                frm.btnNew.PerformClick()
+                frm.TextBox1.Text = "Havana House"
+                frm.TextBox3.Text = "555-1234"
+                frm.TextBox5.Text = "shop@havana.example"
+                frm.List1.SelectedIndex = 1
+                Assert.Equal("Havana House", frm.TextBox1.Text)
+                frm.TextBox7.Text = "Closed on Mondays"
+                frm.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("Havana House|555-1234|shop@havana.example|Closed on Mondays" & vbLf & "Tabak Shop|||",
+                     Sql("Cigars", "SELECT SupplierName, SupplierPhone, SupplierEmail, SupplierComments FROM CigarSupplier ORDER BY SupplierName").Replace(vbCrLf, vbLf))
+        Run(Sub()
+                frm.List1.SelectedIndex = 1
+                frm.btnDelete.PerformClick()
+                Assert.Equal({"Tabak Shop"}, frm.List1.Items.Cast(Of String)())
+            End Sub)
+        Assert.Equal("Tabak Shop", Sql("Cigars", "SELECT group_concat(SupplierName) FROM CigarSupplier"))
+    End Sub
+
+    <Fact>
+    Public Sub HelpOfManufacturersAndSuppliersShowsTheirHelpText()
+        Dim frm = OpenFromMenu(Of frmCigarManufactur)(Function(m) m.CigarManufacturToolStripMenuItem1)
+        Run(Sub() frm.btnHelp.PerformClick())
+        Assert.Equal("frmCigarManufactur", Run(Function() WindowsApplication1.My.MyProject.Forms.frmHelp.Label1.Text))
+        Run(Sub() WindowsApplication1.My.MyProject.Forms.frmHelp.Close())
+        Dim supplier = OpenFromMenu(Of frmCigarSupplier)(Function(m) m.CigarSuppliersToolStripMenuItem1, again:=True)
+        Run(Sub() supplier.cmdHelp.PerformClick())
+        Assert.Equal("frmCigarSupplier", Run(Function() WindowsApplication1.My.MyProject.Forms.frmHelp.Label1.Text))
+        Assert.Null(Child(Of frmEmail)())
     End Sub
 End Class
