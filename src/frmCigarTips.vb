@@ -295,14 +295,13 @@ Public Class frmCigarTips
         With rsCigarTips
             .AddNew()
             .Fields("Language").Value = Trim(cboLanguage0.Text)
-            ' CategoryNo comes from txtCatNo, which is set by a cboCategory1 choice or by ShowTip.
-            .Fields("CategoryNo").Value = CLng(txtCatNo.Text)
-            .Fields("CategoryText").Value = cboCategory1.Text
+            ' The new tip goes into the category shown (lstCategory0 holds its CategoryNo).
+            .Fields("CategoryNo").Value = CLng(lstCategory0.SelectedItem)
+            .Fields("CategoryText").Value = cboCategory0.Text
             .Fields("TipsName").Value = "???"
             .Update()
         End With
-        ' LoadList1 reopens rsCigarTips filtered by the selected category. The new row only
-        ' appears if its Language and CategoryNo match that filter.
+        ' LoadList1 reopens rsCigarTips filtered by the selected category, which lists the new row.
         LoadList1()
         rsCigarTips.MoveLast()
         TextBox1.Text = "???"

@@ -19,6 +19,21 @@ Public Class CigarTests
         Run(Sub() tick.Start())
     End Sub
 
+    ' The SMTP sink on localhost:25 writes each mail it takes as a file.
+    Private Shared Function Mail(text As String) As String
+        Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
+        For i = 1 To 50
+            If Directory.Exists(dir) Then
+                For Each f In Directory.GetFiles(dir)
+                    Dim m = File.ReadAllText(f)
+                    If m.Contains(text) Then Return m
+                Next
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
     ' Opens a screen of the Cigars menu (shown while the cigar window is open) and waits until the
     ' window manager has activated it, which fills its lists.
     Private Shared Function OpenFromMenu(Of T As Form)(item As Func(Of MDIRecipe, ToolStripMenuItem), Optional again As Boolean = False, Optional prepare As Action = Nothing) As T
@@ -175,5 +190,58 @@ Public Class CigarTests
         Run(Sub() supplier.cmdHelp.PerformClick())
         Assert.Equal("frmCigarSupplier", Run(Function() WindowsApplication1.My.MyProject.Forms.frmHelp.Label1.Text))
         Assert.Null(Child(Of frmEmail)())
+    End Sub
+
+    <Fact>
+    Public Sub ARatingIsAddedEditedAndDeleted()
+        Dim frm = OpenFromMenu(Of frmRatings)(Function(m) m.CigarRatiToolStripMenuItem, prepare:=Sub() Sql("Cigars", "INSERT INTO CigarRatings (RatingNo, RatingText) VALUES ('80', 'Good')"))
+        Run(Sub()
+                Assert.Equal({"80"}, frm.List1.Items.Cast(Of String)())
+                frm.btnNew.PerformClick()
+                frm.TextBox1.Text = "95"
+                frm.List1.SelectedIndex = 1
+                frm.TextBox2.Text = "Outstanding"
+                frm.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("80|Good" & vbLf & "95|Outstanding", Sql("Cigars", "SELECT RatingNo, RatingText FROM CigarRatings ORDER BY RatingNo"))
+        Run(Sub()
+                frm.List1.SelectedIndex = 1
+                frm.btnDelete.PerformClick()
+                Assert.Equal({"80"}, frm.List1.Items.Cast(Of String)())
+            End Sub)
+        Assert.Equal("80", Sql("Cigars", "SELECT group_concat(RatingNo) FROM CigarRatings"))
+    End Sub
+
+    <Fact>
+    Public Sub ATipIsWrittenInItsCategoryAndMailed()
+        Dim text = "Keep the humidor at 70 percent " & Guid.NewGuid().ToString("N")
+        Dim frm = OpenFromMenu(Of frmCigarTips)(Function(m) m.CigarBrandsToolStripMenuItem, prepare:=Sub()
+                                                                                                          Sql("Main", "UPDATE MyRec SET UseOutlook = 0")
+                                                                                                          Sql("Cigars", "INSERT INTO CigarTips (Language, CategoryNo, CategoryText, TipsName) VALUES ('English', '1', 'Storing', 'Cedar')")
+                                                                                                      End Sub)
+        Run(Sub()
+                frm.cboCategory0.SelectedItem = "Storing"
+                Assert.Equal({"Cedar"}, frm.List1.Items.Cast(Of String)())
+                frm.btnNew.PerformClick()
+                frm.cboLanguage1.SelectedItem = "English"
+                frm.cboCategory1.SelectedItem = "Storing"
+                frm.TextBox1.Text = "Humidity"
+                frm.TextBox2.Text = "A smoker"
+                frm.TextBox3.Text = text
+                frm.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("English|1|Storing|A smoker", Sql("Cigars", "SELECT Language, CategoryNo, CategoryText, TipSource FROM CigarTips WHERE TipsName = 'Humidity'"))
+        Run(Sub()
+                frm.List1.SelectedIndex = 1
+                frm.btnMail.PerformClick()
+                Dim mail = Child(Of frmEmail)()
+                Assert.Contains(text, mail.txtBody.Text)
+                mail.txtSendTo.Text = "friend@example.com"
+                mail.txtSubject.Text = "A cigar tip"
+                mail.btnSend.PerformClick()
+            End Sub)
+        Dim sent = Mail(text)
+        Assert.Contains("Tip Name: Humidity", sent)
+        Assert.Contains("friend@example.com", sent)
     End Sub
 End Class
