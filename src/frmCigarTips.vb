@@ -29,6 +29,7 @@ Public Class frmCigarTips
         intResp = MsgBox(strMessage, intResp, strTitle)
         If intResp = 6 Then
             rsCigarTipsCategory.Delete()
+            SelectAllCategory()
             LoadCigarTipsCategory()
         End If
     End Sub
@@ -69,11 +70,10 @@ Public Class frmCigarTips
             LoadList2 = False
         End Try
     End Function
-    ''' <summary>
-    ''' This appends to List2 and List2_1 without clearing them first.
-    ''' </summary>
     Private Sub LoadCigarTipsCategory()
         On Error Resume Next
+        List2.Items.Clear()
+        List2_1.Items.Clear()
         With rsCigarTipsCategory
             .MoveFirst()
             Do While Not .EOF
@@ -89,10 +89,14 @@ Public Class frmCigarTips
         On Error Resume Next
         ' The open category is saved before AddNew moves the recordset to the new row.
         UpdateCategory()
+        SelectAllCategory()
         With rsCigarTipsCategory
             .AddNew()
             .Fields("Language").Value = Trim(cboLanguage2.Text)
             .Fields("CategoryText").Value = "???"
+            .Update()
+            ' The tips of the category are filed under its CategoryNo.
+            .Fields("CategoryNo").Value = .Fields("RecordNumber").Value
             .Update()
         End With
         LoadCigarTipsCategory()
@@ -155,14 +159,14 @@ Public Class frmCigarTips
         lstCategory1.Items.Clear()
         With rsCigarTipsCategory
             .MoveFirst()
-            ' The four category lists are filled in step. lstCategory0 holds CategoryNo and
-            ' lstCategory1 holds RecordNumber, each at the same index as the visible combo entry.
+            ' The four category lists are filled in step. lstCategory0 and lstCategory1 hold
+            ' CategoryNo, each at the same index as the visible combo entry.
             Do While Not .EOF
                 If LTrim(Trim(.Fields("Language").Value)) = LTrim(Trim(cboLanguage0.Text)) Then
                     cboCategory0.Items.Add(.Fields("CategoryText").Value)
                     lstCategory0.Items.Add(CLng(.Fields("CategoryNo").Value))
                     cboCategory1.Items.Add(.Fields("CategoryText").Value)
-                    lstCategory1.Items.Add(CLng(.Fields("RecordNumber").Value))
+                    lstCategory1.Items.Add(CLng(.Fields("CategoryNo").Value))
                 End If
                 .MoveNext()
             Loop
@@ -467,8 +471,8 @@ Public Class frmCigarTips
 
     Private Sub cboCategory1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboCategory1.SelectedIndexChanged
         lstCategory1.SelectedIndex = cboCategory1.SelectedIndex
-        ' lstCategory1 holds RecordNumber, and that number goes into txtCatNo. btnNew and
-        ' UpdateTip store txtCatNo as the tip's CategoryNo.
+        ' lstCategory1 holds CategoryNo, and that number goes into txtCatNo. UpdateTip stores
+        ' txtCatNo as the tip's CategoryNo.
         txtCatNo.Text = CLng(lstCategory1.SelectedItem)
     End Sub
 

@@ -244,4 +244,55 @@ Public Class CigarTests
         Assert.Contains("Tip Name: Humidity", sent)
         Assert.Contains("friend@example.com", sent)
     End Sub
+
+    <Fact>
+    Public Sub ANewTipCategoryTakesTipsAndIsDeleted()
+        Dim frm = OpenFromMenu(Of frmCigarTips)(Function(m) m.CigarBrandsToolStripMenuItem)
+        Run(Sub()
+                frm.Tab1.SelectedTab = frm.TabPage2
+                frm.cboLanguage2.SelectedItem = "English"
+                Assert.Equal(4, frm.List2.Items.Count)
+                frm.btnNewCategory.PerformClick()
+                frm.TextBox4.Text = "Pairing"
+                frm.TextBox5.Text = "With a drink"
+                frm.List2.SelectedIndex = 1
+                Assert.Equal(5, frm.List2.Items.Count)
+                frm.Close()
+            End Sub)
+        Assert.Equal("English|Pairing|With a drink", Sql("Cigars", "SELECT Language, CategoryText, CategoryDes FROM CigarTipsCategory WHERE RecordNumber = 5"))
+        frm = OpenFromMenu(Of frmCigarTips)(Function(m) m.CigarBrandsToolStripMenuItem, again:=True)
+        Run(Sub()
+                frm.cboCategory0.SelectedItem = "Pairing"
+                frm.btnNew.PerformClick()
+                frm.cboLanguage1.SelectedItem = "English"
+                frm.cboCategory1.SelectedItem = "Pairing"
+                frm.TextBox1.Text = "Port"
+                frm.List1.SelectedIndex = 0
+                frm.cboCategory0.SelectedItem = "Storing"
+                frm.cboCategory0.SelectedItem = "Pairing"
+                Assert.Equal({"Port"}, frm.List1.Items.Cast(Of String)())
+                frm.Tab1.SelectedTab = frm.TabPage2
+                frm.cboLanguage2.SelectedItem = "English"
+                frm.List2.SelectedItem = "Pairing"
+                frm.btnDeleteCategory.PerformClick()
+                Assert.Equal({"Cutting", "Lighting", "Smoking", "Storing"}, frm.List2.Items.Cast(Of String)())
+            End Sub)
+        Assert.Equal("Cutting,Lighting,Smoking,Storing", Sql("Cigars", "SELECT group_concat(CategoryText) FROM (SELECT CategoryText FROM CigarTipsCategory ORDER BY 1)"))
+    End Sub
+
+    ' The categories of each language share their CategoryNo; the tip is filed under that number.
+    <Fact>
+    Public Sub ATipOfAnotherLanguageIsFiledUnderItsCategoryNumber()
+        Dim frm = OpenFromMenu(Of frmCigarTips)(Function(m) m.CigarBrandsToolStripMenuItem, prepare:=Sub() Sql("Cigars", "INSERT INTO CigarTipsCategory (CategoryNo, Language, CategoryText) VALUES (1, 'Norwegian', 'Oppbevaring')"))
+        Run(Sub()
+                frm.cboLanguage0.SelectedItem = "Norwegian"
+                frm.cboCategory0.SelectedItem = "Oppbevaring"
+                frm.btnNew.PerformClick()
+                frm.cboLanguage1.SelectedItem = "Norwegian"
+                frm.cboCategory1.SelectedItem = "Oppbevaring"
+                frm.TextBox1.Text = "Fukt"
+                frm.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("Norwegian|1|Oppbevaring", Sql("Cigars", "SELECT Language, CategoryNo, CategoryText FROM CigarTips WHERE TipsName = 'Fukt'"))
+    End Sub
 End Class
