@@ -146,7 +146,7 @@ Public Class frmTransferCigars
         cboDrinks1.Items.Clear()
         lstDrinks1.Items.Clear()
         If CBool(rsCigarTo.State) Then rsCigarTo.Close()
-        strSql = "SELECT * FROM Drinks ORDER BY CigarName"
+        strSql = "SELECT * FROM Cigars ORDER BY CigarName"
         rsCigarTo.Open((strSql), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
         rsCigarTo.MoveFirst()
         With rsCigarFrom

@@ -295,4 +295,52 @@ Public Class CigarTests
             End Sub)
         Assert.Equal("Norwegian|1|Oppbevaring", Sql("Cigars", "SELECT Language, CategoryNo, CategoryText FROM CigarTips WHERE TipsName = 'Fukt'"))
     End Sub
+
+    ' Another Cigars database: a fresh one in a folder of its own. Its path is typed into the target
+    ' combo, which lists only the program's Cigars.accdb and has no event for typing, so the routine
+    ' that opens the chosen target is driven directly.
+    Private Shared Function OpenTransfer(Optional prepare As Action = Nothing) As frmTransferCigars
+        Dim other = Path.Combine(Path.GetTempPath(), "CigarTests-other", "Cigars.accdb")
+        Directory.CreateDirectory(Path.GetDirectoryName(other))
+        File.Copy(Path.Combine(Folder, "pristine", "Cigars.accdb"), other, True)
+        Dim cigars = OpenCigars(Start(prepare))
+        Run(Sub() cigars.cmdTransfer.PerformClick())
+        For i = 1 To 20
+            Threading.Thread.Sleep(100)
+            Run(Sub() Application.DoEvents())
+        Next
+        Dim frm = Child(Of frmTransferCigars)()
+        Run(Sub()
+                frm.cboDatabase0.SelectedItem = "Cigars.accdb"
+                frm.cboDatabase1.Text = other
+                GetType(frmTransferCigars).GetMethod("cboDatabase1_SelectedIndexChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.cboDatabase1, EventArgs.Empty})
+            End Sub)
+        Return frm
+    End Function
+
+    Private Shared Function Other(statement As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & Path.Combine(Path.GetTempPath(), "CigarTests-other", "Cigars.accdb") & """") With {
+            .RedirectStandardInput = True, .RedirectStandardOutput = True, .UseShellExecute = False})
+        p.StandardInput.WriteLine(statement)
+        p.StandardInput.Close()
+        Dim output = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return output.Trim()
+    End Function
+
+    <Fact>
+    Public Sub TheCigarsOfALanguageAreTransferredToAnotherCigarsDatabase()
+        Dim frm = OpenTransfer(Sub() Sql("Cigars", "INSERT INTO Cigars (CigarLanguage, CigarName, CigarBrand, CigarBrandID, CigarComments) VALUES " &
+                                                   "('English', 'Lancero', 'Cohiba', 1, 'Long and thin'), ('English', 'Especial', 'Cohiba', 1, ''), ('Spanish', 'Numero 2', 'Montecristo', 2, '')"))
+        Run(Sub()
+                frm.cboLanguage0.SelectedItem = "English"
+                Assert.Equal("2", frm.txtTransfer.Text)
+                frm.btnStart1.PerformClick()
+                Assert.True(frm.lblDone.Visible)
+            End Sub)
+        Assert.Equal("English|Especial|Cohiba|1|" & vbLf & "English|Lancero|Cohiba|1|Long and thin",
+                     Other("SELECT CigarLanguage, CigarName, CigarBrand, CigarBrandID, CigarComments FROM Cigars ORDER BY CigarName"))
+        Assert.Equal("3", Sql("Cigars", "SELECT count(*) FROM Cigars"))
+        Assert.Empty(Messages)
+    End Sub
 End Class
