@@ -483,9 +483,8 @@ Public Class frmTransferCigars
         End If
         ProgressBar1.Value = 0
         ProgressBar1.Visible = True
-        ' Copies only the record rsCigarFrom is positioned on, which is the first record of the
-        ' last Select call, not every matching record.
-        If WriteDrinks() Then ProgressBar1.Visible = False : lblDone.Visible = True
+        WriteType()
+        ProgressBar1.Visible = False : lblDone.Visible = True
 
     End Sub
 
@@ -691,12 +690,31 @@ Public Class frmTransferCigars
         End If
         ProgressBar1.Value = 0
         ProgressBar1.Visible = True
-        If WriteDrinks() Then ProgressBar1.Visible = False : lblDone.Visible = True
+        WriteAll()
+        ProgressBar1.Visible = False : lblDone.Visible = True
+    End Sub
+    Private Sub btnStart6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnStart6.Click
+        lblDone.Visible = False
+        ProgressBar1.Value = 0
+        ProgressBar1.Visible = True
+        WriteAll()
+        ProgressBar1.Visible = False : lblDone.Visible = True
     End Sub
     ''' <summary>
-    ''' Runs the brand selection and record count only; it copies nothing.
+    ''' Copies every record the last Select left in rsCigarFrom (the chosen group or brand).
     ''' </summary>
-    Private Sub btnStart6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnStart6.Click
+    Private Sub WriteAll()
+        On Error Resume Next
+        With rsCigarFrom
+            .MoveFirst()
+            Do While Not .EOF
+                ProgressBar1.Value = .AbsolutePosition
+                WriteDrinks()
+                .MoveNext()
+            Loop
+        End With
+    End Sub
+    Private Sub cboBrand0_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboBrand0.SelectedIndexChanged
         lblDone.Visible = False
         If Len(cboBrand0.Text) = 0 Then Exit Sub
         lstBrand0.SelectedIndex = cboBrand0.SelectedIndex

@@ -343,4 +343,30 @@ Public Class CigarTests
         Assert.Equal("3", Sql("Cigars", "SELECT count(*) FROM Cigars"))
         Assert.Empty(Messages)
     End Sub
+
+    <Theory>
+    <InlineData("Type")>
+    <InlineData("Group")>
+    <InlineData("Brand")>
+    Public Sub EveryCigarOfTheChosenTypeGroupOrBrandIsTransferred(choice As String)
+        Dim frm = OpenTransfer(Sub() Sql("Cigars", "INSERT INTO Cigars (CigarLanguage, CigarName, CigarType, CigarTypeID, CigarGroup, CigarGroupID, CigarBrand, CigarBrandID) VALUES " &
+                                                   "('English', 'Lancero', 'Robusto', 3, 'Hand-made', 1, 'Cohiba', 1), ('English', 'Especial', 'Robusto', 3, 'Hand-made', 1, 'Cohiba', 1), " &
+                                                   "('English', 'Numero 2', 'Torpedo', 6, 'Cigarillos', 3, 'Montecristo', 2)"))
+        Run(Sub()
+                Select Case choice
+                    Case "Type"
+                        frm.cboType0.SelectedItem = "Robusto"
+                        frm.btnStart3.PerformClick()
+                    Case "Group"
+                        frm.cboGroup0.SelectedItem = "Hand-made"
+                        frm.btnStart5.PerformClick()
+                    Case Else
+                        frm.cboBrand0.SelectedItem = "Cohiba"
+                        frm.btnStart6.PerformClick()
+                End Select
+                Assert.Equal("2", frm.txtTransfer.Text)
+                Assert.True(frm.lblDone.Visible)
+            End Sub)
+        Assert.Equal("Especial,Lancero", Other("SELECT group_concat(CigarName) FROM (SELECT CigarName FROM Cigars ORDER BY 1)"))
+    End Sub
 End Class
