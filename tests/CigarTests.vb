@@ -1,7 +1,16 @@
 ''' <summary>The cigar window (toolbar Cigar) and the screens of its Cigars menu.</summary>
 Public Class CigarTests
+    ' Lets the window manager activate the window just opened (activation fills its lists).
+    Private Shared Sub Settle()
+        For i = 1 To 20
+            Threading.Thread.Sleep(100)
+            Run(Sub() Application.DoEvents())
+        Next
+    End Sub
+
     Private Shared Function OpenCigars(main As MDIRecipe) As frmCigars
         Run(Sub() main.CigarToolStripButton.PerformClick())
+        Settle()
         Return Child(Of frmCigars)()
     End Function
 
@@ -34,8 +43,7 @@ Public Class CigarTests
         Return ""
     End Function
 
-    ' Opens a screen of the Cigars menu (shown while the cigar window is open) and waits until the
-    ' window manager has activated it, which fills its lists.
+    ' Opens a screen of the Cigars menu, which shows while the cigar window is open.
     Private Shared Function OpenFromMenu(Of T As Form)(item As Func(Of MDIRecipe, ToolStripMenuItem), Optional again As Boolean = False, Optional prepare As Action = Nothing) As T
         Dim main = WindowsApplication1.My.MyProject.Forms.MDIRecipe
         If Not again Then
@@ -43,10 +51,7 @@ Public Class CigarTests
             OpenCigars(main)
         End If
         Run(Sub() item(main).PerformClick())
-        For i = 1 To 20
-            Threading.Thread.Sleep(100)
-            Run(Sub() Application.DoEvents())
-        Next
+        Settle()
         Return Child(Of T)()
     End Function
 
@@ -305,10 +310,7 @@ Public Class CigarTests
         File.Copy(Path.Combine(Folder, "pristine", "Cigars.accdb"), other, True)
         Dim cigars = OpenCigars(Start(prepare))
         Run(Sub() cigars.cmdTransfer.PerformClick())
-        For i = 1 To 20
-            Threading.Thread.Sleep(100)
-            Run(Sub() Application.DoEvents())
-        Next
+        Settle()
         Dim frm = Child(Of frmTransferCigars)()
         Run(Sub()
                 frm.cboDatabase0.SelectedItem = "Cigars.accdb"
