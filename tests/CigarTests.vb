@@ -1,0 +1,374 @@
+''' <summary>The cigar window (toolbar Cigar) and the screens of its Cigars menu.</summary>
+Public Class CigarTests
+    ' Lets the window manager activate the window just opened (activation fills its lists).
+    Private Shared Sub Settle()
+        For i = 1 To 20
+            Threading.Thread.Sleep(100)
+            Run(Sub() Application.DoEvents())
+        Next
+    End Sub
+
+    Private Shared Function OpenCigars(main As MDIRecipe) As frmCigars
+        Run(Sub() main.CigarToolStripButton.PerformClick())
+        Settle()
+        Return Child(Of frmCigars)()
+    End Function
+
+    ' Mono's file dialog is modal: a timer types the file into it and presses its OK button.
+    Private Shared Sub ChooseFileInNextDialog(file As String)
+        Dim tick As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tick.Tick, Sub()
+                                  For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                      Dim dialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                                      GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog).Text = file
+                                      tick.Stop()
+                                      CType(f.AcceptButton, Button).PerformClick()
+                                  Next
+                              End Sub
+        Run(Sub() tick.Start())
+    End Sub
+
+    ' The SMTP sink on localhost:25 writes each mail it takes as a file.
+    Private Shared Function Mail(text As String) As String
+        Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
+        For i = 1 To 50
+            If Directory.Exists(dir) Then
+                For Each f In Directory.GetFiles(dir)
+                    Dim m = File.ReadAllText(f)
+                    If m.Contains(text) Then Return m
+                Next
+            End If
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
+
+    ' Opens a screen of the Cigars menu, which shows while the cigar window is open.
+    Private Shared Function OpenFromMenu(Of T As Form)(item As Func(Of MDIRecipe, ToolStripMenuItem), Optional again As Boolean = False, Optional prepare As Action = Nothing) As T
+        Dim main = WindowsApplication1.My.MyProject.Forms.MDIRecipe
+        If Not again Then
+            main = Start(prepare)
+            OpenCigars(main)
+        End If
+        Run(Sub() item(main).PerformClick())
+        Settle()
+        Return Child(Of T)()
+    End Function
+
+    <Fact>
+    Public Sub TheCigarWindowListsTheCigarsOfTheLanguageAndSavesAnEdit()
+        Dim main = Start(Sub() Sql("Cigars", "INSERT INTO Cigars (CigarLanguage, CigarName, CigarBrand) VALUES ('English', 'Lancero', 'Cohiba'), ('English', 'Especial', 'Cohiba'), ('Spanish', 'Numero 2', 'Montecristo')"))
+        Dim frm = OpenCigars(main)
+        Run(Sub()
+                Assert.True(main.CigarMenu.Visible)
+                Assert.Equal({"Especial", "Lancero"}, frm.List1.Items.Cast(Of String)())
+                frm.cboLanguage_0.Text = "ALL"
+                frm.cmdLanguage.PerformClick()
+                Assert.Equal(3, frm.List1.Items.Count)
+                frm.List1.SelectedIndex = frm.List1.Items.IndexOf("Lancero")
+                Assert.Equal("Cohiba", frm.cboBrand_1.Text)
+                frm.cboBrand_1.Text = "Davidoff"
+                frm.Text11.Text = "12"
+                frm.Close()
+            End Sub)
+        Assert.Equal("Davidoff|5|12", Sql("Cigars", "SELECT CigarBrand, CigarBrandID, CigarsInStock FROM Cigars WHERE CigarName = 'Lancero'"))
+    End Sub
+
+    <Fact>
+    Public Sub NewAddsACigarAndDeleteRemovesIt()
+        Dim main = Start(Sub() Sql("Cigars", "INSERT INTO Cigars (CigarLanguage, CigarName) VALUES ('English', 'Lancero')"))
+        Dim frm = OpenCigars(main)
+        Run(Sub()
+                frm.cmdNew.PerformClick()
+                frm.Text1.Text = "Robusto Supremo"
+                frm.cboType_1.Text = "Robusto"
+                frm.List1.Focus()
+                Assert.Equal(2, frm.List1.Items.Count)
+            End Sub)
+        Assert.Equal("English|Robusto|3", Sql("Cigars", "SELECT CigarLanguage, CigarType, CigarTypeID FROM Cigars WHERE CigarName = 'Robusto Supremo'"))
+        Run(Sub()
+                frm.List1.SelectedIndex = frm.List1.Items.IndexOf("Lancero")
+                frm.cmdDelete.PerformClick()
+                Assert.Equal({"Robusto Supremo"}, frm.List1.Items.Cast(Of String)())
+            End Sub)
+        Assert.Equal("Robusto Supremo", Sql("Cigars", "SELECT group_concat(CigarName) FROM Cigars"))
+    End Sub
+
+    <Theory>
+    <InlineData("CigarType")>
+    <InlineData("CigarBrand")>
+    <InlineData("CigarGroup")>
+    Public Sub TypesBrandsAndGroupsAreAddedEditedAndDeleted(table As String)
+        Dim frm As Form
+        Select Case table
+            Case "CigarType" : frm = OpenFromMenu(Of frmCigarType)(Function(m) m.CigarTypesToolStripMenuItem1)
+            Case "CigarBrand" : frm = OpenFromMenu(Of frmCigarBrand)(Function(m) m.CigarBrandsToolStripMenuItem1)
+            Case Else : frm = OpenFromMenu(Of frmCigarGroup)(Function(m) m.CigarGroupsToolStripMenuItem1)
+        End Select
+        Dim list = CType(frm.Controls.Find("List1", True)(0), ListBox)
+        Dim name = frm.Controls.Find("TextBox1", True)(0), note = frm.Controls.Find("TextBox2", True)(0)
+        Dim count = CInt(Sql("Cigars", "SELECT count(*) FROM " & table))
+        Dim second = Sql("Cigars", "SELECT " & table & " FROM " & table & " ORDER BY " & table & " LIMIT 1 OFFSET 1")
+        Run(Sub()
+                Assert.Equal(count, list.Items.Count)
+                CType(frm.Controls.Find("btnNew", True)(0), Button).PerformClick()
+                name.Text = "Aaa New"
+                note.Text = "A note"
+                list.SelectedIndex = 1
+                note.Text = "Edited"
+                list.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("Aaa New|A note", Sql("Cigars", "SELECT " & table & ", " & table & "Note FROM " & table & " WHERE RecordNo > " & count))
+        Assert.Equal("Edited", Sql("Cigars", "SELECT " & table & "Note FROM " & table & " WHERE " & table & " = '" & second & "'"))
+        Run(Sub()
+                list.SelectedIndex = 1
+                CType(frm.Controls.Find("btnDelete", True)(0), Button).PerformClick()
+                Assert.Equal(count, list.Items.Count)
+            End Sub)
+        Assert.Equal("0", Sql("Cigars", "SELECT count(*) FROM " & table & " WHERE " & table & " = '" & second & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub AManufacturerIsAddedWithAPictureAndFoundByCountry()
+        Dim frm = OpenFromMenu(Of frmCigarManufactur)(Function(m) m.CigarManufacturToolStripMenuItem1)
+        Dim picture = Path.Combine(Path.GetTempPath(), "CigarTests-label.bmp")
+        Using bmp As New Drawing.Bitmap(8, 6)
+            bmp.Save(picture, Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        Run(Sub()
+                frm.btnNew.PerformClick()
+                frm.TextBox1.Text = "Habanos"
+                frm.cboCountry1.Text = "Spain"
+                frm.TextBox5.Text = "info@habanos.example"
+                frm.TextBox8.Text = "Since 1994"
+            End Sub)
+        ChooseFileInNextDialog(picture)
+        Run(Sub()
+                frm.btnNewPic.PerformClick()
+                Assert.NotNull(frm.Picture1.Image)
+                frm.Close()
+            End Sub)
+        Assert.Equal("Habanos|Spain|info@habanos.example|Since 1994|" & New FileInfo(picture).Length,
+                     Sql("Cigars", "SELECT CigarManufactur, CigarManufacturCountry, CigarManufacturEmail, CigarManufacturHistory, length(CigarManufacturPicture) FROM CigarManufactur"))
+        frm = OpenFromMenu(Of frmCigarManufactur)(Function(m) m.CigarManufacturToolStripMenuItem1, again:=True)
+        Run(Sub()
+                frm.cboCountry0.SelectedItem = "Italy"
+                Assert.Empty(frm.List1.Items)
+                frm.cboCountry0.SelectedItem = "Spain"
+                Assert.Equal({"Habanos"}, frm.List1.Items.Cast(Of String)())
+                Assert.Equal("info@habanos.example", frm.TextBox5.Text)
+                Assert.NotNull(frm.Picture1.Image)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASupplierIsAddedEditedAndDeleted()
+        Dim frm = OpenFromMenu(Of frmCigarSupplier)(Function(m) m.CigarSuppliersToolStripMenuItem1, prepare:=Sub() Sql("Cigars", "INSERT INTO CigarSupplier (SupplierName) VALUES ('Tabak Shop')"))
+        Run(Sub()
+                Assert.Equal({"Tabak Shop"}, frm.List1.Items.Cast(Of String)())
+                frm.btnNew.PerformClick()
+                frm.TextBox1.Text = "Havana House"
+                frm.TextBox3.Text = "555-1234"
+                frm.TextBox5.Text = "shop@havana.example"
+                frm.List1.SelectedIndex = 1
+                Assert.Equal("Havana House", frm.TextBox1.Text)
+                frm.TextBox7.Text = "Closed on Mondays"
+                frm.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("Havana House|555-1234|shop@havana.example|Closed on Mondays" & vbLf & "Tabak Shop|||",
+                     Sql("Cigars", "SELECT SupplierName, SupplierPhone, SupplierEmail, SupplierComments FROM CigarSupplier ORDER BY SupplierName").Replace(vbCrLf, vbLf))
+        Run(Sub()
+                frm.List1.SelectedIndex = 1
+                frm.btnDelete.PerformClick()
+                Assert.Equal({"Tabak Shop"}, frm.List1.Items.Cast(Of String)())
+            End Sub)
+        Assert.Equal("Tabak Shop", Sql("Cigars", "SELECT group_concat(SupplierName) FROM CigarSupplier"))
+    End Sub
+
+    <Fact>
+    Public Sub HelpOfManufacturersAndSuppliersShowsTheirHelpText()
+        Dim frm = OpenFromMenu(Of frmCigarManufactur)(Function(m) m.CigarManufacturToolStripMenuItem1)
+        Run(Sub() frm.btnHelp.PerformClick())
+        Assert.Equal("frmCigarManufactur", Run(Function() WindowsApplication1.My.MyProject.Forms.frmHelp.Label1.Text))
+        Run(Sub() WindowsApplication1.My.MyProject.Forms.frmHelp.Close())
+        Dim supplier = OpenFromMenu(Of frmCigarSupplier)(Function(m) m.CigarSuppliersToolStripMenuItem1, again:=True)
+        Run(Sub() supplier.cmdHelp.PerformClick())
+        Assert.Equal("frmCigarSupplier", Run(Function() WindowsApplication1.My.MyProject.Forms.frmHelp.Label1.Text))
+        Assert.Null(Child(Of frmEmail)())
+    End Sub
+
+    <Fact>
+    Public Sub ARatingIsAddedEditedAndDeleted()
+        Dim frm = OpenFromMenu(Of frmRatings)(Function(m) m.CigarRatiToolStripMenuItem, prepare:=Sub() Sql("Cigars", "INSERT INTO CigarRatings (RatingNo, RatingText) VALUES ('80', 'Good')"))
+        Run(Sub()
+                Assert.Equal({"80"}, frm.List1.Items.Cast(Of String)())
+                frm.btnNew.PerformClick()
+                frm.TextBox1.Text = "95"
+                frm.List1.SelectedIndex = 1
+                frm.TextBox2.Text = "Outstanding"
+                frm.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("80|Good" & vbLf & "95|Outstanding", Sql("Cigars", "SELECT RatingNo, RatingText FROM CigarRatings ORDER BY RatingNo"))
+        Run(Sub()
+                frm.List1.SelectedIndex = 1
+                frm.btnDelete.PerformClick()
+                Assert.Equal({"80"}, frm.List1.Items.Cast(Of String)())
+            End Sub)
+        Assert.Equal("80", Sql("Cigars", "SELECT group_concat(RatingNo) FROM CigarRatings"))
+    End Sub
+
+    <Fact>
+    Public Sub ATipIsWrittenInItsCategoryAndMailed()
+        Dim text = "Keep the humidor at 70 percent " & Guid.NewGuid().ToString("N")
+        Dim frm = OpenFromMenu(Of frmCigarTips)(Function(m) m.CigarBrandsToolStripMenuItem, prepare:=Sub()
+                                                                                                          Sql("Main", "UPDATE MyRec SET UseOutlook = 0")
+                                                                                                          Sql("Cigars", "INSERT INTO CigarTips (Language, CategoryNo, CategoryText, TipsName) VALUES ('English', '1', 'Storing', 'Cedar')")
+                                                                                                      End Sub)
+        Run(Sub()
+                frm.cboCategory0.SelectedItem = "Storing"
+                Assert.Equal({"Cedar"}, frm.List1.Items.Cast(Of String)())
+                frm.btnNew.PerformClick()
+                frm.cboLanguage1.SelectedItem = "English"
+                frm.cboCategory1.SelectedItem = "Storing"
+                frm.TextBox1.Text = "Humidity"
+                frm.TextBox2.Text = "A smoker"
+                frm.TextBox3.Text = text
+                frm.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("English|1|Storing|A smoker", Sql("Cigars", "SELECT Language, CategoryNo, CategoryText, TipSource FROM CigarTips WHERE TipsName = 'Humidity'"))
+        Run(Sub()
+                frm.List1.SelectedIndex = 1
+                frm.btnMail.PerformClick()
+                Dim mail = Child(Of frmEmail)()
+                Assert.Contains(text, mail.txtBody.Text)
+                mail.txtSendTo.Text = "friend@example.com"
+                mail.txtSubject.Text = "A cigar tip"
+                mail.btnSend.PerformClick()
+            End Sub)
+        Dim sent = Mail(text)
+        Assert.Contains("Tip Name: Humidity", sent)
+        Assert.Contains("friend@example.com", sent)
+    End Sub
+
+    <Fact>
+    Public Sub ANewTipCategoryTakesTipsAndIsDeleted()
+        Dim frm = OpenFromMenu(Of frmCigarTips)(Function(m) m.CigarBrandsToolStripMenuItem)
+        Run(Sub()
+                frm.Tab1.SelectedTab = frm.TabPage2
+                frm.cboLanguage2.SelectedItem = "English"
+                Assert.Equal(4, frm.List2.Items.Count)
+                frm.btnNewCategory.PerformClick()
+                frm.TextBox4.Text = "Pairing"
+                frm.TextBox5.Text = "With a drink"
+                frm.List2.SelectedIndex = 1
+                Assert.Equal(5, frm.List2.Items.Count)
+                frm.Close()
+            End Sub)
+        Assert.Equal("English|Pairing|With a drink", Sql("Cigars", "SELECT Language, CategoryText, CategoryDes FROM CigarTipsCategory WHERE RecordNumber = 5"))
+        frm = OpenFromMenu(Of frmCigarTips)(Function(m) m.CigarBrandsToolStripMenuItem, again:=True)
+        Run(Sub()
+                frm.cboCategory0.SelectedItem = "Pairing"
+                frm.btnNew.PerformClick()
+                frm.cboLanguage1.SelectedItem = "English"
+                frm.cboCategory1.SelectedItem = "Pairing"
+                frm.TextBox1.Text = "Port"
+                frm.List1.SelectedIndex = 0
+                frm.cboCategory0.SelectedItem = "Storing"
+                frm.cboCategory0.SelectedItem = "Pairing"
+                Assert.Equal({"Port"}, frm.List1.Items.Cast(Of String)())
+                frm.Tab1.SelectedTab = frm.TabPage2
+                frm.cboLanguage2.SelectedItem = "English"
+                frm.List2.SelectedItem = "Pairing"
+                frm.btnDeleteCategory.PerformClick()
+                Assert.Equal({"Cutting", "Lighting", "Smoking", "Storing"}, frm.List2.Items.Cast(Of String)())
+            End Sub)
+        Assert.Equal("Cutting,Lighting,Smoking,Storing", Sql("Cigars", "SELECT group_concat(CategoryText) FROM (SELECT CategoryText FROM CigarTipsCategory ORDER BY 1)"))
+    End Sub
+
+    ' The categories of each language share their CategoryNo; the tip is filed under that number.
+    <Fact>
+    Public Sub ATipOfAnotherLanguageIsFiledUnderItsCategoryNumber()
+        Dim frm = OpenFromMenu(Of frmCigarTips)(Function(m) m.CigarBrandsToolStripMenuItem, prepare:=Sub() Sql("Cigars", "INSERT INTO CigarTipsCategory (CategoryNo, Language, CategoryText) VALUES (1, 'Norwegian', 'Oppbevaring')"))
+        Run(Sub()
+                frm.cboLanguage0.SelectedItem = "Norwegian"
+                frm.cboCategory0.SelectedItem = "Oppbevaring"
+                frm.btnNew.PerformClick()
+                frm.cboLanguage1.SelectedItem = "Norwegian"
+                frm.cboCategory1.SelectedItem = "Oppbevaring"
+                frm.TextBox1.Text = "Fukt"
+                frm.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("Norwegian|1|Oppbevaring", Sql("Cigars", "SELECT Language, CategoryNo, CategoryText FROM CigarTips WHERE TipsName = 'Fukt'"))
+    End Sub
+
+    ' Another Cigars database: a fresh one in a folder of its own. Its path is typed into the target
+    ' combo, which lists only the program's Cigars.accdb and has no event for typing, so the routine
+    ' that opens the chosen target is driven directly.
+    Private Shared Function OpenTransfer(Optional prepare As Action = Nothing) As frmTransferCigars
+        Dim other = Path.Combine(Path.GetTempPath(), "CigarTests-other", "Cigars.accdb")
+        Directory.CreateDirectory(Path.GetDirectoryName(other))
+        File.Copy(Path.Combine(Folder, "pristine", "Cigars.accdb"), other, True)
+        Dim cigars = OpenCigars(Start(prepare))
+        Run(Sub() cigars.cmdTransfer.PerformClick())
+        Settle()
+        Dim frm = Child(Of frmTransferCigars)()
+        Run(Sub()
+                frm.cboDatabase0.SelectedItem = "Cigars.accdb"
+                frm.cboDatabase1.Text = other
+                GetType(frmTransferCigars).GetMethod("cboDatabase1_SelectedIndexChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.cboDatabase1, EventArgs.Empty})
+            End Sub)
+        Return frm
+    End Function
+
+    Private Shared Function Other(statement As String) As String
+        Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & Path.Combine(Path.GetTempPath(), "CigarTests-other", "Cigars.accdb") & """") With {
+            .RedirectStandardInput = True, .RedirectStandardOutput = True, .UseShellExecute = False})
+        p.StandardInput.WriteLine(statement)
+        p.StandardInput.Close()
+        Dim output = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return output.Trim()
+    End Function
+
+    <Fact>
+    Public Sub TheCigarsOfALanguageAreTransferredToAnotherCigarsDatabase()
+        Dim frm = OpenTransfer(Sub() Sql("Cigars", "INSERT INTO Cigars (CigarLanguage, CigarName, CigarBrand, CigarBrandID, CigarComments) VALUES " &
+                                                   "('English', 'Lancero', 'Cohiba', 1, 'Long and thin'), ('English', 'Especial', 'Cohiba', 1, ''), ('Spanish', 'Numero 2', 'Montecristo', 2, '')"))
+        Run(Sub()
+                frm.cboLanguage0.SelectedItem = "English"
+                Assert.Equal("2", frm.txtTransfer.Text)
+                frm.btnStart1.PerformClick()
+                Assert.True(frm.lblDone.Visible)
+            End Sub)
+        Assert.Equal("English|Especial|Cohiba|1|" & vbLf & "English|Lancero|Cohiba|1|Long and thin",
+                     Other("SELECT CigarLanguage, CigarName, CigarBrand, CigarBrandID, CigarComments FROM Cigars ORDER BY CigarName"))
+        Assert.Equal("3", Sql("Cigars", "SELECT count(*) FROM Cigars"))
+        Assert.Empty(Messages)
+    End Sub
+
+    <Theory>
+    <InlineData("Type")>
+    <InlineData("Group")>
+    <InlineData("Brand")>
+    Public Sub EveryCigarOfTheChosenTypeGroupOrBrandIsTransferred(choice As String)
+        Dim frm = OpenTransfer(Sub() Sql("Cigars", "INSERT INTO Cigars (CigarLanguage, CigarName, CigarType, CigarTypeID, CigarGroup, CigarGroupID, CigarBrand, CigarBrandID) VALUES " &
+                                                   "('English', 'Lancero', 'Robusto', 3, 'Hand-made', 1, 'Cohiba', 1), ('English', 'Especial', 'Robusto', 3, 'Hand-made', 1, 'Cohiba', 1), " &
+                                                   "('English', 'Numero 2', 'Torpedo', 6, 'Cigarillos', 3, 'Montecristo', 2)"))
+        Run(Sub()
+                Select Case choice
+                    Case "Type"
+                        frm.cboType0.SelectedItem = "Robusto"
+                        frm.btnStart3.PerformClick()
+                    Case "Group"
+                        frm.cboGroup0.SelectedItem = "Hand-made"
+                        frm.btnStart5.PerformClick()
+                    Case Else
+                        frm.cboBrand0.SelectedItem = "Cohiba"
+                        frm.btnStart6.PerformClick()
+                End Select
+                Assert.Equal("2", frm.txtTransfer.Text)
+                Assert.True(frm.lblDone.Visible)
+            End Sub)
+        Assert.Equal("Especial,Lancero", Other("SELECT group_concat(CigarName) FROM (SELECT CigarName FROM Cigars ORDER BY 1)"))
+    End Sub
+End Class
