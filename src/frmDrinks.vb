@@ -155,6 +155,8 @@ Public Class frmDrinks
     ByVal sender As Object, _
     ByVal e As System.EventArgs) _
     Handles Me.Activated
+        ' Mono activates a maximized MDI child before its Load: the activation runs again once loaded.
+        If rsDrinks Is Nothing Then BeginInvoke(New EventHandler(AddressOf frmDrinks_Activated), sender, e) : Exit Sub
         rsDrinks.MoveLast()
         rsDrinks.MoveFirst()
         cmdStat.Text = rsDrinks.RecordCount
