@@ -613,7 +613,7 @@ Public Class frmDrinks
         Response = MsgBox(Msg, Style, Title)
         If Response = 6 Then
             rs = rsDrinks
-            rs.Fields("DrinkPicture").Value = ""
+            rs.Fields("DrinkPicture").Value = DBNull.Value
             rs.Update()
             rs = Nothing
             Picture1.Image = Nothing

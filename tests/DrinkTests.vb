@@ -56,4 +56,45 @@ Public Class DrinkTests
             End Sub)
         Assert.Equal("Gin and Tonic", Names(drinks))
     End Sub
+
+    <Fact>
+    Public Sub AddEditAndDeleteADrinkWithItsPicture()
+        Dim main = Start()
+        Dim drinks = OpenDrinks(main)
+        Run(Sub()
+                drinks.cboGroup_0.Text = "Cocktails"
+                drinks.cboType_0.Text = "Rum"
+                drinks.cboCountry_0.Text = "USA"
+                drinks.cmdNew.PerformClick()
+                drinks.Text1.Text = "mojito"
+                drinks.Text2.Focus()
+                drinks.Text2.Text = "5 cl white rum, mint"
+                drinks.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("Gin and Tonic,Mojito", Names(drinks))
+        Assert.Equal("English|USA|Cocktails|Rum|N/A|5 cl white rum, mint", Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkAuthor, DrinkRecipe FROM Drinks WHERE DrinkName = 'Mojito'"))
+        ' The picture: from a file, copied, shown at full size, deleted. Mono's clipboard gives no image back (GetImage is Nothing), so no paste.
+        Dim file = Path.Combine(Path.GetTempPath(), "drink-picture.bmp")
+        Using b As New Drawing.Bitmap(20, 10)
+            b.Save(file, Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        FileToOpen = file
+        Run(Sub()
+                drinks.List1.SelectedIndex = 1
+                drinks.cmdNewPic.PerformClick()
+            End Sub)
+        Assert.Equal(BitConverter.ToString(IO.File.ReadAllBytes(file)).Replace("-", ""), Sql("Drinks", "SELECT hex(DrinkPicture) FROM Drinks WHERE DrinkName = 'Mojito'"))
+        Run(Sub()
+                Clipboard.Clear()
+                drinks.cmdCopyPic.PerformClick()
+                Assert.True(Clipboard.ContainsImage())
+                drinks.cmdDrinksPicShowScreen.PerformClick()
+            End Sub)
+        Assert.Equal(IO.File.ReadAllBytes(file), IO.File.ReadAllBytes(Path.Combine(Folder, "Picture.bmp")))
+        Run(Sub() drinks.cmdDeletePic.PerformClick())
+        Assert.Equal("", Sql("Drinks", "SELECT length(DrinkPicture) FROM Drinks WHERE DrinkName = 'Mojito'"))
+        Run(Sub() drinks.cmdDelete.PerformClick())
+        Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM Drinks WHERE DrinkName = 'Mojito'"))
+        Assert.Equal("Gin and Tonic", Names(drinks))
+    End Sub
 End Class
