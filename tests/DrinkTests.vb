@@ -97,4 +97,29 @@ Public Class DrinkTests
         Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM Drinks WHERE DrinkName = 'Mojito'"))
         Assert.Equal("Gin and Tonic", Names(drinks))
     End Sub
+
+    <Fact>
+    Public Sub MailADrinkBySmtp()
+        Dim name = "Mailed Sour " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim main = Start(Sub()
+                             Sql("Main", "UPDATE MyRec SET UseOutlook = 0")
+                             Sql("Drinks", "UPDATE Drinks SET DrinkName = '" & name & "'")
+                         End Sub)
+        Dim drinks = OpenDrinks(main)
+        Run(Sub() drinks.cmdMail.PerformClick())
+        Run(Sub()
+                Dim mail = WindowsApplication1.My.MyProject.Forms.frmEmail
+                mail.txtSendTo.Text = "friend@localhost"
+                mail.btnSend.PerformClick()
+            End Sub)
+        Assert.Contains(Messages, Function(m) m.Contains("Mail Send !"))
+        Dim text = ""
+        For i = 1 To 50
+            text = String.Join("", Directory.GetFiles("/tmp/thegoodlife-mail/new").Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(name)))
+            If text <> "" Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Contains("friend@localhost", text)
+        Assert.Contains("4 cl gin", text)
+    End Sub
 End Class
