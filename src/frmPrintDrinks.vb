@@ -206,7 +206,7 @@ Public Class frmPrintDrinks
         PrintLine(1, "<html>")
         PrintLine(1, "<head>")
         PrintLine(1, "<meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1252"">")
-        PrintLine(1, "<title>Recipe: " & Trim(rsDrinks!Name.Value & "") & "</title>")
+        PrintLine(1, "<title>Recipe: " & Trim(rsDrinks!DrinkName.Value & "") & "</title>")
         PrintLine(1, "</head><body bgcolor=#C0C0C0>")
         PrintLine(1, "<p align=Right>These Drinks recipes are made by<b><font color=#FF0000> TheGoodLife_Net </font></b>")
         PrintLine(1, "<br><a href=http://www.ralvarix.example>http://www.ralvarix.example</a></p>")
@@ -834,6 +834,7 @@ Public Class frmPrintDrinks
     ''' </summary>
     Private Sub mPD_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles mPD.BeginPrint
 
+        rsDrinks.MoveFirst()
         cPrint.pStartDoc()
     End Sub
 

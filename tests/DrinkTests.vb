@@ -11,6 +11,12 @@ Public Class DrinkTests
         Return Child(Of frmDrinks)()
     End Function
 
+    Private Shared Function NewFolder(name As String) As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "drinks-" & name & "-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
     Private Shared Function Names(drinks As frmDrinks) As String
         Return Run(Function() String.Join(",", drinks.List1.Items.Cast(Of Object)()))
     End Function
@@ -121,5 +127,61 @@ Public Class DrinkTests
         Next
         Assert.Contains("friend@localhost", text)
         Assert.Contains("4 cl gin", text)
+    End Sub
+
+    <Fact>
+    Public Sub PrintAllOneTypeOneGroupAndTheShownDrinkToPreviewWordAndHtml()
+        Dim office = NewFolder("office")
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
+        Dim main = Start(AddressOf AddDrinks)
+        Dim drinks = OpenDrinks(main)
+        Run(Sub() drinks.cmdPrint.PerformClick())
+        Dim print = Child(Of frmPrintDrinks)()
+        ' All drinks to the printer (100 more drinks fill more than one page): the preview shows the pages, then its print button prints them again.
+        Sql("Drinks", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 100) INSERT INTO Drinks (DrinkName, DrinkLanguage) SELECT 'Shot ' || i, 'Danish' FROM n")
+        Run(Sub()
+                print.Option0.Checked = True
+                print.Option2_0.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Dim document = CType(GetType(frmPrintDrinks).GetField("_mPD", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(print), Drawing.Printing.PrintDocument)
+        Dim counts As New List(Of Integer)
+        For Each pass In {"preview", "print button"}
+            Dim pages As New Drawing.Printing.PreviewPrintController
+            Run(Sub()
+                    document.PrintController = pages
+                    document.Print()
+                End Sub)
+            counts.Add(pages.GetPreviewPageInfo().Length)
+        Next
+        Assert.True(counts(0) > 1)
+        Assert.Equal(counts(0), counts(1))
+        ' One type to an HTML file.
+        Run(Sub()
+                print.Option1.Checked = True
+                print.cboType.Text = "Vodka"
+                print.Option2_2.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Dim html = File.ReadAllText(Path.Combine(Folder, "TheGoodLife_Drinks_Recipes.html"))
+        Assert.Contains("<title>Recipe: Vodka Martini</title>", html)
+        Assert.DoesNotContain("Gin and Tonic", html)
+        ' One group to Word.
+        Run(Sub()
+                print.Option2.Checked = True
+                print.cboGroup.Text = "Hot Drinks"
+                print.Option2_1.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Dim word = String.Join("", Directory.GetFiles(office).Select(Function(f) File.ReadAllText(f)))
+        Assert.Contains("Akevitt Toddy", word)
+        Assert.DoesNotContain("Vodka Martini", word)
+        ' The shown drink to its own HTML file.
+        Run(Sub()
+                print.Option3.Checked = True
+                print.Option2_2.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Assert.Contains("4 cl gin", File.ReadAllText(Path.Combine(Folder, "Gin and Tonic.html")))
     End Sub
 End Class
