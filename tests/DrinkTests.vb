@@ -17,6 +17,18 @@ Public Class DrinkTests
         Return dir
     End Function
 
+    ' The text of the files in a folder once one holds the text looked for (the Word stand-in writes when the program is idle; mails arrive a little later).
+    Private Shared Function Written(dir As String, looked As String) As String
+        Dim text = ""
+        For i = 1 To 50
+            Run(Sub() Application.DoEvents())
+            text = String.Join("", Directory.GetFiles(dir).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(looked)))
+            If text <> "" Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return text
+    End Function
+
     Private Shared Function Names(drinks As frmDrinks) As String
         Return Run(Function() String.Join(",", drinks.List1.Items.Cast(Of Object)()))
     End Function
@@ -119,12 +131,7 @@ Public Class DrinkTests
                 mail.btnSend.PerformClick()
             End Sub)
         Assert.Contains(Messages, Function(m) m.Contains("Mail Send !"))
-        Dim text = ""
-        For i = 1 To 50
-            text = String.Join("", Directory.GetFiles("/tmp/thegoodlife-mail/new").Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(name)))
-            If text <> "" Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
+        Dim text = Written("/tmp/thegoodlife-mail/new", name)
         Assert.Contains("friend@localhost", text)
         Assert.Contains("4 cl gin", text)
     End Sub
@@ -173,7 +180,7 @@ Public Class DrinkTests
                 print.Option2_1.Checked = True
                 print.btnPrint.PerformClick()
             End Sub)
-        Dim word = String.Join("", Directory.GetFiles(office).Select(Function(f) File.ReadAllText(f)))
+        Dim word = Written(office, "Akevitt Toddy")
         Assert.Contains("Akevitt Toddy", word)
         Assert.DoesNotContain("Vodka Martini", word)
         ' The shown drink to its own HTML file.
