@@ -191,4 +191,19 @@ Public Class DrinkTests
             End Sub)
         Assert.Contains("4 cl gin", File.ReadAllText(Path.Combine(Folder, "Gin and Tonic.html")))
     End Sub
+
+    Private Shared Function Rows(grid As DataGridView) As String
+        Return Run(Function() String.Join(",", grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value)))
+    End Function
+
+    <Fact>
+    Public Sub StatisticsCountTheDrinksByGroupCountryAndLanguage()
+        Dim main = Start(AddressOf AddDrinks)
+        Dim drinks = OpenDrinks(main)
+        Run(Sub() drinks.cmdStat.PerformClick())
+        Dim statistic = Child(Of frmDrinksStatistic)()
+        Assert.Equal("Cocktails=1,Hot Drinks=1,Long Drinks=1,Sum:=3", Rows(statistic.Grid1))
+        Assert.Equal("England=1,Norway=1,USA=1,Sum:=3", Rows(statistic.Grid2))
+        Assert.Equal("English=2,Norwegian=1,Sum:=3", Rows(statistic.Grid3))
+    End Sub
 End Class
