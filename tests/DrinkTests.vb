@@ -206,4 +206,43 @@ Public Class DrinkTests
         Assert.Equal("England=1,Norway=1,USA=1,Sum:=3", Rows(statistic.Grid2))
         Assert.Equal("English=2,Norwegian=1,Sum:=3", Rows(statistic.Grid3))
     End Sub
+
+    Private Shared Function Items(list As ListBox) As String
+        Return Run(Function() String.Join(",", list.Items.Cast(Of Object)()))
+    End Function
+
+    <Fact>
+    Public Sub AddEditAndDeleteDrinkGroupsAndTypes()
+        Dim main = Start()
+        OpenDrinks(main)
+        Run(Sub() main.DrinkGroupToolStripMenuItem.PerformClick())
+        Dim groups = Child(Of frmDrinkGroup)()
+        Run(Sub()
+                groups.btnNew.PerformClick()
+                groups.Text1.Text = "Tiki"
+                groups.Text2.Focus()
+                groups.Text2.Text = "Tiki drinks"
+                groups.Text3.Text = "Rum and fruit"
+                groups.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("Tiki|Tiki drinks|Rum and fruit", Sql("Drinks", "SELECT DrinkGroup, DrinkGroupYourText, DrinkGroupDescription FROM DrinkGroup WHERE DrinkGroup = 'Tiki'"))
+        Run(Sub()
+                groups.List1.SelectedItem = "Shots"
+                groups.btnDelete.PerformClick()
+            End Sub)
+        Assert.Equal("Cocktails,Hot Drinks,Long Drinks,Non-alcoholic,Punches,Tiki", Items(groups.List1))
+        Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinkGroup WHERE DrinkGroup = 'Shots'"))
+
+        Run(Sub() main.DrinkTypeToolStripMenuItem.PerformClick())
+        Dim types = Child(Of frmDrinkType)()
+        Run(Sub()
+                types.btnNew.PerformClick()
+                types.Text1.Text = "Mezcal"
+                types.Text2.Text = "smoky"
+                types.List1.SelectedItem = "Juice"
+                types.btnDelete.PerformClick()
+            End Sub)
+        Assert.Equal("Mezcal|smoky", Sql("Drinks", "SELECT DrinkType, DrinkTypeComment FROM DrinkType WHERE TypeID > 9"))
+        Assert.Equal("Gin,Vodka,Rum,Whisky,Brandy,Tequila,Liqueur,Wine,Mezcal", Items(types.List1))
+    End Sub
 End Class
