@@ -223,7 +223,7 @@ Public Class frmDrinksTips
         If vbResult = vbYes Then
             rsDrinkTips.Delete()
             LoadList1()
-            Me.List1.SelectedIndex = 0
+            If Me.List1.Items.Count Then Me.List1.SelectedIndex = 0
         End If
     End Sub
     Private Sub cmdDeleteCat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteCat.Click
@@ -234,7 +234,7 @@ Public Class frmDrinksTips
             ' table.
             rsDrinksTipsCategory2.Delete()
             LoadList2()
-            Me.List2.SelectedIndex = 0
+            If Me.List2.Items.Count Then Me.List2.SelectedIndex = 0
         End If
     End Sub
     ''' <summary>
@@ -301,7 +301,7 @@ Public Class frmDrinksTips
         Me.lstCategory0.SelectedIndex = Me.cboCategory0.SelectedIndex
         SelectCategory()
         LoadList1()
-        Me.List1.SelectedIndex = 0
+        If Me.List1.Items.Count Then Me.List1.SelectedIndex = 0
     End Sub
     Private Sub List1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List1.SelectedIndexChanged
         UpdateTip()
@@ -394,7 +394,7 @@ Public Class frmDrinksTips
         UpdateCategory()
         Me.txtCategory.Text = ""
         LoadList2()
-        List2.SelectedIndex = 0
+        If List2.Items.Count Then List2.SelectedIndex = 0
     End Sub
     ''' <summary>
     ''' Saves txtCategory into the current category row. Callers run this before clearing the box or

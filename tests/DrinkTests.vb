@@ -245,4 +245,57 @@ Public Class DrinkTests
         Assert.Equal("Mezcal|smoky", Sql("Drinks", "SELECT DrinkType, DrinkTypeComment FROM DrinkType WHERE TypeID > 9"))
         Assert.Equal("Gin,Vodka,Rum,Whisky,Brandy,Tequila,Liqueur,Wine,Mezcal", Items(types.List1))
     End Sub
+
+    <Fact>
+    Public Sub DrinkTipsAndTheirCategoriesWithPrintAndMail()
+        Dim office = NewFolder("office")
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
+        Dim name = "Chill the glass " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim main = Start(Sub() Sql("Main", "UPDATE MyRec SET UseOutlook = 0"))
+        OpenDrinks(main)
+        Run(Sub() main.DrinkTipsToolStripMenuItem.PerformClick())
+        Dim tips = Child(Of frmDrinksTips)()
+        ' A new category.
+        Run(Sub()
+                tips.TabControl1.SelectedTab = tips.TabPage2
+                tips.cboLanguage2.Text = "English"
+                tips.cmdNewCategory.PerformClick()
+                tips.txtCategory.Text = "Garnish"
+                tips.List2.Focus()
+            End Sub)
+        Assert.Equal("English|Garnish", Sql("Drinks", "SELECT Language, CategoryText FROM DrinksTipsCategory WHERE CategoryNo > 3"))
+        ' A new tip in the category Glasses.
+        Run(Sub()
+                tips.TabControl1.SelectedTab = tips.TabPage1
+                tips.cboCategory0.Text = "Glasses"
+                tips.cmdNew.PerformClick()
+                tips.txtName.Text = name
+                tips.txtDescription.Focus()
+                tips.txtDescription.Text = "Put it in the freezer."
+                tips.cboCategory0.Text = "General"
+            End Sub)
+        Assert.Equal("English|2|Glasses|N/A|Put it in the freezer.", Sql("Drinks", "SELECT Language, CategoryNo, CategoryText, TipSource, TipsText FROM DrinkTips WHERE TipsName = '" & name & "'"))
+        ' Print (Word) and mail it.
+        Run(Sub()
+                tips.cboCategory0.Text = "Glasses"
+                tips.cmdPrint.PerformClick()
+            End Sub)
+        Assert.Contains("Put it in the freezer.", Written(office, name))
+        Run(Sub() tips.cmdMail.PerformClick())
+        Run(Sub()
+                Dim mail = WindowsApplication1.My.MyProject.Forms.frmEmail
+                mail.txtSendTo.Text = "friend@localhost"
+                mail.btnSend.PerformClick()
+            End Sub)
+        Assert.Contains("Put it in the freezer.", Written("/tmp/thegoodlife-mail/new", name))
+        ' Delete the tip, then the category.
+        Run(Sub() tips.cmdDelete.PerformClick())
+        Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinkTips"))
+        Run(Sub()
+                tips.TabControl1.SelectedTab = tips.TabPage2
+                tips.List2.SelectedItem = "Garnish"
+                tips.cmdDeleteCat.PerformClick()
+            End Sub)
+        Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinksTipsCategory WHERE CategoryText = 'Garnish'"))
+    End Sub
 End Class
