@@ -11,6 +11,14 @@ Public Module Program
     Public Answer As DialogResult = DialogResult.Yes
     ''' <summary>The page count of each print preview the code showed, in order.</summary>
     Public ReadOnly Previews As New List(Of Integer)
+    ''' <summary>Pages the last print preview rendered (-1 before one is shown).</summary>
+    Public ReadOnly Property PreviewPages As Integer
+        Get
+            Return If(Previews.Count = 0, -1, Previews.Last())
+        End Get
+    End Property
+    ''' <summary>The file the next open/save file dialog chooses.</summary>
+    Public FileToOpen As String
     Private ReadOnly Ready As New ManualResetEvent(False)
     Private Ui As Control
 
@@ -41,9 +49,13 @@ Public Module Program
                 Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Messages.Add(f.Text & ": " & CStr(fi?.GetValue(f)))
                 f.DialogResult = Answer
-            ElseIf f.GetType().Name = "DialogForm" AndAlso TypeOf f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f) Is PrintDialog Then
-                ' The print dialog is answered OK: the document keeps its default printer.
-                f.DialogResult = DialogResult.OK
+            ElseIf f.GetType().Name = "DialogForm" Then
+                ' Mono's common dialogs (file, printer): the file is typed in, then OK/Open clicked.
+                Dim dialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                If TypeOf dialog Is FileDialog Then
+                    GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog).Text = FileToOpen
+                End If
+                CType(f.AcceptButton, Button).PerformClick()
             ElseIf TypeOf f Is PrintPreviewDialog Then
                 ' The preview's pages are made (as its first paint does), counted and the preview
                 ' closed. Mono's preview keeps a document's first preview controller, so a document

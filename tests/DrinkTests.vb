@@ -1,0 +1,301 @@
+''' <summary>The drinks screens (frmDrinks and the forms of the Drinks menu).</summary>
+Public Class DrinkTests
+    Private Shared Sub AddDrinks()
+        Sql("Drinks", "INSERT INTO Drinks (DrinkName, DrinkType, DrinkGroup, DrinkCountry, DrinkLanguage, DrinkAuthor, DrinkRecipe, DrinksServes) VALUES " &
+            "('Vodka Martini', 'Vodka', 'Cocktails', 'USA', 'English', 'N/A', '6 cl vodka, 1 cl vermouth, an olive', 1), " &
+            "('Akevitt Toddy', 'Liqueur', 'Hot Drinks', 'Norway', 'Norwegian', 'N/A', '4 cl akevitt, hot water', 1)")
+    End Sub
+
+    Private Shared Function OpenDrinks(main As MDIRecipe) As frmDrinks
+        Run(Sub() main.DrinksToolStripButton.PerformClick())
+        Return Child(Of frmDrinks)()
+    End Function
+
+    Private Shared Function NewFolder(name As String) As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "drinks-" & name & "-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
+    ' The text of the files in a folder once one holds the text looked for (the Word stand-in writes when the program is idle; mails arrive a little later).
+    Private Shared Function Written(dir As String, looked As String) As String
+        Dim text = ""
+        For i = 1 To 50
+            Run(Sub() Application.DoEvents())
+            text = String.Join("", Directory.GetFiles(dir).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(looked)))
+            If text <> "" Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return text
+    End Function
+
+    Private Shared Function Names(drinks As frmDrinks) As String
+        Return Run(Function() String.Join(",", drinks.List1.Items.Cast(Of Object)()))
+    End Function
+
+    <Fact>
+    Public Sub BrowseByLanguageCountryGroupAndTypeAndSearchByIngredientOrName()
+        Dim main = Start(AddressOf AddDrinks)
+        Dim drinks = OpenDrinks(main)
+        Run(Sub() Assert.True(main.DrinksMenu.Visible))
+        Run(Sub()
+                drinks.cboLanguage_0.Text = "Norwegian"
+                drinks.cmdLanguage.PerformClick()
+            End Sub)
+        Assert.Equal("Akevitt Toddy", Names(drinks))
+        Run(Sub()
+                drinks.cboLanguage_0.Text = "ALL"
+                drinks.cboCountry_0.Text = "USA"
+                drinks.cmdCountry.PerformClick()
+            End Sub)
+        Assert.Equal("Vodka Martini", Names(drinks))
+        Run(Sub()
+                drinks.cboGroup_0.Text = "Long Drinks"
+                drinks.cmdGroup.PerformClick()
+            End Sub)
+        Assert.Equal("Gin and Tonic", Names(drinks))
+        Run(Sub()
+                drinks.cboType_0.Text = "Liqueur"
+                drinks.cmdType.PerformClick()
+            End Sub)
+        Assert.Equal("Akevitt Toddy", Names(drinks))
+        Run(Sub()
+                drinks.cmdSearch.PerformClick()
+                drinks.Option1.Checked = True
+                drinks.txtSearch.Text = "olive"
+                drinks.btnFindKeyword.PerformClick()
+            End Sub)
+        Assert.Equal("Vodka Martini", Names(drinks))
+        Run(Sub()
+                drinks.cmdSearch.PerformClick()
+                drinks.Option2.Checked = True
+                drinks.txtSearch.Text = "Tonic"
+                drinks.btnFindKeyword.PerformClick()
+            End Sub)
+        Assert.Equal("Gin and Tonic", Names(drinks))
+    End Sub
+
+    <Fact>
+    Public Sub AddEditAndDeleteADrinkWithItsPicture()
+        Dim main = Start()
+        Dim drinks = OpenDrinks(main)
+        Run(Sub()
+                drinks.cboGroup_0.Text = "Cocktails"
+                drinks.cboType_0.Text = "Rum"
+                drinks.cboCountry_0.Text = "USA"
+                drinks.cmdNew.PerformClick()
+                drinks.Text1.Text = "mojito"
+                drinks.Text2.Focus()
+                drinks.Text2.Text = "5 cl white rum, mint"
+                drinks.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("Gin and Tonic,Mojito", Names(drinks))
+        Assert.Equal("English|USA|Cocktails|Rum|N/A|5 cl white rum, mint", Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkAuthor, DrinkRecipe FROM Drinks WHERE DrinkName = 'Mojito'"))
+        ' The picture: from a file, copied, shown at full size, deleted. Mono's clipboard gives no image back (GetImage is Nothing), so no paste.
+        Dim file = Path.Combine(Path.GetTempPath(), "drink-picture.bmp")
+        Using b As New Drawing.Bitmap(20, 10)
+            b.Save(file, Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        FileToOpen = file
+        Run(Sub()
+                drinks.List1.SelectedIndex = 1
+                drinks.cmdNewPic.PerformClick()
+            End Sub)
+        Assert.Equal(BitConverter.ToString(IO.File.ReadAllBytes(file)).Replace("-", ""), Sql("Drinks", "SELECT hex(DrinkPicture) FROM Drinks WHERE DrinkName = 'Mojito'"))
+        Run(Sub()
+                Clipboard.Clear()
+                drinks.cmdCopyPic.PerformClick()
+                Assert.True(Clipboard.ContainsImage())
+                drinks.cmdDrinksPicShowScreen.PerformClick()
+            End Sub)
+        Assert.Equal(IO.File.ReadAllBytes(file), IO.File.ReadAllBytes(Path.Combine(Folder, "Picture.bmp")))
+        Run(Sub() drinks.cmdDeletePic.PerformClick())
+        Assert.Equal("", Sql("Drinks", "SELECT length(DrinkPicture) FROM Drinks WHERE DrinkName = 'Mojito'"))
+        Run(Sub() drinks.cmdDelete.PerformClick())
+        Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM Drinks WHERE DrinkName = 'Mojito'"))
+        Assert.Equal("Gin and Tonic", Names(drinks))
+    End Sub
+
+    <Fact>
+    Public Sub MailADrinkBySmtp()
+        Dim name = "Mailed Sour " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim main = Start(Sub()
+                             Sql("Main", "UPDATE MyRec SET UseOutlook = 0")
+                             Sql("Drinks", "UPDATE Drinks SET DrinkName = '" & name & "'")
+                         End Sub)
+        Dim drinks = OpenDrinks(main)
+        Run(Sub() drinks.cmdMail.PerformClick())
+        Run(Sub()
+                Dim mail = WindowsApplication1.My.MyProject.Forms.frmEmail
+                mail.txtSendTo.Text = "friend@localhost"
+                mail.btnSend.PerformClick()
+            End Sub)
+        Assert.Contains(Messages, Function(m) m.Contains("Mail Send !"))
+        Dim text = Written("/tmp/thegoodlife-mail/new", name)
+        Assert.Contains("friend@localhost", text)
+        Assert.Contains("4 cl gin", text)
+    End Sub
+
+    <Fact>
+    Public Sub PrintAllOneTypeOneGroupAndTheShownDrinkToPreviewWordAndHtml()
+        Dim office = NewFolder("office")
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
+        Dim main = Start(AddressOf AddDrinks)
+        Dim drinks = OpenDrinks(main)
+        Run(Sub() drinks.cmdPrint.PerformClick())
+        Dim print = Child(Of frmPrintDrinks)()
+        ' All drinks to the printer (100 more drinks fill more than one page): the preview shows the pages, then its print button prints them again.
+        Sql("Drinks", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 100) INSERT INTO Drinks (DrinkName, DrinkLanguage) SELECT 'Shot ' || i, 'Danish' FROM n")
+        Run(Sub()
+                print.Option0.Checked = True
+                print.Option2_0.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Dim document = CType(GetType(frmPrintDrinks).GetField("_mPD", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(print), Drawing.Printing.PrintDocument)
+        Dim counts As New List(Of Integer)
+        For Each pass In {"preview", "print button"}
+            Dim pages As New Drawing.Printing.PreviewPrintController
+            Run(Sub()
+                    document.PrintController = pages
+                    document.Print()
+                End Sub)
+            counts.Add(pages.GetPreviewPageInfo().Length)
+        Next
+        Assert.True(counts(0) > 1)
+        Assert.Equal(counts(0), counts(1))
+        ' One type to an HTML file.
+        Run(Sub()
+                print.Option1.Checked = True
+                print.cboType.Text = "Vodka"
+                print.Option2_2.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Dim html = File.ReadAllText(Path.Combine(Folder, "TheGoodLife_Drinks_Recipes.html"))
+        Assert.Contains("<title>Recipe: Vodka Martini</title>", html)
+        Assert.DoesNotContain("Gin and Tonic", html)
+        ' One group to Word.
+        Run(Sub()
+                print.Option2.Checked = True
+                print.cboGroup.Text = "Hot Drinks"
+                print.Option2_1.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Dim word = Written(office, "Akevitt Toddy")
+        Assert.Contains("Akevitt Toddy", word)
+        Assert.DoesNotContain("Vodka Martini", word)
+        ' The shown drink to its own HTML file.
+        Run(Sub()
+                print.Option3.Checked = True
+                print.Option2_2.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Assert.Contains("4 cl gin", File.ReadAllText(Path.Combine(Folder, "Gin and Tonic.html")))
+    End Sub
+
+    Private Shared Function Rows(grid As DataGridView) As String
+        Return Run(Function() String.Join(",", grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value)))
+    End Function
+
+    <Fact>
+    Public Sub StatisticsCountTheDrinksByGroupCountryAndLanguage()
+        Dim main = Start(AddressOf AddDrinks)
+        Dim drinks = OpenDrinks(main)
+        Run(Sub() drinks.cmdStat.PerformClick())
+        Dim statistic = Child(Of frmDrinksStatistic)()
+        Assert.Equal("Cocktails=1,Hot Drinks=1,Long Drinks=1,Sum:=3", Rows(statistic.Grid1))
+        Assert.Equal("England=1,Norway=1,USA=1,Sum:=3", Rows(statistic.Grid2))
+        Assert.Equal("English=2,Norwegian=1,Sum:=3", Rows(statistic.Grid3))
+    End Sub
+
+    Private Shared Function Items(list As ListBox) As String
+        Return Run(Function() String.Join(",", list.Items.Cast(Of Object)()))
+    End Function
+
+    <Fact>
+    Public Sub AddEditAndDeleteDrinkGroupsAndTypes()
+        Dim main = Start()
+        OpenDrinks(main)
+        Run(Sub() main.DrinkGroupToolStripMenuItem.PerformClick())
+        Dim groups = Child(Of frmDrinkGroup)()
+        Run(Sub()
+                groups.btnNew.PerformClick()
+                groups.Text1.Text = "Tiki"
+                groups.Text2.Focus()
+                groups.Text2.Text = "Tiki drinks"
+                groups.Text3.Text = "Rum and fruit"
+                groups.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("Tiki|Tiki drinks|Rum and fruit", Sql("Drinks", "SELECT DrinkGroup, DrinkGroupYourText, DrinkGroupDescription FROM DrinkGroup WHERE DrinkGroup = 'Tiki'"))
+        Run(Sub()
+                groups.List1.SelectedItem = "Shots"
+                groups.btnDelete.PerformClick()
+            End Sub)
+        Assert.Equal("Cocktails,Hot Drinks,Long Drinks,Non-alcoholic,Punches,Tiki", Items(groups.List1))
+        Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinkGroup WHERE DrinkGroup = 'Shots'"))
+
+        Run(Sub() main.DrinkTypeToolStripMenuItem.PerformClick())
+        Dim types = Child(Of frmDrinkType)()
+        Run(Sub()
+                types.btnNew.PerformClick()
+                types.Text1.Text = "Mezcal"
+                types.Text2.Text = "smoky"
+                types.List1.SelectedItem = "Juice"
+                types.btnDelete.PerformClick()
+            End Sub)
+        Assert.Equal("Mezcal|smoky", Sql("Drinks", "SELECT DrinkType, DrinkTypeComment FROM DrinkType WHERE TypeID > 9"))
+        Assert.Equal("Gin,Vodka,Rum,Whisky,Brandy,Tequila,Liqueur,Wine,Mezcal", Items(types.List1))
+    End Sub
+
+    <Fact>
+    Public Sub DrinkTipsAndTheirCategoriesWithPrintAndMail()
+        Dim office = NewFolder("office")
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
+        Dim name = "Chill the glass " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim main = Start(Sub() Sql("Main", "UPDATE MyRec SET UseOutlook = 0"))
+        OpenDrinks(main)
+        Run(Sub() main.DrinkTipsToolStripMenuItem.PerformClick())
+        Dim tips = Child(Of frmDrinksTips)()
+        ' A new category.
+        Run(Sub()
+                tips.TabControl1.SelectedTab = tips.TabPage2
+                tips.cboLanguage2.Text = "English"
+                tips.cmdNewCategory.PerformClick()
+                tips.txtCategory.Text = "Garnish"
+                tips.List2.Focus()
+            End Sub)
+        Assert.Equal("English|Garnish", Sql("Drinks", "SELECT Language, CategoryText FROM DrinksTipsCategory WHERE CategoryNo > 3"))
+        ' A new tip in the category Glasses.
+        Run(Sub()
+                tips.TabControl1.SelectedTab = tips.TabPage1
+                tips.cboCategory0.Text = "Glasses"
+                tips.cmdNew.PerformClick()
+                tips.txtName.Text = name
+                tips.txtDescription.Focus()
+                tips.txtDescription.Text = "Put it in the freezer."
+                tips.cboCategory0.Text = "General"
+            End Sub)
+        Assert.Equal("English|2|Glasses|N/A|Put it in the freezer.", Sql("Drinks", "SELECT Language, CategoryNo, CategoryText, TipSource, TipsText FROM DrinkTips WHERE TipsName = '" & name & "'"))
+        ' Print (Word) and mail it.
+        Run(Sub()
+                tips.cboCategory0.Text = "Glasses"
+                tips.cmdPrint.PerformClick()
+            End Sub)
+        Assert.Contains("Put it in the freezer.", Written(office, name))
+        Run(Sub() tips.cmdMail.PerformClick())
+        Run(Sub()
+                Dim mail = WindowsApplication1.My.MyProject.Forms.frmEmail
+                mail.txtSendTo.Text = "friend@localhost"
+                mail.btnSend.PerformClick()
+            End Sub)
+        Assert.Contains("Put it in the freezer.", Written("/tmp/thegoodlife-mail/new", name))
+        ' Delete the tip, then the category.
+        Run(Sub() tips.cmdDelete.PerformClick())
+        Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinkTips"))
+        Run(Sub()
+                tips.TabControl1.SelectedTab = tips.TabPage2
+                tips.List2.SelectedItem = "Garnish"
+                tips.cmdDeleteCat.PerformClick()
+            End Sub)
+        Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinksTipsCategory WHERE CategoryText = 'Garnish'"))
+    End Sub
+End Class
