@@ -14,6 +14,7 @@ Public Module Program
     ''' <summary>Pages the last print preview rendered (-1 before one is shown).</summary>
     Public PreviewPages As Integer = -1
     Private ReadOnly Ready As New ManualResetEvent(False)
+    Private Waiting As Form
     Private Ui As Control
 
     ' Started on first use, not from the module's initialiser, which the UI thread would wait for.
@@ -44,6 +45,12 @@ Public Module Program
                 Messages.Add(f.Text & ": " & CStr(fi?.GetValue(f)))
                 f.DialogResult = Answer
             ElseIf f.GetType().Name = "DialogForm" Then
+                ' Answered from the next tick on: clicked at once, Mono's file dialog may hang while it still fills its folder view.
+                If f IsNot Waiting Then
+                    Waiting = f
+                    Continue For
+                End If
+                Waiting = Nothing
                 ' Mono's common dialogs (file, printer): the file is typed in, then OK/Open clicked.
                 Dim dialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
                 If TypeOf dialog Is FileDialog Then
