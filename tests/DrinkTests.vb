@@ -298,4 +298,43 @@ Public Class DrinkTests
             End Sub)
         Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinksTipsCategory WHERE CategoryText = 'Garnish'"))
     End Sub
+
+    <Fact>
+    Public Sub ImportADrinkFromAnHtmlFileOnceOnly()
+        Dim page = Path.Combine(NewFolder("html"), "caipirinha.html")
+        File.WriteAllText(page, "<html><body><h1>Caipirinha</h1><p>5 cl cachaca, 1 lime, 2 tsp sugar</p></body></html>")
+        Dim picture = Path.Combine(Path.GetTempPath(), "drink-import.bmp")
+        Using b As New Drawing.Bitmap(12, 8)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        FileToOpen = picture
+        Dim main = Start()
+        OpenDrinks(main)
+        Run(Sub() main.ImportHTMLFileToolStripMenuItem.PerformClick())
+        Dim import = Child(Of frmImportHTMLDrinks)()
+        ' The page is shown; the user copies its text into the fields and picks a picture.
+        Run(Sub()
+                import.htmlPath.Text = page
+                import.cmdConnect.PerformClick()
+                import.cboLanguage.Text = "English"
+                import.cboCountry.Text = "Germany"
+                import.cboGroup.Text = "Cocktails"
+                import.cboType.Text = "Rum"
+                import.txtName.Text = "Caipirinha"
+                import.txtIngredients.Text = "5 cl cachaca, 1 lime, 2 tsp sugar"
+                import.txtInstruction.Text = "Muddle the lime with the sugar, add ice and cachaca."
+                import.txtServes.Text = "1"
+                import.cmdImport.PerformClick()
+                import.cmdSave.PerformClick()
+            End Sub)
+        Assert.Equal("English|Germany|Cocktails|Rum|N/A|5 cl cachaca, 1 lime, 2 tsp sugar|1|" & Format(Now, "dd.MM.yyyy") & "|" & New FileInfo(picture).Length,
+                     Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkAuthor, DrinkRecipe, DrinksServes, DrinkDateInDatabase, length(DrinkPicture) FROM Drinks WHERE DrinkName = 'Caipirinha'"))
+        Assert.Equal("", Run(Function() import.txtName.Text))
+        ' The same name from the same country again is not saved twice.
+        Run(Sub()
+                import.txtName.Text = "Caipirinha"
+                import.cmdSave.PerformClick()
+            End Sub)
+        Assert.Equal("1", Sql("Drinks", "SELECT count(*) FROM Drinks WHERE DrinkName = 'Caipirinha'"))
+    End Sub
 End Class
