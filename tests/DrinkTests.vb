@@ -337,4 +337,30 @@ Public Class DrinkTests
             End Sub)
         Assert.Equal("1", Sql("Drinks", "SELECT count(*) FROM Drinks WHERE DrinkName = 'Caipirinha'"))
     End Sub
+
+    <Fact>
+    Public Sub ImportADrinkFromAMailInTheInbox()
+        Dim outlook = NewFolder("outlook")
+        Environment.SetEnvironmentVariable("OUTLOOK_STANDIN_DIR", outlook)
+        Directory.CreateDirectory(Path.Combine(outlook, "Inbox"))
+        File.WriteAllText(Path.Combine(outlook, "Inbox", "1.txt"), "Subject: Sangria" & vbCrLf & "From: Ana" & vbCrLf & "Date: 2026-12-01 10:00" & vbCrLf & vbCrLf & "Red wine, orange, brandy")
+        Dim main = Start()
+        OpenDrinks(main)
+        Run(Sub() main.ImportToolStripMenuItem.PerformClick())
+        Dim import = Child(Of frmInsertMailDrinks)()
+        Assert.Equal("Sangria", Items(import.List1_2))
+        Run(Sub()
+                import.List1.SelectedIndex = 0
+                Assert.Equal("Red wine, orange, brandy", import.txtBody.Text)
+                import.cboLanguage.Text = "English"
+                import.cboCountry.Text = "USA"
+                import.cboGroup.Text = "Punches"
+                import.cboType.Text = "Wine"
+                import.txtName.Text = "Sangria"
+                import.txtIngredients.Text = import.txtBody.Text
+                import.txtServes.Text = "6"
+                import.btnInsert.PerformClick()
+            End Sub)
+        Assert.Equal("English|USA|Punches|Wine|N/A|Red wine, orange, brandy|6", Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkAuthor, DrinkRecipe, DrinksServes FROM Drinks WHERE DrinkName = 'Sangria'"))
+    End Sub
 End Class
