@@ -76,6 +76,7 @@ Partial Class MDIRecipe
         Me.FilesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ImportToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ImportHTMLFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TransferDrinksToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripSeparator
         Me.DrinkGroupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DrinkTypeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -439,7 +440,7 @@ Partial Class MDIRecipe
         '
         'FilesToolStripMenuItem
         '
-        Me.FilesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportToolStripMenuItem, Me.ImportHTMLFileToolStripMenuItem})
+        Me.FilesToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportToolStripMenuItem, Me.ImportHTMLFileToolStripMenuItem, Me.TransferDrinksToolStripMenuItem})
         Me.FilesToolStripMenuItem.Name = "FilesToolStripMenuItem"
         Me.FilesToolStripMenuItem.Size = New System.Drawing.Size(157, 22)
         Me.FilesToolStripMenuItem.Text = "Import / Export "
@@ -457,6 +458,12 @@ Partial Class MDIRecipe
         Me.ImportHTMLFileToolStripMenuItem.Name = "ImportHTMLFileToolStripMenuItem"
         Me.ImportHTMLFileToolStripMenuItem.Size = New System.Drawing.Size(182, 22)
         Me.ImportHTMLFileToolStripMenuItem.Text = "Import HTML-File"
+        '
+        'TransferDrinksToolStripMenuItem
+        '
+        Me.TransferDrinksToolStripMenuItem.Name = "TransferDrinksToolStripMenuItem"
+        Me.TransferDrinksToolStripMenuItem.Size = New System.Drawing.Size(182, 22)
+        Me.TransferDrinksToolStripMenuItem.Text = "Transfer to Database"
         '
         'ToolStripMenuItem3
         '
@@ -758,6 +765,7 @@ Partial Class MDIRecipe
     Friend WithEvents FilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ImportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ImportHTMLFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TransferDrinksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents DrinkGroupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DrinkTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

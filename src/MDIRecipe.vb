@@ -501,6 +501,10 @@ Public Class MDIRecipe
         frmImportHTMLDrinks.Show()
     End Sub
 
+    Private Sub TransferDrinksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransferDrinksToolStripMenuItem.Click
+        frmTransferDrinks.Show()
+    End Sub
+
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
         frmScreenText.Show()
 

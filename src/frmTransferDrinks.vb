@@ -120,8 +120,10 @@ Public Class frmTransferDrinks
 
         Me.cboDatabase0.Items.Clear()
         Me.cboDatabase1.Items.Clear()
-        Me.cboDatabase0.Items.Add("Drinks.accdb")
-        Me.cboDatabase1.Items.Add("Drinks.accdb")
+        For Each strFile As String In IO.Directory.GetFiles(My.Application.Info.DirectoryPath, "Drinks*.accdb")
+            Me.cboDatabase0.Items.Add(IO.Path.GetFileName(strFile))
+            Me.cboDatabase1.Items.Add(IO.Path.GetFileName(strFile))
+        Next
 
     End Sub
 
@@ -184,7 +186,7 @@ Public Class frmTransferDrinks
 
         With rsDrinksGroup
             Do While (.EOF = False)
-                Me.cboGroup0.Items.Add(.Fields("DrinkGroupYourText").Value)
+                Me.cboGroup0.Items.Add(.Fields("DrinkGroup").Value)
                 ' The hidden group list mirrors cboGroup0 index for index, and the group selection
                 ' handler copies the index across.
                 Me.lstGroup0.Items.Add(CLng(.Fields("DrinkGroupNo").Value))
@@ -601,7 +603,7 @@ Public Class frmTransferDrinks
             ' used for both databases. Any failure here is cleared without a message, and the
             ' drink lists are left unchanged.
             strConnect = "Provider=Microsoft.ACE.OLEDB.12.0;" & _
-                          "Data Source=" & Me.cboDatabase0.Text & ";" & _
+                          "Data Source=" & m_Path & "\" & Me.cboDatabase0.Text & ";" & _
                           "Jet OLEDB:Database Password=" & rsMyRec.Fields("PaswordDatabase").Value & ";"
 
             FromCon.ConnectionString = strConnect
@@ -630,7 +632,7 @@ Public Class frmTransferDrinks
             ToCon = New ADODB.Connection
 
             strConnect = "Provider=Microsoft.ACE.OLEDB.12.0;" & _
-                        "Data Source=" & Me.cboDatabase1.Text & ";" & _
+                        "Data Source=" & m_Path & "\" & Me.cboDatabase1.Text & ";" & _
                         "Jet OLEDB:Database Password=" & rsMyRec.Fields("PaswordDatabase").Value & ";"
 
             ToCon.ConnectionString = strConnect
@@ -806,7 +808,13 @@ Public Class frmTransferDrinks
 
         ProgressBar1.Value = 0
         ProgressBar1.Visible = True
-        Call WriteDrinks()
+        With rsDrinksFrom
+            .MoveFirst()
+            Do While (.EOF = False)
+                Call WriteDrinks()
+                .MoveNext()
+            Loop
+        End With
 
         ProgressBar1.Visible = False
         lblDone.Visible = True

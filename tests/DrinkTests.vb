@@ -363,4 +363,38 @@ Public Class DrinkTests
             End Sub)
         Assert.Equal("English|USA|Punches|Wine|N/A|Red wine, orange, brandy|6", Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkAuthor, DrinkRecipe, DrinksServes FROM Drinks WHERE DrinkName = 'Sangria'"))
     End Sub
+
+    <Fact>
+    Public Sub TransferDrinksByLanguageGroupAndOneDrinkFromAnotherDrinksDatabase()
+        Dim bar = Path.Combine(Folder, "Drinks_Bar.accdb")
+        Try
+            Dim main = Start(Sub()
+                                 ' The groups' own-language text differs from the group stored with each drink.
+                                 Sql("Drinks", "UPDATE DrinkGroup SET DrinkGroupYourText = 'Bowlen' WHERE DrinkGroup = 'Punches'")
+                                 File.Copy(Path.Combine(Folder, "Drinks.accdb"), bar, True)
+                                 Sql("Drinks_Bar", "DELETE FROM Drinks; INSERT INTO Drinks (DrinkName, DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkRecipe) VALUES " &
+                                     "('Bar Flip', 'Swedish', 'Sweden', 'Cocktails', 'Brandy', 'egg, brandy'), ('Bar Punch', 'Danish', 'Denmark', 'Punches', 'Rum', 'rum, tea'), " &
+                                     "('Bar Bowle', 'Danish', 'Denmark', 'Punches', 'Wine', 'wine, fruit'), ('Bar Sour', 'Danish', 'Denmark', 'Shots', 'Whisky', 'whisky, lemon')")
+                             End Sub)
+            OpenDrinks(main)
+            Run(Sub() main.TransferDrinksToolStripMenuItem.PerformClick())
+            Dim transfer = Child(Of frmTransferDrinks)()
+            Assert.Equal("Drinks.accdb,Drinks_Bar.accdb", Run(Function() String.Join(",", transfer.cboDatabase0.Items.Cast(Of String)().OrderBy(Function(n) n))))
+            Run(Sub()
+                    transfer.cboDatabase0.SelectedItem = "Drinks_Bar.accdb"
+                    transfer.cboDatabase1.SelectedItem = "Drinks.accdb"
+                    transfer.cboLanguage0.SelectedItem = "Swedish"
+                    transfer.btnStart1.PerformClick()
+                    transfer.cboGroup0.SelectedItem = "Punches"
+                    transfer.btnStart5.PerformClick()
+                    transfer.cboDrinks0.SelectedItem = "Bar Sour"
+                    transfer.btnStart4.PerformClick()
+                End Sub)
+            Assert.Equal("Bar Bowle|Punches,Bar Flip|Cocktails,Bar Punch|Punches,Bar Sour|Shots,Gin and Tonic|Long Drinks", Sql("Drinks", "SELECT DrinkName, DrinkGroup FROM Drinks ORDER BY DrinkName").Replace(vbLf, ","))
+            Assert.Equal("Swedish|Sweden|Brandy|egg, brandy", Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkType, DrinkRecipe FROM Drinks WHERE DrinkName = 'Bar Flip'"))
+        Finally
+            Run(Sub() Application.OpenForms.OfType(Of frmTransferDrinks)().ToList().ForEach(Sub(f) f.Close()))
+            File.Delete(bar)
+        End Try
+    End Sub
 End Class
