@@ -255,6 +255,12 @@ Public Class DrinkTests
         OpenDrinks(main)
         Run(Sub() main.DrinkTipsToolStripMenuItem.PerformClick())
         Dim tips = Child(Of frmDrinksTips)()
+        ' Captions from the table frmDrinkTips, help from frmDrinksTips.
+        Run(Sub()
+                Assert.Equal("Tip Name:", tips.Label3.Text)
+                tips.cmdHelp.PerformClick()
+            End Sub)
+        Assert.Contains("Read the drink tips", Run(Function() WindowsApplication1.My.MyProject.Forms.frmHelp.Text1.Text))
         ' A new category.
         Run(Sub()
                 tips.TabControl1.SelectedTab = tips.TabPage2
