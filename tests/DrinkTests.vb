@@ -29,6 +29,14 @@ Public Class DrinkTests
         Return text
     End Function
 
+    ' A window opened with Show fills itself in Activated, which Mono raises once the window gets the focus, a little later.
+    Private Shared Sub WaitFor(condition As Func(Of Boolean))
+        For i = 1 To 50
+            If Run(Function() condition()) Then Return
+            Threading.Thread.Sleep(100)
+        Next
+    End Sub
+
     Private Shared Function Names(drinks As frmDrinks) As String
         Return Run(Function() String.Join(",", drinks.List1.Items.Cast(Of Object)()))
     End Function
@@ -144,6 +152,7 @@ Public Class DrinkTests
         Dim drinks = OpenDrinks(main)
         Run(Sub() drinks.cmdPrint.PerformClick())
         Dim print = Child(Of frmPrintDrinks)()
+        WaitFor(Function() print.cboType.Items.Count > 0)
         ' All drinks to the printer (100 more drinks fill more than one page): the preview shows the pages, then its print button prints them again.
         Sql("Drinks", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 100) INSERT INTO Drinks (DrinkName, DrinkLanguage) SELECT 'Shot ' || i, 'Danish' FROM n")
         Run(Sub()
@@ -202,6 +211,7 @@ Public Class DrinkTests
         Dim drinks = OpenDrinks(main)
         Run(Sub() drinks.cmdStat.PerformClick())
         Dim statistic = Child(Of frmDrinksStatistic)()
+        WaitFor(Function() statistic.Grid3.Columns.Count > 0)
         Assert.Equal("Cocktails=1,Hot Drinks=1,Long Drinks=1,Sum:=3", Rows(statistic.Grid1))
         Assert.Equal("England=1,Norway=1,USA=1,Sum:=3", Rows(statistic.Grid2))
         Assert.Equal("English=2,Norwegian=1,Sum:=3", Rows(statistic.Grid3))
@@ -235,6 +245,7 @@ Public Class DrinkTests
 
         Run(Sub() main.DrinkTypeToolStripMenuItem.PerformClick())
         Dim types = Child(Of frmDrinkType)()
+        WaitFor(Function() types.List1.Items.Count > 0)
         Run(Sub()
                 types.btnNew.PerformClick()
                 types.Text1.Text = "Mezcal"
@@ -260,6 +271,7 @@ Public Class DrinkTests
                 Assert.Equal("Tip Name:", tips.Label3.Text)
                 tips.cmdHelp.PerformClick()
             End Sub)
+        WaitFor(Function() WindowsApplication1.My.MyProject.Forms.frmHelp.Text1.Text <> "")
         Assert.Contains("Read the drink tips", Run(Function() WindowsApplication1.My.MyProject.Forms.frmHelp.Text1.Text))
         ' A new category.
         Run(Sub()
@@ -318,6 +330,7 @@ Public Class DrinkTests
         OpenDrinks(main)
         Run(Sub() main.ImportHTMLFileToolStripMenuItem.PerformClick())
         Dim import = Child(Of frmImportHTMLDrinks)()
+        WaitFor(Function() import.cboType.Items.Count > 0)
         ' The page is shown; the user copies its text into the fields and picks a picture.
         Run(Sub()
                 import.htmlPath.Text = page
@@ -354,6 +367,7 @@ Public Class DrinkTests
         OpenDrinks(main)
         Run(Sub() main.ImportToolStripMenuItem.PerformClick())
         Dim import = Child(Of frmInsertMailDrinks)()
+        WaitFor(Function() import.List1.Items.Count > 0)
         Assert.Equal("Sangria", Items(import.List1_2))
         Run(Sub()
                 import.List1.SelectedIndex = 0
@@ -385,6 +399,7 @@ Public Class DrinkTests
             OpenDrinks(main)
             Run(Sub() main.TransferDrinksToolStripMenuItem.PerformClick())
             Dim transfer = Child(Of frmTransferDrinks)()
+            WaitFor(Function() transfer.cboDatabase0.Items.Count > 0)
             Assert.Equal("Drinks.accdb,Drinks_Bar.accdb", Run(Function() String.Join(",", transfer.cboDatabase0.Items.Cast(Of String)().OrderBy(Function(n) n))))
             Run(Sub()
                     transfer.cboDatabase0.SelectedItem = "Drinks_Bar.accdb"
