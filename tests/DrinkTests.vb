@@ -29,6 +29,14 @@ Public Class DrinkTests
         Return text
     End Function
 
+    ' A window opened with Show fills itself in Activated, which Mono raises once the window gets the focus, a little later.
+    Private Shared Sub WaitFor(condition As Func(Of Boolean))
+        For i = 1 To 50
+            If Run(Function() condition()) Then Return
+            Threading.Thread.Sleep(100)
+        Next
+    End Sub
+
     Private Shared Function Names(drinks As frmDrinks) As String
         Return Run(Function() String.Join(",", drinks.List1.Items.Cast(Of Object)()))
     End Function
@@ -144,6 +152,7 @@ Public Class DrinkTests
         Dim drinks = OpenDrinks(main)
         Run(Sub() drinks.cmdPrint.PerformClick())
         Dim print = Child(Of frmPrintDrinks)()
+        WaitFor(Function() print.cboType.Items.Count > 0)
         ' All drinks to the printer (100 more drinks fill more than one page): the preview shows the pages, then its print button prints them again.
         Sql("Drinks", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 100) INSERT INTO Drinks (DrinkName, DrinkLanguage) SELECT 'Shot ' || i, 'Danish' FROM n")
         Run(Sub()
@@ -202,6 +211,7 @@ Public Class DrinkTests
         Dim drinks = OpenDrinks(main)
         Run(Sub() drinks.cmdStat.PerformClick())
         Dim statistic = Child(Of frmDrinksStatistic)()
+        WaitFor(Function() statistic.Grid3.Columns.Count > 0)
         Assert.Equal("Cocktails=1,Hot Drinks=1,Long Drinks=1,Sum:=3", Rows(statistic.Grid1))
         Assert.Equal("England=1,Norway=1,USA=1,Sum:=3", Rows(statistic.Grid2))
         Assert.Equal("English=2,Norwegian=1,Sum:=3", Rows(statistic.Grid3))
@@ -235,6 +245,7 @@ Public Class DrinkTests
 
         Run(Sub() main.DrinkTypeToolStripMenuItem.PerformClick())
         Dim types = Child(Of frmDrinkType)()
+        WaitFor(Function() types.List1.Items.Count > 0)
         Run(Sub()
                 types.btnNew.PerformClick()
                 types.Text1.Text = "Mezcal"
@@ -255,6 +266,13 @@ Public Class DrinkTests
         OpenDrinks(main)
         Run(Sub() main.DrinkTipsToolStripMenuItem.PerformClick())
         Dim tips = Child(Of frmDrinksTips)()
+        ' Captions from the table frmDrinkTips, help from frmDrinksTips.
+        Run(Sub()
+                Assert.Equal("Tip Name:", tips.Label3.Text)
+                tips.cmdHelp.PerformClick()
+            End Sub)
+        WaitFor(Function() WindowsApplication1.My.MyProject.Forms.frmHelp.Text1.Text <> "")
+        Assert.Contains("Read the drink tips", Run(Function() WindowsApplication1.My.MyProject.Forms.frmHelp.Text1.Text))
         ' A new category.
         Run(Sub()
                 tips.TabControl1.SelectedTab = tips.TabPage2
@@ -297,5 +315,107 @@ Public Class DrinkTests
                 tips.cmdDeleteCat.PerformClick()
             End Sub)
         Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinksTipsCategory WHERE CategoryText = 'Garnish'"))
+    End Sub
+
+    <Fact>
+    Public Sub ImportADrinkFromAnHtmlFileOnceOnly()
+        Dim page = Path.Combine(NewFolder("html"), "caipirinha.html")
+        File.WriteAllText(page, "<html><body><h1>Caipirinha</h1><p>5 cl cachaca, 1 lime, 2 tsp sugar</p></body></html>")
+        Dim picture = Path.Combine(Path.GetTempPath(), "drink-import.bmp")
+        Using b As New Drawing.Bitmap(12, 8)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        FileToOpen = picture
+        Dim main = Start()
+        OpenDrinks(main)
+        Run(Sub() main.ImportHTMLFileToolStripMenuItem.PerformClick())
+        Dim import = Child(Of frmImportHTMLDrinks)()
+        WaitFor(Function() import.cboType.Items.Count > 0)
+        ' The page is shown; the user copies its text into the fields and picks a picture.
+        Run(Sub()
+                import.htmlPath.Text = page
+                import.cmdConnect.PerformClick()
+                import.cboLanguage.Text = "English"
+                import.cboCountry.Text = "Germany"
+                import.cboGroup.Text = "Cocktails"
+                import.cboType.Text = "Rum"
+                import.txtName.Text = "Caipirinha"
+                import.txtIngredients.Text = "5 cl cachaca, 1 lime, 2 tsp sugar"
+                import.txtInstruction.Text = "Muddle the lime with the sugar, add ice and cachaca."
+                import.txtServes.Text = "1"
+                import.cmdImport.PerformClick()
+                import.cmdSave.PerformClick()
+            End Sub)
+        Assert.Equal("English|Germany|Cocktails|Rum|N/A|5 cl cachaca, 1 lime, 2 tsp sugar|1|" & Format(Now, "dd.MM.yyyy") & "|" & New FileInfo(picture).Length,
+                     Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkAuthor, DrinkRecipe, DrinksServes, DrinkDateInDatabase, length(DrinkPicture) FROM Drinks WHERE DrinkName = 'Caipirinha'"))
+        Assert.Equal("", Run(Function() import.txtName.Text))
+        ' The same name from the same country again is not saved twice.
+        Run(Sub()
+                import.txtName.Text = "Caipirinha"
+                import.cmdSave.PerformClick()
+            End Sub)
+        Assert.Equal("1", Sql("Drinks", "SELECT count(*) FROM Drinks WHERE DrinkName = 'Caipirinha'"))
+    End Sub
+
+    <Fact>
+    Public Sub ImportADrinkFromAMailInTheInbox()
+        Dim outlook = NewFolder("outlook")
+        Environment.SetEnvironmentVariable("OUTLOOK_STANDIN_DIR", outlook)
+        Directory.CreateDirectory(Path.Combine(outlook, "Inbox"))
+        File.WriteAllText(Path.Combine(outlook, "Inbox", "1.txt"), "Subject: Sangria" & vbCrLf & "From: Ana" & vbCrLf & "Date: 2026-12-01 10:00" & vbCrLf & vbCrLf & "Red wine, orange, brandy")
+        Dim main = Start()
+        OpenDrinks(main)
+        Run(Sub() main.ImportToolStripMenuItem.PerformClick())
+        Dim import = Child(Of frmInsertMailDrinks)()
+        WaitFor(Function() import.List1.Items.Count > 0)
+        Assert.Equal("Sangria", Items(import.List1_2))
+        Run(Sub()
+                import.List1.SelectedIndex = 0
+                Assert.Equal("Red wine, orange, brandy", import.txtBody.Text)
+                import.cboLanguage.Text = "English"
+                import.cboCountry.Text = "USA"
+                import.cboGroup.Text = "Punches"
+                import.cboType.Text = "Wine"
+                import.txtName.Text = "Sangria"
+                import.txtIngredients.Text = import.txtBody.Text
+                import.txtServes.Text = "6"
+                import.btnInsert.PerformClick()
+            End Sub)
+        Assert.Equal("English|USA|Punches|Wine|N/A|Red wine, orange, brandy|6", Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkAuthor, DrinkRecipe, DrinksServes FROM Drinks WHERE DrinkName = 'Sangria'"))
+    End Sub
+
+    <Fact>
+    Public Sub TransferDrinksByLanguageGroupAndOneDrinkFromAnotherDrinksDatabase()
+        Dim bar = Path.Combine(Folder, "Drinks_Bar.accdb")
+        Try
+            Dim main = Start(Sub()
+                                 ' The groups' own-language text differs from the group stored with each drink.
+                                 Sql("Drinks", "UPDATE DrinkGroup SET DrinkGroupYourText = 'Bowlen' WHERE DrinkGroup = 'Punches'")
+                                 File.Copy(Path.Combine(Folder, "Drinks.accdb"), bar, True)
+                                 Sql("Drinks_Bar", "DELETE FROM Drinks; INSERT INTO Drinks (DrinkName, DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkRecipe) VALUES " &
+                                     "('Bar Flip', 'Swedish', 'Sweden', 'Cocktails', 'Brandy', 'egg, brandy'), ('Bar Punch', 'Danish', 'Denmark', 'Punches', 'Rum', 'rum, tea'), " &
+                                     "('Bar Bowle', 'Danish', 'Denmark', 'Punches', 'Wine', 'wine, fruit'), ('Bar Sour', 'Danish', 'Denmark', 'Shots', 'Whisky', 'whisky, lemon')")
+                             End Sub)
+            OpenDrinks(main)
+            Run(Sub() main.TransferDrinksToolStripMenuItem.PerformClick())
+            Dim transfer = Child(Of frmTransferDrinks)()
+            WaitFor(Function() transfer.cboDatabase0.Items.Count > 0)
+            Assert.Equal("Drinks.accdb,Drinks_Bar.accdb", Run(Function() String.Join(",", transfer.cboDatabase0.Items.Cast(Of String)().OrderBy(Function(n) n))))
+            Run(Sub()
+                    transfer.cboDatabase0.SelectedItem = "Drinks_Bar.accdb"
+                    transfer.cboDatabase1.SelectedItem = "Drinks.accdb"
+                    transfer.cboLanguage0.SelectedItem = "Swedish"
+                    transfer.btnStart1.PerformClick()
+                    transfer.cboGroup0.SelectedItem = "Punches"
+                    transfer.btnStart5.PerformClick()
+                    transfer.cboDrinks0.SelectedItem = "Bar Sour"
+                    transfer.btnStart4.PerformClick()
+                End Sub)
+            Assert.Equal("Bar Bowle|Punches,Bar Flip|Cocktails,Bar Punch|Punches,Bar Sour|Shots,Gin and Tonic|Long Drinks", Sql("Drinks", "SELECT DrinkName, DrinkGroup FROM Drinks ORDER BY DrinkName").Replace(vbLf, ","))
+            Assert.Equal("Swedish|Sweden|Brandy|egg, brandy", Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkType, DrinkRecipe FROM Drinks WHERE DrinkName = 'Bar Flip'"))
+        Finally
+            Run(Sub() Application.OpenForms.OfType(Of frmTransferDrinks)().ToList().ForEach(Sub(f) f.Close()))
+            File.Delete(bar)
+        End Try
     End Sub
 End Class
