@@ -152,7 +152,10 @@ Public Class frmDrinkType
         'Load the list box. 
         On Error Resume Next
 
-        LoadList1()
+        ' The recordset may hold only the selected type: its edits are saved and the whole table
+        ' read again.
+        If Len(Text1.Text) Then UpdateType()
+        LoadAll()
         ' On an empty list this raises an error, which is skipped.
         List1.SelectedIndex = 0
 
