@@ -68,6 +68,13 @@ Partial Public Class frmParty
         rsSupplier = New ADODB.Recordset
         rsSupplier.Open("Supplier", mRecipe.m_ConMain, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
+        ' The recipe connection is opened by the recipe window; when that has not run yet, the
+        ' recipe file of the screen language is opened here.
+        If m_ConRecipe Is Nothing OrElse m_ConRecipe.State = 0 Then
+            m_ConRecipe = New ADODB.Connection
+            m_ConRecipe.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & m_Path & "\" & "Recipe_" & rsMyRec.Fields("LanguageScreen").Value & ".accdb" & ";Jet OLEDB:Database Password=" & rsMyRec.Fields("PaswordDatabase").Value & ";"
+            m_ConRecipe.Open()
+        End If
         rsRecipe = New ADODB.Recordset
         rsRecipe.Open("Recipe", mRecipe.m_ConRecipe, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         rsRecipeTypeLanguage = New ADODB.Recordset

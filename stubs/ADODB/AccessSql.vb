@@ -141,12 +141,13 @@ Namespace ADODB
             Return v
         End Function
 
-        ''' <summary>NULL as DBNull, dates as stored, yes/no columns as Boolean, blobs as Byte().</summary>
+        ''' <summary>NULL as DBNull, dates as Date where the stored text reads as one, yes/no columns as Boolean, blobs as Byte().</summary>
         Friend Function ReadValue(ByVal r As SqliteDataReader, ByVal i As Integer) As Object
             If r.IsDBNull(i) Then Return DBNull.Value
             Dim strKind As String = Kind(r.GetDataTypeName(i))
             If strKind = "D" Then
                 Try
+                    If IsDate(r.GetString(i)) Then Return CDate(r.GetString(i))
                     Return r.GetString(i)
                 Catch
                 End Try
