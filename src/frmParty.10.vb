@@ -352,7 +352,6 @@ Partial Public Class frmParty
             If IsDate(.Fields("LocationRentTimeTo").Value) Then txtRentTimeTo.Text = Format(.Fields("LocationRentTimeTo").Value, mRecipe.m_strTimeFormat)
             txtLocationCost.Text = Format(.Fields("LocationCost").Value, "###,##0.00")
             txtLocationNote.Text = .Fields("LocationNote").Value & ""
-            txtTotPremises.Text = Format(.Fields("LocationCost").Value, "###,##0.00")
         End With
     End Sub
     Private Sub UpdateLocation()

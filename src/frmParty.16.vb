@@ -47,7 +47,8 @@ Partial Public Class frmParty
 		' must come first. Each per-head value is multiplied by the adult count or the child
 		' count. For example, food 10 and child food 5 with 3 adults and 2 children gives 40
 		' before the other items. Format "###,##0.00" turns 1234.5 into "1,234.50".
-		txtTotCatering.Text = Format(txtValueFood.Text * CInt(txtNumberAdults.Text) + txtValueFoodChild.Text * CInt(txtNumberChildren.Text) + txtValueBeverage.Text * CInt(txtNumberAdults.Text) + txtValueBeverageChild.Text * CInt(txtNumberChildren.Text) + txtValueCutlery.Text * CInt(txtNumberAdults.Text) + txtValueCutleryChild.Text * CInt(txtNumberChildren.Text) + txtValuePlates.Text * CInt(txtNumberAdults.Text) + txtValuePlatesChild.Text * CInt(txtNumberChildren.Text) + txtValueMiscellaneous.Text * CInt(txtNumberAdults.Text) + txtValueMiscellaneousChild.Text * CInt(txtNumberChildren.Text), "###,##0.00")
+		' A party that is not catered keeps the food, beverage and drinks sums here.
+		If chkCatering.Checked Then txtTotCatering.Text = Format(txtValueFood.Text * CInt(txtNumberAdults.Text) + txtValueFoodChild.Text * CInt(txtNumberChildren.Text) + txtValueBeverage.Text * CInt(txtNumberAdults.Text) + txtValueBeverageChild.Text * CInt(txtNumberChildren.Text) + txtValueCutlery.Text * CInt(txtNumberAdults.Text) + txtValueCutleryChild.Text * CInt(txtNumberChildren.Text) + txtValuePlates.Text * CInt(txtNumberAdults.Text) + txtValuePlatesChild.Text * CInt(txtNumberChildren.Text) + txtValueMiscellaneous.Text * CInt(txtNumberAdults.Text) + txtValueMiscellaneousChild.Text * CInt(txtNumberChildren.Text), "###,##0.00")
 
 	End Sub
 
