@@ -310,12 +310,13 @@ Partial Public Class frmParty
 
 
             blnTest = .Fields("ToDoTransToOutlook").Value
-            ' An item already marked as transferred disables the transfer button.
+            ' An item already marked as transferred disables the transfer button; another enables it.
             If blnTest = True Then
                 chkTransToOutlook.Checked = True
                 cmdTransferToOutlook.Enabled = False
             Else
                 chkTransToOutlook.Checked = False
+                cmdTransferToOutlook.Enabled = True
             End If
 
         End With
