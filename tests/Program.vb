@@ -9,6 +9,8 @@ Public Module Program
     Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.Yes
+    ''' <summary>The page count of each print preview the code showed.</summary>
+    Public ReadOnly PreviewPages As New List(Of Integer)
     Private ReadOnly Ready As New ManualResetEvent(False)
     Private Ui As Control
 
@@ -39,6 +41,18 @@ Public Module Program
                 Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Messages.Add(f.Text & ": " & CStr(fi?.GetValue(f)))
                 f.DialogResult = Answer
+            ElseIf f.GetType().Name = "DialogForm" AndAlso TypeOf f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f) Is PrintDialog Then
+                ' The printer dialog is answered OK, with the default printer.
+                f.DialogResult = DialogResult.OK
+            ElseIf TypeOf f Is PrintPreviewDialog AndAlso f.Tag Is Nothing Then
+                ' Once the preview has rendered its pages (through its print controller), they are
+                ' counted and the preview closed.
+                Dim pages = CType(GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(CType(f, PrintPreviewDialog).PrintPreviewControl), Array)
+                If pages IsNot Nothing Then
+                    f.Tag = "answered"
+                    PreviewPages.Add(pages.Length)
+                    f.Close()
+                End If
             End If
         Next
     End Sub
@@ -79,6 +93,7 @@ Public Module Program
                 Next
             End Sub)
         Messages.Clear()
+        PreviewPages.Clear()
         Answer = DialogResult.Yes
         For Each f In Directory.GetFiles(Path.Combine(Folder, "pristine"))
             File.Copy(f, Path.Combine(Folder, Path.GetFileName(f)), True)
