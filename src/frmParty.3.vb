@@ -229,6 +229,10 @@ Partial Public Class frmParty
         '** to scan new regional settings
         '** in date time on system clock change in frmMain
         '** as well as in date time settings in Control Panel
+        ' LoadList leaves rsPartyHeading past its last row, so the shown party is saved first and
+        ' selected again after.
+        Dim iParty As Integer = List1.SelectedIndex
+        UpdateParty()
         m_FileExt = Trim(rsMyRec.Fields("LanguageScreen").Value)
         ReadText()
         ReadText2()
@@ -239,6 +243,7 @@ Partial Public Class frmParty
         ReadText()
         ReadText2()
         LoadList()
+        If iParty >= 0 And iParty < List1.Items.Count Then List1.SelectedIndex = iParty
     End Sub
 
     ''' <summary>

@@ -183,8 +183,8 @@ Partial Public Class frmPrintParty
                 ' The cost is right-justified to 230, and the entertainment total below uses the
                 ' same x so the figures align.
                 .pRightJust(Format(rsPartyEntertainment.Fields("EntertainmentCost").Value, "###,##0.00"), 230, True)
-                .pPrint(Format(rsPartyEntertainment.Fields("EntertainmentDate").Value, m_strDateFormat), 350, True)
-                .pPrint(Format(rsPartyEntertainment.Fields("EntertainmentFrom").Value, m_strTimeFormat), 450, True)
+                If IsDate(rsPartyEntertainment.Fields("EntertainmentDate").Value) Then .pPrint(Format(rsPartyEntertainment.Fields("EntertainmentDate").Value, m_strDateFormat), 350, True)
+                If IsDate(rsPartyEntertainment.Fields("EntertainmentFrom").Value) Then .pPrint(Format(rsPartyEntertainment.Fields("EntertainmentFrom").Value, m_strTimeFormat), 450, True)
                 .pPrintM(rsPartyEntertainment.Fields("EntertainmentNote").Value & "", 500, 900)
                 ' lngSum starts at zero each time this method is entered, so it only counts rows
                 ' printed since that entry.

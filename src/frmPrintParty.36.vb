@@ -412,10 +412,9 @@ Partial Public Class frmPrintParty
                 .pPrint(rsPartyAttire.Fields("ClotheName").Value, 30, True)
                 .pRightJust(rsPartyAttire.Fields("ClotheSupplier").Value, 180, True)
                 .pRightJust(Format(rsPartyAttire.Fields("ClotheCost").Value, "###,##0.00"), 300, True)
-                ' Arrival date and time are formatted here without an IsDate check, unlike on the
-                ' bakery sheet.
-                .pPrint(Format(rsPartyAttire.Fields("ClotheArrivalDate").Value, mRecipe.m_strDateFormat), 350, True)
-                .pPrint(Format(rsPartyAttire.Fields("ClotheArrivalTime").Value, mRecipe.m_strTimeFormat), 450, True)
+                ' As on the bakery sheet, a Null arrival date or time leaves its column blank.
+                If IsDate(rsPartyAttire.Fields("ClotheArrivalDate").Value) Then .pPrint(Format(rsPartyAttire.Fields("ClotheArrivalDate").Value, mRecipe.m_strDateFormat), 350, True)
+                If IsDate(rsPartyAttire.Fields("ClotheArrivalTime").Value) Then .pPrint(Format(rsPartyAttire.Fields("ClotheArrivalTime").Value, mRecipe.m_strTimeFormat), 450, True)
                 .pPrintM(rsPartyAttire.Fields("ClotheNote").Value & "", 500, 900, False, False)
                 dblPriceTotal = dblPriceTotal + rsPartyAttire.Fields("ClotheCost").Value
 
