@@ -157,6 +157,12 @@ Partial Public Class frmPrintParty
 
             CreateExcelMailMergeDataFile()
 
+            ' The letters take this party's texts; rsPartyText holds those of every party.
+            rsPartyText.MoveFirst()
+            Do Until CLng(rsPartyText.Fields("PartyCounter").Value) = CLng(txtPartyID.Text)
+                rsPartyText.MoveNext()
+            Loop
+
             'Build the Address Fields
             wrdSelection.ParagraphFormat.Alignment = Word.WdParagraphAlignment.wdAlignParagraphLeft
             wrdMergeFields = wrdMailMerge.Fields
