@@ -598,8 +598,8 @@ ErrorHandler:
         ProjMsg = MsgBox(Msg, Style, Title)
         If ProjMsg = vbYes Then
             With rsPartyHeading
-                ' The picture and its format are set to empty strings, not DBNull.
-                .Fields("PartyPicture").Value = ""
+                ' The picture is set to Null, which ShowParty and the preview take as no picture.
+                .Fields("PartyPicture").Value = DBNull.Value
                 .Fields("PartyPictureFormat").Value = ""
                 .Update()
                 Me.Picture1.Image = Nothing
