@@ -59,7 +59,7 @@ Partial Public Class frmPrintParty
             objExcelWkSht.Range("F" & intLine).Value = rsPartyExtra!ExtraContact & ""
             ' Prices go in as formatted text, not numbers, which is why column G is right-aligned
             ' above.
-            objExcelWkSht.Range("G" & intLine).Value = Format(rsPartyExtra!ExtraPrice, "###,##0.00")
+            objExcelWkSht.Range("G" & intLine).Value = Format(rsPartyExtra!ExtraPrice.Value, "###,##0.00")
             objExcelWkSht.Range("H" & intLine).Value = rsPartyExtra!ExtraNote & ""
 
             curTotal = curTotal + rsPartyExtra!ExtraPrice

@@ -30,6 +30,8 @@ Friend Module StandIn
 
     Friend Function Flat(v As Object) As String
         If v Is Nothing OrElse IsDBNull(v) Then Return ""
+        ' A recordset field (rs!X) put in as it is gives its value, as its default property does in Office.
+        If Not TypeOf v Is IConvertible Then v = v.ToString()
         Return CStr(v).Replace(vbCrLf, " ").Replace(vbCr, " ").Replace(vbLf, " ").Replace(Chr(11), " ").Replace(vbTab, " ")
     End Function
 
