@@ -192,7 +192,7 @@ Public Class CoreTests
         Dim all = Documents(office)
         Assert.Contains("Matprat", all)
         Assert.Contains("Tips Site", all)
-        Assert.Contains("http://food.example/bbc" & vbTab & "2026-01-15", all)
+        Assert.Contains("http://food.example/bbc" & vbTab & CStr(CDate("2026-01-15")), all)
         Assert.Empty(Messages)
     End Sub
 
