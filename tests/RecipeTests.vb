@@ -1,0 +1,92 @@
+''' <summary>The recipe window and the screens it opens (frmRecipe, frmPrintRecipe, frmRecipeWines, frmAddToMenu, frmCreateMenu, frmRecipeStatistic, frmEmail).</summary>
+Public Class RecipeTests
+    Private Const Recipes As String = "INSERT INTO Recipe (RecipeLanguage, RecipeCountry, RecipeType, RecipeTypeCounter, Name, Author, Ingredients, Serves, FavoriteDish) VALUES " &
+        "('English','England','Soups',2,'Leek Soup','Ann','leeks, potatoes',4,1), ('English','USA','Fish',3,'Fried Cod','Bob','cod, flour',2,0), ('English','England','Fish',3,'Fish Pie','Ann','haddock, milk',6,0)"
+
+    ' The Recipes button of the toolbar, as a user opens the recipe window.
+    Private Function OpenRecipes(Optional prepare As Action = Nothing) As frmRecipe
+        Dim main = Start(Sub()
+                             Sql("Recipe_English", Recipes)
+                             prepare?.Invoke()
+                         End Sub)
+        Run(Sub() main.RecipeToolStripButton.PerformClick())
+        Return Child(Of frmRecipe)()
+    End Function
+
+    Private Function Listed(f As frmRecipe) As String
+        Return Run(Function() String.Join(",", f.lstRecipes.Items.Cast(Of Object)()))
+    End Function
+
+    <Fact>
+    Public Sub BrowseByTypeCountryAuthorFavouritesAndKeyword()
+        Dim f = OpenRecipes()
+        Run(Sub() f.cboRecipeType_0.SelectedItem = "Fish")
+        Assert.Equal("Fish Pie,Fried Cod", Listed(f))
+        Run(Sub()
+                f.cboRecipeCountry_0.Text = "USA"
+                f.btnSearchCountry.PerformClick()
+            End Sub)
+        Assert.Equal("Fried Cod", Listed(f))
+        Run(Sub()
+                f.txtAuthor.Text = "Ann"
+                f.btnSearchAuthor.PerformClick()
+            End Sub)
+        Assert.Equal("Fish Pie,Leek Soup", Listed(f))
+        Run(Sub()
+                f.btnFavourite.PerformClick()
+                f.chkFavo1.Checked = True
+                f.cmdShowSelection.PerformClick()
+            End Sub)
+        Assert.Equal("Leek Soup", Listed(f))
+        Run(Sub()
+                f.btnSearch.PerformClick()
+                f.RadioButton1.Checked = True
+                f.txtSearch.Text = "cod"
+                f.btnFindKeyword.PerformClick()
+            End Sub)
+        Assert.Equal("Fried Cod", Listed(f))
+        Run(Sub()
+                f.btnSearch.PerformClick()
+                f.RadioButton2.Checked = True
+                f.txtSearch.Text = "Pie"
+                f.btnFindKeyword.PerformClick()
+            End Sub)
+        Assert.Equal("Fish Pie", Listed(f))
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub AddEditDeleteARecipeAndSwitchTheDatabaseByLanguage()
+        Dim german = Path.Combine(Folder, "Recipe_German.accdb")
+        Try
+            Dim f = OpenRecipes(Sub()
+                                    File.Copy(Path.Combine(Folder, "Recipe_English.accdb"), german, True)
+                                    Sql("Recipe_German", "UPDATE Recipe SET Name = 'Fischsuppe' WHERE Name = 'Fried Cod'")
+                                End Sub)
+            Run(Sub()
+                    f.cboLanguage.SelectedItem = "English"
+                    f.cboRecipeType_0.SelectedItem = "Fish"
+                    f.btnNew.PerformClick()
+                    f.txtName.Text = "smoked trout"
+                    f.txtAuthor.Focus()
+                End Sub)
+            Assert.Equal("Smoked Trout", Sql("Recipe_English", "SELECT Name FROM Recipe WHERE RecipeCounter > 3"))
+            Run(Sub()
+                    f.txtIngredients.Text = "trout, dill"
+                    f.lstRecipes.SelectedItem = "Fish Pie"
+                End Sub)
+            Assert.Equal("Fish|3|England|trout, dill", Sql("Recipe_English", "SELECT RecipeType, RecipeTypeCounter, RecipeCountry, Ingredients FROM Recipe WHERE Name = 'Smoked Trout'"))
+            Run(Sub() f.btnDelete.PerformClick())
+            Assert.Equal("Fried Cod,Smoked Trout", Sql("Recipe_English", "SELECT group_concat(Name) FROM (SELECT Name FROM Recipe WHERE RecipeTypeCounter = 3 ORDER BY Name)"))
+            Run(Sub()
+                    f.cboLanguage.SelectedItem = "German"
+                    f.cboRecipeType_0.SelectedItem = "Fish"
+                End Sub)
+            Assert.Equal("German", m_strDatabaseLanguage)
+            Assert.Contains("Recipe_German.accdb", m_ConRecipe.ConnectionString)
+            Assert.Equal("Fischsuppe,Fish Pie", Listed(f))
+        Finally
+            File.Delete(german)
+        End Try
+    End Sub
+End Class
