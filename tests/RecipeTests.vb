@@ -89,4 +89,29 @@ Public Class RecipeTests
             File.Delete(german)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub APictureFromAFileCopiedShownFullSizeAndDeleted()
+        Dim f = OpenRecipes()
+        Dim file = Path.Combine(Path.GetTempPath(), "recipe-picture.bmp")
+        Using b As New Drawing.Bitmap(20, 10)
+            b.Save(file, Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        FileToOpen = file
+        Run(Sub()
+                f.cboRecipeType_0.SelectedItem = "Soups"
+                f.btnNewPic.PerformClick()
+            End Sub)
+        Assert.Equal(BitConverter.ToString(IO.File.ReadAllBytes(file)).Replace("-", ""), Sql("RecipePictures_English", "SELECT hex(Picture) FROM RecipePictures WHERE RecipeCounter = 1"))
+        Run(Sub() f.cmdItemPicShowScreen.PerformClick())
+        Assert.Equal(IO.File.ReadAllBytes(file), IO.File.ReadAllBytes(Path.Combine(Folder, "Picture.bmp")))
+        ' Mono's clipboard keeps no image that can be read back (GetImage gives Nothing), so a paste is not tried.
+        Run(Sub()
+                Clipboard.Clear()
+                f.btnCopyPic.PerformClick()
+                Assert.True(Clipboard.ContainsImage())
+            End Sub)
+        Run(Sub() f.btnDeletePic.PerformClick())
+        Assert.Equal("0", Sql("RecipePictures_English", "SELECT count(*) FROM RecipePictures"))
+    End Sub
 End Class
