@@ -50,6 +50,9 @@ Public Module Program
                     GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog).Text = FileToOpen
                 End If
                 CType(f.AcceptButton, Button).PerformClick()
+                ' Mono's PrintDialog leaves its printer controller on the document (Windows does not),
+                ' so a print preview after it would send the pages to the printer instead of showing them.
+                If TypeOf dialog Is PrintDialog Then CType(dialog, PrintDialog).Document.PrintController = Nothing
             ElseIf TypeOf f Is PrintPreviewDialog Then
                 ' Closed once its pages are rendered, keeping their count.
                 Dim preview = f.Controls.OfType(Of PrintPreviewControl)().First()
