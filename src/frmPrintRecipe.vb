@@ -798,7 +798,8 @@ Partial Public Class frmPrintRecipe
         End If
     End Sub
     Public Sub PrintPicture()
-
+        iReportID = 8
+        PrintWithPreview()
     End Sub
     ''' <summary>
     ''' Writes the recipe named by txtRecipeID into a new Word document, using the captions of the
@@ -1291,11 +1292,11 @@ Partial Public Class frmPrintRecipe
 
 
                     .pFooter("")
-                    .pNewPage()
 
                     rsRecipe.MoveNext()
+                    If Not rsRecipe.EOF Then .pNewPage()
                     ' Exit Do makes the body run at most once per call, so each call draws one
-                    ' recipe followed by pNewPage.
+                    ' recipe followed by pNewPage while recipes are left.
                     Exit Do
 
                 Loop
@@ -1303,8 +1304,8 @@ Partial Public Class frmPrintRecipe
                 If Not .HasMorePages Then
                     .pFooter("")
                     .pEndDoc()
+                    rsRecipe.MoveFirst()
                 End If
-                rsRecipe.MoveFirst()
 
 
             End With
@@ -1504,6 +1505,8 @@ Partial Public Class frmPrintRecipe
                 PrintRecipe()
             Case 7
                 RecipePrintWithPreview()
+            Case 8
+                cPrint.pPrintPicture(Picture1.Image, -1, -1, 0, 0, True)
         End Select
     End Sub
 End Class

@@ -10,8 +10,22 @@ Public Class RecipeTests
                              prepare?.Invoke()
                          End Sub)
         Run(Sub() main.RecipeToolStripButton.PerformClick())
-        Return Child(Of frmRecipe)()
+        Dim f = Child(Of frmRecipe)()
+        ' Mono raises no Activated for an MDI child that is shown already active (Windows does): it is raised here.
+        Run(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
+        Assert.True(Run(Function() main.RecipeMenu.Visible))
+        Return f
     End Function
+
+    ' A window the user clicks into: its Activated comes through the window system, a moment later.
+    Private Sub Activate(f As Form, activated As Func(Of Boolean))
+        Run(Sub() f.Activate())
+        For i = 1 To 50
+            If Run(activated) Then Return
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.True(Run(activated), f.Name & " was not activated")
+    End Sub
 
     Private Function Listed(f As frmRecipe) As String
         Return Run(Function() String.Join(",", f.lstRecipes.Items.Cast(Of Object)()))
@@ -113,5 +127,113 @@ Public Class RecipeTests
             End Sub)
         Run(Sub() f.btnDeletePic.PerformClick())
         Assert.Equal("0", Sql("RecipePictures_English", "SELECT count(*) FROM RecipePictures"))
+    End Sub
+
+    ' A click on a check box, as a user ticks it.
+    Private Sub Tick(c As CheckBox)
+        If Not c.Checked Then GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ' The Print button of the recipe window, with the recipes of a type listed.
+    Private Function OpenPrint(f As frmRecipe, type As String) As frmPrintRecipe
+        Run(Sub()
+                f.cboRecipeType_0.SelectedItem = type
+                f.btnPrint.PerformClick()
+            End Sub)
+        Dim p = Child(Of frmPrintRecipe)()
+        Activate(p, Function() p.cboType.Items.Count > 0)
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub PrintATypeTheShownRecipeAndItsPictureToThePreview()
+        Dim picture As New MemoryStream
+        Using b As New Drawing.Bitmap(20, 10)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        Dim f = OpenRecipes(Sub() Sql("RecipePictures_English", "INSERT INTO RecipePictures (RecipeCounter, Picture) VALUES (1, X'" & BitConverter.ToString(picture.ToArray()).Replace("-", "") & "')"))
+        Dim p = OpenPrint(f, "Fish")
+        Run(Sub()
+                Tick(p.Option1_2)
+                p.cboType.SelectedItem = "Fish"
+                Tick(p.Option2_0)
+                p.btnPrint.PerformClick()
+            End Sub)
+        Assert.Equal(2, PreviewPages)
+        PreviewPages = -1
+        p = OpenPrint(f, "Fish")
+        Run(Sub()
+                Tick(p.Option1_6)
+                Tick(p.Option2_0)
+                p.btnPrint.PerformClick()
+            End Sub)
+        Assert.Equal(1, PreviewPages)
+        PreviewPages = -1
+        p = OpenPrint(f, "Soups")
+        Run(Sub()
+                Tick(p.Option1_7)
+                p.btnPrint.PerformClick()
+            End Sub)
+        Assert.Equal(1, PreviewPages)
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub PrintAllRecipesToTheGrid()
+        Dim p = OpenPrint(OpenRecipes(), "Fish")
+        Run(Sub()
+                Tick(p.Option1_0)
+                Tick(p.Option2_1)
+                p.btnPrint.PerformClick()
+            End Sub)
+        Dim grid = Child(Of frmShowRecipe)()
+        Assert.Equal("Fish Pie,Fried Cod,Leek Soup", Run(Function() String.Join(",", grid.Grid1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))))
+    End Sub
+
+    <Fact>
+    Public Sub PrintALanguageAndTheShownRecipeToWord()
+        Dim office = Path.Combine(Path.GetTempPath(), "recipe-word-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
+        Dim p = OpenPrint(OpenRecipes(), "Soups")
+        Run(Sub()
+                Tick(p.Option1_1)
+                p.cboLanguage.SelectedItem = "English"
+                Tick(p.Option2_2)
+                p.btnPrint.PerformClick()
+            End Sub)
+        p = OpenPrint(OpenRecipes(), "Soups")
+        Run(Sub()
+                Tick(p.Option1_6)
+                Tick(p.Option2_2)
+                p.btnPrint.PerformClick()
+            End Sub)
+        ' Word's stand-in writes what was typed into a visible document once the program is idle.
+        Threading.Thread.Sleep(500)
+        Dim docs = Directory.GetFiles(office).Select(Function(d) File.ReadAllText(d)).ToList()
+        Assert.Equal(2, docs.Count)
+        Assert.Contains(docs, Function(d) d.Contains("Fish Pie") AndAlso d.Contains("Fried Cod") AndAlso d.Contains("Leek Soup"))
+        Assert.Contains(docs, Function(d) d.Contains("Leek Soup (England)") AndAlso d.Contains("leeks, potatoes") AndAlso Not d.Contains("Fish Pie"))
+    End Sub
+
+    <Fact>
+    Public Sub PrintACountryAndTheShownRecipeToHtml()
+        Dim p = OpenPrint(OpenRecipes(), "Soups")
+        Run(Sub()
+                Tick(p.Option1_4)
+                p.cboCountry.SelectedItem = "England"
+                Tick(p.Option2_3)
+                p.btnPrint.PerformClick()
+            End Sub)
+        Dim all = File.ReadAllText(Path.Combine(Folder, "TheGoodLife_Net_Recipes.html"))
+        Assert.Contains("Leek Soup (England)", all)
+        Assert.Contains("Fish Pie (England)", all)
+        Assert.DoesNotContain("Fried Cod", all)
+        p = OpenPrint(OpenRecipes(), "Soups")
+        Run(Sub()
+                Tick(p.Option1_6)
+                Tick(p.Option2_3)
+                p.btnPrint.PerformClick()
+            End Sub)
+        Assert.Contains("leeks, potatoes", File.ReadAllText(Path.Combine(Folder, "Leek Soup.html")))
     End Sub
 End Class
