@@ -288,8 +288,12 @@ Public Class frmRecipeWines
         iReply = MsgBox(Msg, Button, Title)
 
         If iReply = 6 Then
-            ' This removes the row rsRecipeWines is currently positioned on, then List2 is rebuilt
+            ' This removes the recipe's row of the wine chosen in List2, then List2 is rebuilt
             ' from that recordset.
+            SelectWines()
+            Do Until rsRecipeWines.EOF OrElse Trim(rsRecipeWines.Fields("WineName").Value) = Trim(List2.SelectedItem)
+                rsRecipeWines.MoveNext()
+            Loop
             rsRecipeWines.Delete(ADODB.AffectEnum.adAffectCurrent)
             LoadList2()
         End If

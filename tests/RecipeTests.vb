@@ -236,4 +236,33 @@ Public Class RecipeTests
             End Sub)
         Assert.Contains("leeks, potatoes", File.ReadAllText(Path.Combine(Folder, "Leek Soup.html")))
     End Sub
+
+    <Fact>
+    Public Sub AddAWineFromTheListByTypeAndDeleteOne()
+        Dim f = OpenRecipes(Sub()
+                                Sql("Wine", "INSERT INTO Wine (WineCounter, WineName, WineType) VALUES (7, 'Chablis', 'White'), (8, 'Rioja', 'Red'), (9, 'Sancerre', 'White'); INSERT INTO WineText (WineCounter, WineLanguage, WineDescription) VALUES (9, 'English', 'Crisp Loire white')")
+                                Sql("Recipe_English", "INSERT INTO RecipeWines (RecipeCounter, RecipeName, WineCounter, WineName) VALUES (3, 'Fish Pie', 8, 'Rioja')")
+                            End Sub)
+        Run(Sub()
+                f.cboRecipeType_0.SelectedItem = "Fish"
+                f.btnWine.PerformClick()
+            End Sub)
+        Dim w = Child(Of frmRecipeWines)()
+        Activate(w, Function() w.List2.Items.Count > 0)
+        Run(Sub()
+                w.cboType.SelectedItem = "White"
+                Assert.Equal("Chablis,Sancerre", String.Join(",", w.List1.Items.Cast(Of Object)()))
+                w.List1.SelectedItem = "Sancerre"
+                Assert.Equal("Crisp Loire white", w.Text1.Text)
+                w.btnNewWine.PerformClick()
+                w.btnTransfer.PerformClick()
+            End Sub)
+        Assert.Equal("3|Fish Pie|8|Rioja" & vbLf & "3|Fish Pie|9|Sancerre", Sql("Recipe_English", "SELECT * FROM RecipeWines ORDER BY WineCounter"))
+        Run(Sub()
+                w.List2.SelectedItem = "Rioja"
+                w.btnDelete.PerformClick()
+            End Sub)
+        Assert.Equal("Sancerre", Sql("Recipe_English", "SELECT WineName FROM RecipeWines"))
+        Assert.Equal("Sancerre", Run(Function() String.Join(",", w.List2.Items.Cast(Of Object)())))
+    End Sub
 End Class
