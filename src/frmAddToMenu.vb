@@ -3,7 +3,7 @@ Imports ADODB
 Public Class frmAddToMenu
 
     ''' <summary>
-    ''' Set only when the calendar selection changes; until then it keeps the default Date value.
+    ''' The calendar's date: set in Load and whenever the calendar selection changes.
     ''' </summary>
     Dim dateSelected As Date
     Dim rsMenus As Recordset
@@ -75,11 +75,14 @@ Public Class frmAddToMenu
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         ' Any failing step is skipped and the remaining steps still run.
         On Error Resume Next
+        ' The menu (MenuHead) of the selected date, which frmCreateMenu shows the recipe in.
+        Dim lngMenu As Long = MenuOfDate()
         With rsMenus
             ' Only the first checked meal is saved: breakfast, then lunch, then dinner.
             If Check1.CheckState = CheckState.Checked Then
                 .AddNew()
-                .Fields("MenuDate").Value = Format(dateSelected, "dd.mm.yyyy")
+                .Fields("MenuCounter").Value = lngMenu
+                .Fields("MenuDate").Value = Format(dateSelected, "dd.MM.yyyy")
                 ' MenuType runs 0 to 3 for breakfast, lunch, dinner and snacks.
                 .Fields("MenuType").Value = 0
                 .Fields("MenuRecipeCounter").Value = CLng(frmRecipe.txtCounter.Text)
@@ -87,15 +90,17 @@ Public Class frmAddToMenu
                 .Update()
             ElseIf Check2.CheckState = CheckState.Checked Then
                 .AddNew()
+                .Fields("MenuCounter").Value = lngMenu
                 .Fields("MenuType").Value = 1
-                .Fields("MenuDate").Value = Format(dateSelected, "dd.mm.yyyy")
+                .Fields("MenuDate").Value = Format(dateSelected, "dd.MM.yyyy")
                 .Fields("MenuRecipeCounter").Value = CLng(frmRecipe.txtCounter.Text)
                 .Fields("MenuRecipe").Value = frmRecipe.txtName.Text
                 .Update()
             ElseIf Check3.CheckState = CheckState.Checked Then
                 .AddNew()
+                .Fields("MenuCounter").Value = lngMenu
                 .Fields("MenuType").Value = 2
-                .Fields("MenuDate").Value = Format(dateSelected, "dd.mm.yyyy")
+                .Fields("MenuDate").Value = Format(dateSelected, "dd.MM.yyyy")
                 .Fields("MenuRecipeCounter").Value = CLng(frmRecipe.txtCounter.Text)
                 .Fields("MenuRecipe").Value = frmRecipe.txtName.Text
                 .Update()
@@ -103,8 +108,9 @@ Public Class frmAddToMenu
                 ' Reached when neither breakfast, lunch nor dinner is checked, including when no
                 ' box is checked, so the entry is saved as snacks.
                 .AddNew()
+                .Fields("MenuCounter").Value = lngMenu
                 .Fields("MenuType").Value = 3
-                .Fields("MenuDate").Value = Format(dateSelected, "dd.mm.yyyy")
+                .Fields("MenuDate").Value = Format(dateSelected, "dd.MM.yyyy")
                 .Fields("MenuRecipeCounter").Value = CLng(frmRecipe.txtCounter.Text)
                 .Fields("MenuRecipe").Value = frmRecipe.txtName.Text
                 .Update()
@@ -113,6 +119,23 @@ Public Class frmAddToMenu
 
         Me.Close()
     End Sub
+
+    'the menu of the selected date; a new menu when that date has none
+    Private Function MenuOfDate() As Long
+        Dim rsMenuHead As New Recordset
+        rsMenuHead.Open("MenuHead", m_ConRecipe, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
+        With rsMenuHead
+            Do While Not .EOF
+                If CDate(.Fields("MenuDate").Value).Date = dateSelected.Date Then Return CLng(.Fields("MenuCounter").Value)
+                .MoveNext()
+            Loop
+            .AddNew()
+            .Fields("MenuDate").Value = dateSelected.Date
+            .Update()
+            .MoveLast()
+            Return CLng(.Fields("MenuCounter").Value)
+        End With
+    End Function
 
     Private Sub frmAddToMenu_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Lets closing go on when a recordset was never opened because loading failed.
@@ -130,6 +153,7 @@ Public Class frmAddToMenu
             rsLanguage.Open("frmAddToMenu", m_ConLanguage, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
             ' Needs rsLanguage open, so it must follow the Open above.
             Call ReadText()
+            dateSelected = MonthCalendar1.SelectionStart
         Catch ex As Exception
             ' Any failure to open the tables closes the form.
             MsgBox(ex.Message, MsgBoxStyle.Information, "")

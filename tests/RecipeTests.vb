@@ -265,4 +265,27 @@ Public Class RecipeTests
         Assert.Equal("Sancerre", Sql("Recipe_English", "SELECT WineName FROM RecipeWines"))
         Assert.Equal("Sancerre", Run(Function() String.Join(",", w.List2.Items.Cast(Of Object)())))
     End Sub
+
+    <Fact>
+    Public Sub PutTheShownRecipeOnTheMenuOfADateAndMeal()
+        Dim f = OpenRecipes()
+        Run(Sub()
+                f.cboRecipeType_0.SelectedItem = "Fish"
+                f.btnMenu.PerformClick()
+            End Sub)
+        Dim a = Child(Of frmAddToMenu)()
+        Run(Sub()
+                a.MonthCalendar1.SetDate(New Date(2026, 3, 10))
+                a.Check2.Checked = True
+                a.btnAdd.PerformClick()
+            End Sub)
+        Assert.Equal("1|1|3|Fish Pie|10.03.2026", Sql("Recipe_English", "SELECT MenuCounter, MenuType, MenuRecipeCounter, MenuRecipe, MenuDate FROM Menus"))
+        Dim main = WindowsApplication1.My.MyProject.Forms.MDIRecipe
+        Run(Sub() main.MenuToolStripMenuItem1.PerformClick())
+        Dim m = Child(Of frmCreateMenu)()
+        Run(Sub()
+                m.List2.SelectedItem = Format(New Date(2026, 3, 10), m_strDateFormat)
+                Assert.Equal("Fish Pie", String.Join(",", m.lstLunch.Items.Cast(Of Object)()))
+            End Sub)
+    End Sub
 End Class

@@ -141,12 +141,15 @@ Namespace ADODB
             Return v
         End Function
 
-        ''' <summary>NULL as DBNull, dates as stored, yes/no columns as Boolean, blobs as Byte().</summary>
+        ''' <summary>NULL as DBNull, dates the program stored as Date (other text as stored), yes/no columns as Boolean, blobs as Byte().</summary>
         Friend Function ReadValue(ByVal r As SqliteDataReader, ByVal i As Integer) As Object
             If r.IsDBNull(i) Then Return DBNull.Value
             Dim strKind As String = Kind(r.GetDataTypeName(i))
             If strKind = "D" Then
                 Try
+                    ' A Date the program stored (ISO text) comes back as a Date, as Access gives it.
+                    Dim d As Date
+                    If Date.TryParseExact(r.GetString(i), {"yyyy-MM-dd HH:mm:ss.FFFFFFF", "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d) Then Return d
                     Return r.GetString(i)
                 Catch
                 End Try
