@@ -129,9 +129,13 @@ Public Class RecipeTests
         Assert.Equal("0", Sql("RecipePictures_English", "SELECT count(*) FROM RecipePictures"))
     End Sub
 
-    ' A click on a check box, as a user ticks it.
+    ' A click on a control that has no PerformClick (a check box ticks, a list reports its selection).
+    Private Sub ClickOn(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     Private Sub Tick(c As CheckBox)
-        If Not c.Checked Then GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        If Not c.Checked Then ClickOn(c)
     End Sub
 
     ' The Print button of the recipe window, with the recipes of a type listed.
@@ -287,5 +291,51 @@ Public Class RecipeTests
                 m.List2.SelectedItem = Format(New Date(2026, 3, 10), m_strDateFormat)
                 Assert.Equal("Fish Pie", String.Join(",", m.lstLunch.Items.Cast(Of Object)()))
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PlanAMenuForTheFourMealsPrintItAndDeleteIt()
+        Dim office = Path.Combine(Path.GetTempPath(), "recipe-menu-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
+        OpenRecipes()
+        Run(Sub() WindowsApplication1.My.MyProject.Forms.MDIRecipe.MenuToolStripMenuItem1.PerformClick())
+        Dim m = Child(Of frmCreateMenu)()
+        Run(Sub()
+                m.MonthView.SetDate(New Date(2026, 4, 1))
+                m.cmdNewMenu.PerformClick()
+                For Each meal In {Tuple.Create(m.chkBreakfast, "Soups", "Leek Soup"), Tuple.Create(m.chkLunch, "Fish", "Fried Cod"), Tuple.Create(m.chkDinner, "Fish", "Fish Pie"), Tuple.Create(m.chkSnacks, "Soups", "Leek Soup")}
+                    meal.Item1.Checked = True
+                    m.lstCatagory.SelectedItem = meal.Item2
+                    ClickOn(m.lstCatagory)
+                    m.lstRecipe.SelectedItem = meal.Item3
+                    ClickOn(m.lstRecipe)
+                    m.btnTransferRecipe.PerformClick()
+                Next
+                m.cmdSavemenu.PerformClick()
+            End Sub)
+        Assert.Equal("0|Leek Soup,1|Fried Cod,2|Fish Pie,3|Leek Soup", Sql("Recipe_English", "SELECT group_concat(MenuType || '|' || MenuRecipe) FROM (SELECT * FROM Menus JOIN MenuHead USING (MenuCounter) WHERE MenuHead.MenuDate LIKE '2026-04-01%' ORDER BY MenuType)"))
+        Run(Sub()
+                m.cmdPrint.PerformClick()
+                m.CheckBox1.Checked = True
+                m.CheckBox3.Checked = True
+                m.cmdStartPrint.PerformClick()
+            End Sub)
+        Dim shopping = Child(Of frmPrintPreview)()
+        Run(Sub()
+                Assert.Contains("cod, flour", shopping.txtDocument.Text)
+                Assert.Contains("haddock, milk", shopping.txtDocument.Text)
+                shopping.btnPrint.PerformClick()
+            End Sub)
+        Assert.Equal(1, PreviewPages)
+        Run(Sub()
+                m.cmdPrint.PerformClick()
+                m.CheckBox2.Checked = True
+                m.CheckBox4.Checked = True
+                m.cmdStartPrint.PerformClick()
+            End Sub)
+        Threading.Thread.Sleep(500)
+        Assert.Contains("Fried Cod", File.ReadAllText(Directory.GetFiles(office).Single()))
+        Run(Sub() m.cmdDeleteMenu.PerformClick())
+        Assert.Equal("0|0", Sql("Recipe_English", "SELECT (SELECT count(*) FROM Menus), (SELECT count(*) FROM MenuHead)"))
     End Sub
 End Class
