@@ -27,16 +27,18 @@ Public Class frmRecipeStatistic
          rsRecipe.MoveFirst()
          Do While Not (rsRecipe.EOF)
             ' A row is written only when the trimmed country changes, so names differing only in
-            ' outer spaces share a group. The first change writes a row for the empty start name.
+            ' outer spaces share a group. The first record only starts its country.
             If (Trim((rsRecipe.Fields("RecipeCountry").Value)) <> Trim(strName)) Then
                iCount1 = iCount1 + 1
                ' iCount2 grows on every record and becomes the sum row.
                iCount2 = iCount2 + 1
-               iLineNo = iLineNo + 1
-               ' Rows.Add returns the new row's index, which replaces the incremented value.
-               iLineNo = Grid2.Rows.Add()
-               Grid2.Rows(iLineNo).Cells(0).Value = strName
-               Grid2.Rows(iLineNo).Cells(1).Value = iCount1
+               If iCount2 > 1 Then
+                  iLineNo = iLineNo + 1
+                  ' Rows.Add returns the new row's index, which replaces the incremented value.
+                  iLineNo = Grid2.Rows.Add()
+                  Grid2.Rows(iLineNo).Cells(0).Value = strName
+                  Grid2.Rows(iLineNo).Cells(1).Value = iCount1
+               End If
                strName = Trim((rsRecipe.Fields("RecipeCountry").Value))
                iCount1 = 0
             Else
@@ -45,6 +47,10 @@ Public Class frmRecipeStatistic
             End If
             rsRecipe.MoveNext()
          Loop
+         ' The last country.
+         iLineNo = Grid2.Rows.Add()
+         Grid2.Rows(iLineNo).Cells(0).Value = strName
+         Grid2.Rows(iLineNo).Cells(1).Value = iCount1 + 1
          iLineNo = iLineNo + 1
          iLineNo = Grid2.Rows.Add()
          Grid2.Rows(iLineNo).Cells(0).Value = "Sum:"
@@ -122,7 +128,7 @@ Public Class frmRecipeStatistic
                   bool = False
                Else
                   ' The record that starts a new type is counted before the previous type's row is
-                  ' written. For types 1,1,2, the row for type 1 shows 2 and lSum ends at 2.
+                  ' written, so each row shows its type's count; the first record is counted at the end.
                   If CLng(.Fields("RecipeTypeCounter").Value) <> lngType Then
                      lType += 1 : lSum += 1
                      iLineNo = iLineNo + 1
@@ -144,10 +150,16 @@ Public Class frmRecipeStatistic
                .MoveNext()
             Loop
          End With
+         ' The last type, and the first record, which the loop counts for no type.
+         If SelectType(lngType) Then
+            iLineNo = Grid1.Rows.Add()
+            Grid1.Rows(iLineNo).Cells(0).Value = rsRecipeTypeLanguage.Fields("TypeName").Value
+            Grid1.Rows(iLineNo).Cells(1).Value = lType + 1
+         End If
          iLineNo = iLineNo + 1
          iLineNo = Grid1.Rows.Add()
          Grid1.Rows(iLineNo).Cells(0).Value = "Sum:"
-         Grid1.Rows(iLineNo).Cells(1).Value = lSum
+         Grid1.Rows(iLineNo).Cells(1).Value = lSum + 1
          Grid1.Refresh()
       End If
    End Sub

@@ -338,4 +338,15 @@ Public Class RecipeTests
         Run(Sub() m.cmdDeleteMenu.PerformClick())
         Assert.Equal("0|0", Sql("Recipe_English", "SELECT (SELECT count(*) FROM Menus), (SELECT count(*) FROM MenuHead)"))
     End Sub
+
+    <Fact>
+    Public Sub StatisticsCountRecipesPerTypeAndPerCountry()
+        Dim f = OpenRecipes()
+        Run(Sub() f.btnStat.PerformClick())
+        Dim s = Child(Of frmRecipeStatistic)()
+        Activate(s, Function() s.Grid1.Rows.Count > 0)
+        Dim rows = Function(g As DataGridView) Run(Function() String.Join(",", g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value)))
+        Assert.Equal("Soups=1,Fish=2,Sum:=3", rows(s.Grid1))
+        Assert.Equal("England=2,USA=1,Sum:=3", rows(s.Grid2))
+    End Sub
 End Class
