@@ -349,4 +349,32 @@ Public Class RecipeTests
         Assert.Equal("Soups=1,Fish=2,Sum:=3", rows(s.Grid1))
         Assert.Equal("England=2,USA=1,Sum:=3", rows(s.Grid2))
     End Sub
+
+    <Fact>
+    Public Sub MailARecipeBySmtp()
+        Dim name = "Leek Soup " & Guid.NewGuid().ToString("N")
+        Dim picture As New MemoryStream
+        Using b As New Drawing.Bitmap(20, 10)
+            b.Save(picture, Drawing.Imaging.ImageFormat.Bmp)
+        End Using
+        Dim f = OpenRecipes(Sub()
+                                Sql("Main", "UPDATE MyRec SET UseOutlook=0")
+                                Sql("Recipe_English", "UPDATE Recipe SET Name = '" & name & "' WHERE RecipeCounter = 1")
+                                Sql("RecipePictures_English", "INSERT INTO RecipePictures (RecipeCounter, Picture) VALUES (1, X'" & BitConverter.ToString(picture.ToArray()).Replace("-", "") & "')")
+                            End Sub)
+        Run(Sub()
+                f.cboRecipeType_0.SelectedItem = "Soups"
+                f.btnEmail.PerformClick()
+            End Sub)
+        Dim mail = Child(Of frmEmail)()
+        Run(Sub()
+                mail.txtSendTo.Text = "friend@localhost"
+                mail.btnSend.PerformClick()
+            End Sub)
+        Assert.Contains("Mail Send !", Messages.Last())
+        Dim sent = Directory.GetFiles("/tmp/thegoodlife-mail/new").Select(Function(m) File.ReadAllText(m)).Where(Function(m) m.Contains(name)).Single()
+        Assert.Contains("leeks, potatoes", sent)
+        ' The picture is not attached on Mono: Image.Save(path with "\") is native (libgdiplus), which
+        ' MONO_IOMAP does not map, so TempPicture.bmp lands beside the program folder (frmRecipe.4.vb:249).
+    End Sub
 End Class
