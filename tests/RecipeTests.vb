@@ -377,4 +377,22 @@ Public Class RecipeTests
         ' The picture is not attached on Mono: Image.Save(path with "\") is native (libgdiplus), which
         ' MONO_IOMAP does not map, so TempPicture.bmp lands beside the program folder (frmRecipe.4.vb:249).
     End Sub
+
+    <Fact>
+    Public Sub ARecipeFoundByIngredientIsShownInTheRecipeWindow()
+        Dim f = OpenRecipes()
+        Run(Sub() WindowsApplication1.My.MyProject.Forms.MDIRecipe.FindToolStripMenuItem1.PerformClick())
+        Dim h = Child(Of frmHaveIngredients)()
+        Run(Sub()
+                h.Option1_1.Checked = True
+                h.Text1.Text = "cod"
+                h.btnCalculate.PerformClick()
+                h.List1_0.SelectedIndex = 0
+                ClickOn(h.List1_0)
+                h.btnShow.PerformClick()
+            End Sub)
+        Assert.Equal("Fried Cod", Listed(f))
+        Assert.Equal("cod, flour", Run(Function() f.txtIngredients.Text))
+        Assert.Empty(Messages)
+    End Sub
 End Class
