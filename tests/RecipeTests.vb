@@ -11,19 +11,14 @@ Public Class RecipeTests
                          End Sub)
         Run(Sub() main.RecipeToolStripButton.PerformClick())
         Dim f = Child(Of frmRecipe)()
-        ' Mono raises no Activated for an MDI child that is shown already active (Windows does): it is raised here.
-        Run(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
-        Assert.True(Run(Function() main.RecipeMenu.Visible))
+        Activate(f, Function() main.RecipeMenu.Visible)
         Return f
     End Function
 
-    ' A window the user clicks into: its Activated comes through the window system, a moment later.
+    ' A window the user clicks into. Mono raises no Activated for an MDI child shown already active, nor
+    ' for any window without a window manager (Xvfb): then Activated is raised here, as Windows would.
     Private Sub Activate(f As Form, activated As Func(Of Boolean))
-        Run(Sub() f.Activate())
-        For i = 1 To 50
-            If Run(activated) Then Return
-            Threading.Thread.Sleep(100)
-        Next
+        If Not Run(activated) Then Run(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
         Assert.True(Run(activated), f.Name & " was not activated")
     End Sub
 
@@ -372,7 +367,7 @@ Public Class RecipeTests
                 mail.btnSend.PerformClick()
             End Sub)
         Assert.Contains("Mail Send !", Messages.Last())
-        Dim sent = Directory.GetFiles("/tmp/thegoodlife-mail/new").Select(Function(m) File.ReadAllText(m)).Where(Function(m) m.Contains(name)).Single()
+        Dim sent = Directory.GetFiles(Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")).Select(Function(m) File.ReadAllText(m)).Where(Function(m) m.Contains(name)).Single()
         Assert.Contains("leeks, potatoes", sent)
         ' The picture is not attached on Mono: Image.Save(path with "\") is native (libgdiplus), which
         ' MONO_IOMAP does not map, so TempPicture.bmp lands beside the program folder (frmRecipe.4.vb:249).
