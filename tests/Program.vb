@@ -63,6 +63,9 @@ Public Module Program
                     GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog).Text = FileToOpen
                 End If
                 CType(f.AcceptButton, Button).PerformClick()
+                ' Mono's PrintDialog leaves its printer controller on the document (Windows does not),
+                ' so a print preview after it would send the pages to the printer instead of showing them.
+                If TypeOf dialog Is PrintDialog Then CType(dialog, PrintDialog).Document.PrintController = Nothing
             ElseIf TypeOf f Is PrintPreviewDialog Then
                 ' The preview's pages are made (as its first paint does), counted and the preview
                 ' closed. Mono's preview keeps a document's first preview controller, so a document
@@ -119,6 +122,7 @@ Public Module Program
         Messages.Clear()
         Previews.Clear()
         Answer = DialogResult.Yes
+        PreviewPages = -1
         For Each f In Directory.GetFiles(Path.Combine(Folder, "pristine"))
             File.Copy(f, Path.Combine(Folder, Path.GetFileName(f)), True)
         Next
