@@ -122,7 +122,6 @@ Public Module Program
         Messages.Clear()
         Previews.Clear()
         Answer = DialogResult.Yes
-        PreviewPages = -1
         For Each f In Directory.GetFiles(Path.Combine(Folder, "pristine"))
             File.Copy(f, Path.Combine(Folder, Path.GetFileName(f)), True)
         Next
