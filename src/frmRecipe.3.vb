@@ -325,6 +325,8 @@ PicturePasteErr:
 
             boolFirst = True
             m_iWhichForm = 35
+            ' Mono activates a maximized MDI child before its Load: that activation runs here.
+            If MdiParent IsNot Nothing AndAlso MdiParent.ActiveMdiChild Is Me Then frmRecipe_Activated(Me, EventArgs.Empty)
 
         Catch myerror As Exception
             MsgBox(myerror.Message, MsgBoxStyle.Information, "")

@@ -15,10 +15,12 @@ Public Class RecipeTests
         Return f
     End Function
 
-    ' A window the user clicks into. Mono raises no Activated for an MDI child shown already active, nor
-    ' for any window without a window manager (Xvfb): then Activated is raised here, as Windows would.
+    ' A window the user clicks into, once the window manager has activated it.
     Private Sub Activate(f As Form, activated As Func(Of Boolean))
-        If Not Run(activated) Then Run(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
+        For i = 1 To 20
+            If Run(activated) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
         Assert.True(Run(activated), f.Name & " was not activated")
     End Sub
 
