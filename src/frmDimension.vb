@@ -21,7 +21,7 @@ Public Class frmDimension
                     Label3.Text = .Fields("Label3").Value
 
                     .Update()
-                    Exit Do
+                    Exit Sub
                 End If
                 .MoveNext()
             Loop
