@@ -464,6 +464,7 @@ L0:
             rsRecipe.MoveFirst()
             LoadlstRecipes()
             lstRecipes.SelectedIndex = 0
+            ShowIngredients = True
         Catch
             Err.Clear()
         End Try

@@ -18,9 +18,14 @@ Public Class RecipeToolsTests
     ' The window just opened, activated as a window manager would on Show (Xvfb runs none).
     Private Function Shown(Of T As Form)() As T
         Dim f = Child(Of T)()
-        Run(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
+        Run(Sub() Raise(f, "OnActivated"))
         Return f
     End Function
+
+    ' Raises an event the user causes with the mouse (a click on a list item, ...).
+    Private Sub Raise(c As Control, onEvent As String)
+        c.GetType().GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})
+    End Sub
 
     <Fact>
     Public Sub RecipeTypesAreAddedAndRecipesMovedToAnotherTypeAndDimensionsKept()
@@ -56,5 +61,28 @@ Public Class RecipeToolsTests
         Run(Sub() main.DimensionToolStripMenuItem1.PerformClick())
         Run(Sub() Shown(Of frmDimension)().Close())
         Assert.Equal("1", Sql("RecipeLang", "SELECT COUNT(*) FROM frmDimension WHERE Language = 'English'"))
+    End Sub
+
+    <Fact>
+    Public Sub RecipesWithAllIngredientsOneHasAreFoundAndShownInTheRecipeWindow()
+        Dim main = OpenRecipes()
+        Run(Sub() main.FindToolStripMenuItem1.PerformClick())
+        Dim find = Shown(Of frmHaveIngredients)()
+        Run(Sub()
+                find.Option1_0.Checked = True
+                For Each ingredient In {"milk", "potatoes"}
+                    find.Text1.Text = ingredient
+                    find.btnTransfer.PerformClick()
+                Next
+                find.btnCalculate.PerformClick()
+                Assert.Equal({"Fish Pie"}, find.List1_0.Items.Cast(Of String)())
+                find.List1_0.SelectedIndex = 0
+                Raise(find.List1_0, "OnClick")
+                find.btnShow.PerformClick()
+                Dim recipe = WindowsApplication1.My.MyProject.Forms.frmRecipe
+                Assert.Equal({"Fish Pie"}, recipe.lstRecipes.Items.Cast(Of Object)().Select(Function(i) CStr(i)))
+            End Sub)
+        Assert.Equal("Fish Pie", Sql("Recipe_English", "SELECT Name FROM SearchRecipe"))
+        Assert.Empty(Messages)
     End Sub
 End Class
