@@ -85,4 +85,84 @@ Public Class RecipeToolsTests
         Assert.Equal("Fish Pie", Sql("Recipe_English", "SELECT Name FROM SearchRecipe"))
         Assert.Empty(Messages)
     End Sub
+
+    ' Each file format of the export, each scope once: all, one country, one type.
+    <Fact>
+    Public Sub ExportWritesEachFileFormatForTheChosenRecipes()
+        Dim main = OpenRecipes()
+        Dim export = Sub(format As String, scope As String, value As String)
+                         Run(Sub() main.EksToolStripMenuItem1.PerformClick())
+                         Dim f = Shown(Of frmExportRecipe)()
+                         Run(Sub()
+                                 CType(f.Controls.Find(scope, True)(0), RadioButton).PerformClick()
+                                 If scope = "Option1_1" Then f.cboCountry.SelectedItem = value
+                                 If scope = "Option1_2" Then f.cboType.SelectedItem = value
+                                 CType(f.Controls.Find(format, True)(0), RadioButton).PerformClick()
+                                 f.btnStart.PerformClick()
+                             End Sub)
+                     End Sub
+        export("Option2_0", "Option1_1", "France")
+        export("Option2_1", "Option1_2", "Meat")
+        export("Option2_2", "Option1_0", "")
+        export("Option2_4", "Option1_0", "")
+        Dim mealMaster = File.ReadAllText(Path.Combine(Folder, "Recipe.mmf"))
+        Assert.Contains("Title:       Sole Meuniere" & vbCrLf & "Type:        Fish" & vbCrLf & "Servings:    2", mealMaster)
+        Assert.DoesNotContain("Fish Pie", mealMaster)
+        Dim masterCook = File.ReadAllText(Path.Combine(Folder, "Recipe.mxp"))
+        Assert.Contains("@@@@@" & vbCrLf & "Title:       Lasagne", masterCook)
+        Assert.DoesNotContain("Fish Pie", masterCook)
+        Dim text = File.ReadAllText(Path.Combine(Folder, "Recipes.txt"))
+        Assert.Contains("Recipe Name   : Fish Pie" & vbCrLf & "Recipe Author : Ann" & vbCrLf & "Recipe Country: England", text)
+        Assert.Contains("Recipe Name   : Lasagne", text)
+        Assert.Contains("Recipe Name   : Sole Meuniere", text)
+        Dim html = File.ReadAllText(Path.Combine(Folder, "Recipes.html"))
+        Assert.Contains("Recipe Name   : Fish Pie<br>", html)
+        Assert.Contains("cod" & vbCrLf & "<br>" & vbCrLf & vbLf & "potatoes", html)
+        Assert.Contains("Recipe Name   : Sole Meuniere<br>", html)
+        Assert.Equal(4, Messages.Where(Function(m) m.Contains("Printing finished!")).Count())
+    End Sub
+
+    <Fact>
+    Public Sub ExportToWordWritesTheChosenRecipesWithTheirPictures()
+        Dim office = OfficeDir()
+        Dim main = OpenRecipes(Sub() Sql("RecipePictures_English", "INSERT INTO RecipePictures (RecipeCounter, Picture) VALUES (1, X'" & PictureHex() & "')"))
+        Run(Sub() main.EksToolStripMenuItem1.PerformClick())
+        Dim f = Shown(Of frmExportRecipe)()
+        Run(Sub()
+                f.Option1_1.PerformClick()
+                f.cboCountry.SelectedItem = "England"
+                f.Option2_3.PerformClick()
+                f.btnStart.PerformClick()
+            End Sub)
+        Dim doc = WordText(office, "Fish Pie (England)")
+        Assert.Contains("cod" & Environment.NewLine & "potatoes", doc)
+        Assert.Contains("TempPicture.bmp", doc)
+        Assert.DoesNotContain("Lasagne", doc)
+    End Sub
+
+    ' The Word stand-in's documents go here, a fresh folder per test.
+    Private Function OfficeDir() As String
+        Dim d = Path.Combine(Path.GetTempPath(), "RecipeToolsTests-office-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", d)
+        Return d
+    End Function
+
+    ' The Word document holding the text, once the stand-in has written it (when the program is idle).
+    Private Function WordText(office As String, text As String) As String
+        For i = 1 To 50
+            Run(Sub() Application.DoEvents())
+            Dim doc = If(Directory.Exists(office), Directory.GetFiles(office, "Word_*"), {}).Select(Function(d) File.ReadAllText(d)).FirstOrDefault(Function(d) d.Contains(text))
+            If doc IsNot Nothing Then Return doc
+            Threading.Thread.Sleep(100)
+        Next
+        Throw New Exception("No Word document with " & text)
+    End Function
+
+    ' A small picture as the program stores it (the file's bytes), in SQL hex.
+    Private Function PictureHex() As String
+        Using b As New Drawing.Bitmap(8, 6), ms As New MemoryStream
+            b.Save(ms, Drawing.Imaging.ImageFormat.Png)
+            Return BitConverter.ToString(ms.ToArray()).Replace("-", "")
+        End Using
+    End Function
 End Class
