@@ -165,4 +165,35 @@ Public Class RecipeToolsTests
             Return BitConverter.ToString(ms.ToArray()).Replace("-", "")
         End Using
     End Function
+
+    <Fact>
+    Public Sub ANewRecipeDatabaseForALanguageIsCopiedFromTheTemplatesWithThatLanguagesScreenText()
+        Dim main = OpenRecipes()
+        Try
+            Run(Sub() main.MakeANewRecipeDatabaseToolStripMenuItem.PerformClick())
+            Dim f = Shown(Of frmRecipeDatabases)()
+            Run(Sub()
+                    f.cboLanguage.SelectedItem = "French"
+                    f.btnMakeNew.PerformClick()
+                    Assert.Contains("Recipe Pictures Database Copied !", f.Text1.Text)
+                End Sub)
+            Assert.Equal("10|0", Sql("Recipe_French", "SELECT (SELECT COUNT(*) FROM RecipeTypeLanguage), (SELECT COUNT(*) FROM Recipe)"))
+            Assert.Equal("0", Sql("RecipePictures_French", "SELECT COUNT(*) FROM RecipePictures"))
+            Assert.Equal("Country:", Sql("RecipeLang", "SELECT Label1 FROM frmRecipe WHERE Language = 'French'"))
+            Assert.Equal("1", Sql("RecipeLang", "SELECT COUNT(*) FROM frmExportRecipe WHERE Language = 'French'"))
+        Finally
+            RemoveDatabases("French")
+        End Try
+    End Sub
+
+    ' The program's start lays only the databases it ships; one made by a test goes again.
+    Private Sub RemoveDatabases(language As String)
+        Run(Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If f IsNot WindowsApplication1.My.MyProject.Forms.MDIRecipe Then f.Close()
+                Next
+            End Sub)
+        File.Delete(Path.Combine(Folder, "Recipe_" & language & ".accdb"))
+        File.Delete(Path.Combine(Folder, "RecipePictures_" & language & ".accdb"))
+    End Sub
 End Class
