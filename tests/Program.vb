@@ -9,6 +9,10 @@ Public Module Program
     Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.Yes
+    ''' <summary>The file the next open/save file dialog chooses.</summary>
+    Public FileToOpen As String
+    ''' <summary>Pages the last print preview rendered (-1 before one is shown).</summary>
+    Public PreviewPages As Integer = -1
     Private ReadOnly Ready As New ManualResetEvent(False)
     Private Ui As Control
 
@@ -39,6 +43,21 @@ Public Module Program
                 Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Messages.Add(f.Text & ": " & CStr(fi?.GetValue(f)))
                 f.DialogResult = Answer
+            ElseIf f.GetType().Name = "DialogForm" Then
+                ' Mono's common dialogs (file, printer): the file is typed in, then OK/Open clicked.
+                Dim dialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
+                If TypeOf dialog Is FileDialog Then
+                    GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog).Text = FileToOpen
+                End If
+                CType(f.AcceptButton, Button).PerformClick()
+            ElseIf TypeOf f Is PrintPreviewDialog Then
+                ' Closed once its pages are rendered, keeping their count.
+                Dim preview = f.Controls.OfType(Of PrintPreviewControl)().First()
+                Dim pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(preview)
+                If pages IsNot Nothing Then
+                    PreviewPages = CType(pages, Array).Length
+                    f.Close()
+                End If
             End If
         Next
     End Sub
@@ -80,6 +99,7 @@ Public Module Program
             End Sub)
         Messages.Clear()
         Answer = DialogResult.Yes
+        PreviewPages = -1
         For Each f In Directory.GetFiles(Path.Combine(Folder, "pristine"))
             File.Copy(f, Path.Combine(Folder, Path.GetFileName(f)), True)
         Next
