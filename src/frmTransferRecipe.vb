@@ -358,7 +358,7 @@ Public Class frmTransferRecipe
             ImageFrom.Image = curPicture
             ' The picture goes through TempPicture.bmp in m_Path and is read back as binary by an
             ' ADODB.Stream. The file is overwritten for every recipe that has a picture.
-            curPicture.Save(m_Path & "\TempPicture.bmp")
+            curPicture.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
             m_myStm = New ADODB.Stream
             m_myStm.Type = ADODB.StreamTypeEnum.adTypeBinary
             m_myStm.Open()
@@ -379,7 +379,7 @@ Public Class frmTransferRecipe
             End If
             strSql = "SELECT * FROM RecipePictures WHERE CLng(RecipeCounter)="
             strSql = strSql + Chr(34) & CType(rsRecipeFrom.Fields("RecipeCounter").Value, Long) & Chr(34)
-            rsRecipePicturesFrom.Open(strSql, m_ConRecipePic, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
+            rsRecipePicturesFrom.Open(strSql, FromConPic, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             rsRecipePicturesFrom.MoveFirst()
             ' This is True only when a picture row exists for the current source recipe. MoveFirst
             ' on an empty set raises and the Catch returns False, so a recipe without a picture is
@@ -426,7 +426,7 @@ Public Class frmTransferRecipe
             memStream = New IO.MemoryStream(abBytes)
             curPicture = New Bitmap(Bitmap.FromStream(memStream))
             ImageFrom.Image = curPicture
-            curPicture.Save(m_Path & "\TempPicture.bmp")
+            curPicture.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
             m_myStm = New ADODB.Stream
             m_myStm.Type = ADODB.StreamTypeEnum.adTypeBinary
             m_myStm.Open()
@@ -550,7 +550,7 @@ Public Class frmTransferRecipe
         lblDone.Visible = False
         On Error Resume Next
         txtNameFrom.Text = cboDatabase0.Text
-        strNameFrom = Strings.Left(txtNameFrom.Text, Len(txtNameFrom.Text) - 4)
+        strNameFrom = Strings.Left(txtNameFrom.Text, Len(txtNameFrom.Text) - 6)
         Dim iPosition As Integer = InStr(strNameFrom, "_")
         Dim strConstr As String
         Dim strPicture As String = Strings.Right(strNameFrom, Len(strNameFrom) - iPosition)
@@ -571,6 +571,7 @@ Public Class frmTransferRecipe
         strConstr = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & m_Path & "/" & strPicture & ";" & "Jet OLEDB:Database Password=" & rsMyRec.Fields("PaswordDatabase").Value & ";"
         FromConPic.ConnectionString = strConstr
         FromConPic.Open("", "", "", -1)
+        rsRecipePicturesFrom = New ADODB.Recordset
         Call LoadRecipeFrom()
         Call LoadTypeFrom()
     End Sub
@@ -579,7 +580,7 @@ Public Class frmTransferRecipe
         lblDone.Visible = False
         On Error Resume Next
         txtNameTo.Text = cboDatabase1.Text
-        strNameTo = Strings.Left(txtNameTo.Text, Len(txtNameTo.Text) - 4)
+        strNameTo = Strings.Left(txtNameTo.Text, Len(txtNameTo.Text) - 6)
         Dim iPosition As Integer = InStr(strNameTo, "_")
         Dim strConstr As String
         Dim strPicture As String = Strings.Right(strNameTo, Len(strNameTo) - iPosition)
@@ -598,6 +599,8 @@ Public Class frmTransferRecipe
         strConstr = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & m_Path & "/" & strPicture & ";" & "Jet OLEDB:Database Password=" & rsMyRec.Fields("PaswordDatabase").Value & ";"
         ToConPic.ConnectionString = strConstr
         ToConPic.Open("", "", "", -1)
+        rsRecipePicturesTo = New ADODB.Recordset
+        rsRecipePicturesTo.Open("RecipePictures", ToConPic, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
         Call LoadTypeTo()
     End Sub
 

@@ -186,6 +186,32 @@ Public Class RecipeToolsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub RecipesOfACountryAreTransferredToAnotherRecipeDatabaseWithTheirPictures()
+        Dim main = OpenRecipes(Sub()
+                                   Sql("RecipePictures_English", "INSERT INTO RecipePictures (RecipeCounter, Picture) VALUES (1, X'" & PictureHex() & "')")
+                                   File.Copy(Path.Combine(Folder, "Recipe.accdb"), Path.Combine(Folder, "Recipe_French.accdb"), True)
+                                   File.Copy(Path.Combine(Folder, "RecipePictures.accdb"), Path.Combine(Folder, "RecipePictures_French.accdb"), True)
+                                   Sql("Recipe_French", "INSERT INTO Recipe (Name) VALUES ('Quiche')")
+                               End Sub)
+        Try
+            Run(Sub() main.TransferToolStripMenuItem1.PerformClick())
+            Dim f = Shown(Of frmTransferRecipe)()
+            Run(Sub()
+                    f.cboDatabase0.SelectedItem = "Recipe_English.accdb"
+                    f.cboDatabase1.SelectedItem = "Recipe_French.accdb"
+                    f.cboCountry0.SelectedItem = "England"
+                    Assert.Equal("1", f.txtTransfer.Text)
+                    f.btnStart2.PerformClick()
+                    Assert.True(f.lblDone.Visible)
+                End Sub)
+            Assert.Equal("2|Fish Pie|England|Fish|3|cod", Sql("Recipe_French", "SELECT RecipeCounter, Name, RecipeCountry, RecipeType, RecipeTypeCounter, substr(Ingredients, 1, 3) FROM Recipe WHERE Name <> 'Quiche'"))
+            Assert.Equal("2|1", Sql("RecipePictures_French", "SELECT RecipeCounter, length(Picture) > 0 FROM RecipePictures"))
+        Finally
+            RemoveDatabases("French")
+        End Try
+    End Sub
+
     ' The program's start lays only the databases it ships; one made by a test goes again.
     Private Sub RemoveDatabases(language As String)
         Run(Sub()
