@@ -14,6 +14,7 @@ Public Module Program
     ''' <summary>Pages the last print preview rendered (-1 before one is shown).</summary>
     Public PreviewPages As Integer = -1
     Private ReadOnly Ready As New ManualResetEvent(False)
+    Private Clicking As Boolean
     Private Ui As Control
 
     ' Started on first use, not from the module's initialiser, which the UI thread would wait for.
@@ -49,7 +50,14 @@ Public Module Program
                 If TypeOf dialog Is FileDialog Then
                     GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog).Text = FileToOpen
                 End If
-                CType(f.AcceptButton, Button).PerformClick()
+                ' Clicked after this tick, so that a message box the click shows is answered by the next.
+                If Not Clicking Then
+                    Clicking = True
+                    f.BeginInvoke(New Action(Sub()
+                                                 CType(f.AcceptButton, Button).PerformClick()
+                                                 Clicking = False
+                                             End Sub))
+                End If
             ElseIf TypeOf f Is PrintPreviewDialog Then
                 ' Closed once its pages are rendered, keeping their count.
                 Dim preview = f.Controls.OfType(Of PrintPreviewControl)().First()
