@@ -334,10 +334,10 @@ Public Class frmChef
                 .ActiveWindow.Selection.TypeParagraph()
                 .ActiveWindow.Selection.TypeParagraph()
                 .ActiveWindow.Selection.TypeParagraph()
-                .Selection.TypeText(Text:=rsLanguage.Fields("Label1").Value & " " & Text1.Text)
+                .Selection.TypeText(Text:=rsLanguage.Fields("Label4").Value & " " & Text1.Text)
                 .ActiveWindow.Selection.TypeParagraph()
                 .ActiveWindow.Selection.TypeParagraph()
-                .Selection.TypeText(Text:=rsLanguage.Fields("Label2").Value)
+                .Selection.TypeText(Text:=rsLanguage.Fields("Label5").Value)
                 .ActiveWindow.Selection.TypeParagraph()
                 .Selection.TypeText(Text:=Text2.Text)
                 ' Paste Image from Picture1
@@ -357,8 +357,8 @@ Public Class frmChef
 
         Else
             With frmPrintPreview
-                .txtDocument.Text = rsLanguage.Fields("Label1").Value & " " & Text1.Text & vbCrLf & vbCrLf
-                .txtDocument.Text = .txtDocument.Text & rsLanguage.Fields("Label2").Value & vbCrLf
+                .txtDocument.Text = rsLanguage.Fields("Label4").Value & " " & Text1.Text & vbCrLf & vbCrLf
+                .txtDocument.Text = .txtDocument.Text & rsLanguage.Fields("Label5").Value & vbCrLf
                 .txtDocument.Text = .txtDocument.Text & Text2.Text
                 .Show()
             End With
@@ -436,7 +436,7 @@ Public Class frmChef
             Else
                 ' The file uses a fixed name in the application folder, so each mail overwrites
                 ' the previous one.
-                Me.Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+                Me.Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
                 .txtAttachment.Text = My.Application.Info.DirectoryPath & "\TempPicture.bmp"
             End If
 

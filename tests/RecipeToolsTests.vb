@@ -158,12 +158,16 @@ Public Class RecipeToolsTests
         Throw New Exception("No Word document with " & text)
     End Function
 
-    ' A small picture as the program stores it (the file's bytes), in SQL hex.
-    Private Function PictureHex() As String
+    ' A small picture file's bytes, as the program stores them.
+    Private Function PictureBytes() As Byte()
         Using b As New Drawing.Bitmap(8, 6), ms As New MemoryStream
             b.Save(ms, Drawing.Imaging.ImageFormat.Png)
-            Return BitConverter.ToString(ms.ToArray()).Replace("-", "")
+            Return ms.ToArray()
         End Using
+    End Function
+
+    Private Function PictureHex() As String
+        Return BitConverter.ToString(PictureBytes()).Replace("-", "")
     End Function
 
     <Fact>
@@ -211,6 +215,89 @@ Public Class RecipeToolsTests
             RemoveDatabases("French")
         End Try
     End Sub
+
+    <Fact>
+    Public Sub CookingTipsAndCategoriesAreKeptPrintedToThePreviewAndMailed()
+        Dim main = OpenRecipes(Sub() Sql("Main", "UPDATE MyRec SET UseWord = 0, UseOutlook = 0"))
+        Run(Sub() main.TipsToolStripMenuItem1.PerformClick())
+        Dim tips = Shown(Of frmCookingTips)()
+        Run(Sub()
+                tips.TabControl1.SelectedTab = tips.TabPage2
+                tips.btnNewCat.PerformClick()
+                tips.lstCategory2.SelectedIndex = tips.lstCategory2.Items.Count - 1
+                tips.txtCategoryDes.Text = "Herbs"
+                tips.lstCategory2.SelectedIndex = 0
+                tips.TabControl1.SelectedTab = tips.TabPage1
+                tips.cboCategory.SelectedItem = "Vegetables"
+                tips.btnNew.PerformClick()
+                tips.Text1.Text = "Salt the water"
+                Raise(tips.Text1, "OnLostFocus")
+                tips.Text2.Text = "Grandma"
+                tips.RichText1.Text = "A pinch of salt makes the beans green."
+                tips.btnPrint.PerformClick()
+                Dim preview = WindowsApplication1.My.MyProject.Forms.frmPrintPreview
+                Assert.Equal("Tips Name: Salt the water" & vbCrLf & "Tips Source: Grandma" & vbCrLf & vbCrLf & "Tips Text:" & vbCrLf & "A pinch of salt makes the beans green.", preview.txtDocument.Text)
+                preview.btnPrint.PerformClick()
+                preview.Close()
+                tips.btnMail.PerformClick()
+                Dim mail = WindowsApplication1.My.MyProject.Forms.frmEmail
+                mail.txtSendTo.Text = "friend@localhost"
+                mail.btnSend.PerformClick()
+                tips.Close()
+            End Sub)
+        Assert.Equal(1, PreviewPages)
+        Assert.Contains("A pinch of salt makes the beans green.", MailWith("Subject: Salt the water"))
+        Assert.Equal("Salt the water|Grandma|3|Vegetables|A pinch of salt makes the beans green.", Sql("Recipe_English", "SELECT TipsName, TipSource, CategoryNo, CategoryText, TipsText FROM CookTips"))
+        Assert.Equal("Baking,General,Herbs,Meat and Fish,Vegetables", Sql("Recipe_English", "SELECT group_concat(CategoryText) FROM (SELECT CategoryText FROM CookTipsCategory ORDER BY CategoryText)"))
+    End Sub
+
+    <Fact>
+    Public Sub AChefWithPictureIsKeptPrintedToWordAndMailed()
+        Dim office = OfficeDir()
+        Dim outlook = Path.Combine(Path.GetTempPath(), "RecipeToolsTests-outlook-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("OUTLOOK_STANDIN_DIR", outlook)
+        Dim picture = Path.Combine(Path.GetTempPath(), "RecipeToolsTests-chef.bmp")
+        File.WriteAllBytes(picture, PictureBytes())
+        Dim main = OpenRecipes()
+        File.Delete(Path.Combine(Folder, "TempPicture.bmp"))
+        Run(Sub() main.ChefToolStripMenuItem1.PerformClick())
+        Dim chef = Shown(Of frmChef)()
+        Run(Sub()
+                chef.btnNew.PerformClick()
+                chef.Text1.Text = "Gordon"
+                Raise(chef.Text1, "OnLostFocus")
+                chef.Text2.Text = "Hot kitchens."
+                FileToOpen = picture
+                chef.Tab1.SelectedTab = chef.TabPage2
+                chef.btnOpen.PerformClick()
+                chef.Tab1.SelectedTab = chef.TabPage1
+                chef.btnPrint.PerformClick()
+                chef.btnMail.PerformClick()
+                Dim mail = WindowsApplication1.My.MyProject.Forms.frmEmail
+                mail.txtSendTo.Text = "friend@localhost"
+                mail.btnSend.PerformClick()
+                chef.Close()
+            End Sub)
+        Assert.Equal("English|Gordon|Hot kitchens.|" & PictureBytes().Length, Sql("Main", "SELECT Language, ChefName, ChefNote, length(ChefPicture) FROM Chef"))
+        Dim doc = WordText(office, "Gordon")
+        Assert.Contains("Chef Name: Gordon", doc)
+        Assert.Contains("Notes:" & Environment.NewLine & "Hot kitchens.", doc)
+        Dim sent = File.ReadAllText(Directory.GetFiles(Path.Combine(outlook, "Sent")).Single())
+        Assert.Contains("Subject: Gordon", sent)
+        Assert.Contains("Attachment: ", sent)
+        Assert.Contains("Hot kitchens.", sent)
+    End Sub
+
+    ' The mail the SMTP server received with this line.
+    Private Function MailWith(line As String) As String
+        Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
+        For i = 1 To 50
+            Dim mail = Directory.GetFiles(dir).Select(Function(f) File.ReadAllText(f)).FirstOrDefault(Function(m) m.Contains(line))
+            If mail IsNot Nothing Then Return mail
+            Threading.Thread.Sleep(100)
+        Next
+        Throw New Exception("No mail with " & line)
+    End Function
 
     ' The program's start lays only the databases it ships; one made by a test goes again.
     Private Sub RemoveDatabases(language As String)
