@@ -222,6 +222,7 @@ Public Class frmInsertMail
 
                 '---
                 .Show()
+                Exit Sub
             End With
         Else
             'no data save, so write new data into database

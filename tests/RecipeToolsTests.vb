@@ -288,6 +288,50 @@ Public Class RecipeToolsTests
         Assert.Contains("Hot kitchens.", sent)
     End Sub
 
+    <Fact>
+    Public Sub RecipesAreImportedFromATextFileAndFromAMailWithTheDuplicateCheck()
+        Dim outlook = Path.Combine(Path.GetTempPath(), "RecipeToolsTests-outlook-" & Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("OUTLOOK_STANDIN_DIR", outlook)
+        Directory.CreateDirectory(Path.Combine(outlook, "Inbox"))
+        File.WriteAllText(Path.Combine(outlook, "Inbox", "1.txt"), "Subject: Fish Pie" & vbCrLf & "From: Ann" & vbCrLf & "Date: 2026-12-01 10:00:00" & vbCrLf & vbCrLf & "Cod, potatoes and cream.")
+        Dim text = Path.Combine(Path.GetTempPath(), "RecipeToolsTests-recipe.txt")
+        File.WriteAllText(text, "Pea Soup" & vbCrLf & "peas, stock")
+        Dim main = OpenRecipes()
+        Run(Sub() main.FileToolStripMenuItem1.PerformClick())
+        Dim import = Shown(Of frmImportRecipe)()
+        FileToOpen = text
+        Run(Sub()
+                import.Option1_2.PerformClick()
+                import.btnOK.PerformClick()
+                Assert.Equal("Pea Soup" & vbCrLf & "peas, stock", import.Text1.Text)
+                import.txtName.Text = "Pea Soup"
+                import.cboCountry.SelectedItem = "England"
+                import.cboType.SelectedItem = "Soups"
+                import.txtIngredients.Text = "peas, stock"
+                import.txtServes.Text = "4"
+                import.btnSave.PerformClick()
+                import.Close()
+            End Sub)
+        Assert.Equal("English|England|Soups|2|N/A|peas, stock|4", Sql("Recipe_English", "SELECT RecipeLanguage, RecipeCountry, RecipeType, RecipeTypeCounter, Author, Ingredients, Serves FROM Recipe WHERE Name = 'Pea Soup'"))
+
+        Run(Sub() main.MailToolStripMenuItem1.PerformClick())
+        Dim mail = Shown(Of frmInsertMail)()
+        Run(Sub()
+                mail.List1.SelectedIndex = 0
+                Assert.Equal("Cod, potatoes and cream.", mail.txtBody.Text.Trim())
+                mail.txtName.Text = "Fish Pie"
+                mail.cboCountry.SelectedItem = "England"
+                mail.cboType.SelectedItem = "Fish"
+                mail.txtIngredients.Text = "cod, potatoes, cream"
+                mail.txtServes.Text = "2"
+                mail.btnInsert.PerformClick()
+                Dim control = WindowsApplication1.My.MyProject.Forms.frmRecipeControl
+                Assert.Equal("cod" & vbCrLf & "potatoes" & vbCrLf & "milk", control.txtIngredients.Text)
+                control.btnWriteOver.PerformClick()
+            End Sub)
+        Assert.Equal("2|England|Fish|3|cod, potatoes, cream|2", Sql("Recipe_English", "SELECT COUNT(*), RecipeCountry, RecipeType, RecipeTypeCounter, Ingredients, Serves FROM (SELECT * FROM Recipe WHERE Name = 'Fish Pie' ORDER BY RecipeCounter DESC)"))
+    End Sub
+
     ' The mail the SMTP server received with this line.
     Private Function MailWith(line As String) As String
         Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
