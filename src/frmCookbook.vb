@@ -770,15 +770,13 @@ Public Class frmCookbook
             LoadCountry()
             PopulateListSize()
             LoadColor()
-            ConnectFields()
             With cboFont0
                 .ReloadFonts()
-                .Text = "Arial"
             End With
             With cboFont1
                 .ReloadFonts()
-                .Text = "Arial"
             End With
+            ConnectFields()
             boolFirst = False
         End If
     End Sub

@@ -332,6 +332,29 @@ Public Class RecipeToolsTests
         Assert.Equal("2|England|Fish|3|cod, potatoes, cream|2", Sql("Recipe_English", "SELECT COUNT(*), RecipeCountry, RecipeType, RecipeTypeCounter, Ingredients, Serves FROM (SELECT * FROM Recipe WHERE Name = 'Fish Pie' ORDER BY RecipeCounter DESC)"))
     End Sub
 
+    <Fact>
+    Public Sub ACookbookOfARecipeTypeIsWrittenAsHtmlPagesWithTheStoredSettings()
+        Dim main = OpenRecipes(Sub() Sql("Recipe_English", "UPDATE Cookbook SET FontNameFront = 'Lato', FontNameIn = 'URW Gothic'"))
+        Run(Sub() main.CookbookStripMenuItem1.PerformClick())
+        Dim book = Shown(Of frmCookbook)()
+        Run(Sub()
+                Assert.Equal("Lato", book.cboFont0.Text)
+                Assert.Equal("URW Gothic", book.cboFont1.Text)
+                Assert.Equal("My Cookbook", book.Text1.Text)
+                book.Option1_1.PerformClick()
+                book.cboType.SelectedItem = "Fish"
+                book.Option2_2.PerformClick()
+                book.btnPrint.PerformClick()
+            End Sub)
+        Dim index = File.ReadAllText(Path.Combine(Folder, "Index.htm"))
+        Assert.Contains("<h1 align=Center>My Cookbook</h1>", index)
+        Assert.Contains("<a href=Fish_Pie.html>Fish Pie</a>", index)
+        Assert.Contains("<a href=Sole_Meuniere.html>Sole Meuniere</a>", index)
+        Assert.DoesNotContain("Lasagne", index)
+        Assert.Contains("cod<br>potatoes<br>milk", File.ReadAllText(Path.Combine(Folder, "Fish_Pie.html")))
+        Assert.Equal("0|0|1|Lato|URW Gothic", Sql("Recipe_English", "SELECT UseDefault, UseWord, UseHTML, FontNameFront, FontNameIn FROM Cookbook"))
+    End Sub
+
     ' The mail the SMTP server received with this line.
     Private Function MailWith(line As String) As String
         Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
