@@ -21,6 +21,7 @@ Public Module Program
     Public FileToOpen As String
     Private ReadOnly Ready As New ManualResetEvent(False)
     Private Waiting As Form
+    Private Clicking As Boolean
     Private Ui As Control
 
     ' Started on first use, not from the module's initialiser, which the UI thread would wait for.
@@ -62,10 +63,17 @@ Public Module Program
                 If TypeOf dialog Is FileDialog Then
                     GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog).Text = FileToOpen
                 End If
-                CType(f.AcceptButton, Button).PerformClick()
-                ' Mono's PrintDialog leaves its printer controller on the document (Windows does not),
-                ' so a print preview after it would send the pages to the printer instead of showing them.
-                If TypeOf dialog Is PrintDialog Then CType(dialog, PrintDialog).Document.PrintController = Nothing
+                ' Clicked after this tick, so that a message box the click shows is answered by the next.
+                If Not Clicking Then
+                    Clicking = True
+                    f.BeginInvoke(New Action(Sub()
+                                                 CType(f.AcceptButton, Button).PerformClick()
+                                                 ' Mono's PrintDialog leaves its printer controller on the document (Windows does not),
+                                                 ' so a print preview after it would send the pages to the printer instead of showing them.
+                                                 If TypeOf dialog Is PrintDialog Then CType(dialog, PrintDialog).Document.PrintController = Nothing
+                                                 Clicking = False
+                                             End Sub))
+                End If
             ElseIf TypeOf f Is PrintPreviewDialog Then
                 ' The preview's pages are made (as its first paint does), counted and the preview
                 ' closed. Mono's preview keeps a document's first preview controller, so a document
