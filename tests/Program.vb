@@ -9,6 +9,8 @@ Public Module Program
     Public ReadOnly Folder As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly Messages As New List(Of String)
     Public Answer As DialogResult = DialogResult.Yes
+    ''' <summary>The page counts of each print preview shown: rendered as the preview does, then again as its print button does.</summary>
+    Public ReadOnly PreviewPages As New List(Of Integer)
     Private ReadOnly Ready As New ManualResetEvent(False)
     Private Ui As Control
 
@@ -39,6 +41,18 @@ Public Module Program
                 Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Messages.Add(f.Text & ": " & CStr(fi?.GetValue(f)))
                 f.DialogResult = Answer
+            ElseIf f.GetType().Name = "DialogForm" AndAlso TypeOf f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f) Is PrintDialog Then
+                f.DialogResult = DialogResult.OK
+            ElseIf TypeOf f Is PrintPreviewDialog AndAlso f.Visible Then
+                ' Renders the document as the preview does and again as its print button does, then closes it.
+                Dim doc = CType(f, PrintPreviewDialog).Document
+                For pass = 1 To 2
+                    Dim c As New Drawing.Printing.PreviewPrintController
+                    doc.PrintController = c
+                    doc.Print()
+                    PreviewPages.Add(c.GetPreviewPageInfo().Length)
+                Next
+                f.Close()
             End If
         Next
     End Sub
@@ -79,6 +93,7 @@ Public Module Program
                 Next
             End Sub)
         Messages.Clear()
+        PreviewPages.Clear()
         Answer = DialogResult.Yes
         For Each f In Directory.GetFiles(Path.Combine(Folder, "pristine"))
             File.Copy(f, Path.Combine(Folder, Path.GetFileName(f)), True)
