@@ -11,6 +11,8 @@ Public Module Program
     Public Answer As DialogResult = DialogResult.Yes
     ''' <summary>The page counts of each print preview shown: rendered as the preview does, then again as its print button does.</summary>
     Public ReadOnly PreviewPages As New List(Of Integer)
+    ''' <summary>The file a user picks in the next open-file dialog (Nothing: cancelled).</summary>
+    Public OpenFile As String
     Private ReadOnly Ready As New ManualResetEvent(False)
     Private Ui As Control
 
@@ -43,6 +45,9 @@ Public Module Program
                 f.DialogResult = Answer
             ElseIf f.GetType().Name = "DialogForm" AndAlso TypeOf f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f) Is PrintDialog Then
                 f.DialogResult = DialogResult.OK
+            ElseIf f.GetType().Name = "DialogForm" AndAlso TypeOf f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f) Is OpenFileDialog Then
+                CType(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), OpenFileDialog).FileName = OpenFile
+                f.DialogResult = If(OpenFile Is Nothing, DialogResult.Cancel, DialogResult.OK)
             ElseIf TypeOf f Is PrintPreviewDialog AndAlso f.Visible Then
                 ' Renders the document as the preview does and again as its print button does, then closes it.
                 Dim doc = CType(f, PrintPreviewDialog).Document
@@ -94,6 +99,7 @@ Public Module Program
             End Sub)
         Messages.Clear()
         PreviewPages.Clear()
+        OpenFile = Nothing
         Answer = DialogResult.Yes
         For Each f In Directory.GetFiles(Path.Combine(Folder, "pristine"))
             File.Copy(f, Path.Combine(Folder, Path.GetFileName(f)), True)
