@@ -401,7 +401,7 @@ Partial Public Class frmWines
             Else
                 ' A stored picture is attached from a temporary file in the program folder.
                 ' btnPastePic reuses the same path, so each save overwrites the last.
-                Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+                Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
                 .txtAttachment.Text = My.Application.Info.DirectoryPath & "\TempPicture.bmp"
             End If
             .Show()

@@ -8,7 +8,7 @@ Partial Public Class frmWines
     End Sub
 
     Private Sub btnDeletePic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePic.Click
-        rsWines.Fields("WineBottlePic").Value = ""
+        rsWines.Fields("WineBottlePic").Value = DBNull.Value
         rsWines.Update()
 
         Picture1.Image = Nothing

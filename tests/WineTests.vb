@@ -1,0 +1,160 @@
+''' <summary>The wine screens: frmWines and the forms of the Wines menu.</summary>
+Public Class WineTests
+    ' Two wines with a text each, their regions, brands and a supplier with its search strings.
+    Private Shared Sub Seed()
+        ' The supplier's search page is a local file here (see Opener).
+        Dim shop = Path.Combine(Path.GetTempPath(), "wines-shop") & "/"
+        Sql("Wine", "INSERT INTO WineRegion (LineCounter, WineRegion, WineCountry) VALUES (1, 'Bordeaux', 'France'), (2, 'Mosel', 'Germany');" &
+            "INSERT INTO WineBrand (WineBrand) VALUES ('Loosen'), ('Rothschild');" &
+            "INSERT INTO WineSupplier (LineCounter, SupplierName, WineSearch1, WineSearch2) VALUES (1, 'Vinhuset', ' " & shop & "find-', '.htm ');" &
+            "INSERT INTO Wine (WineCounter, WineName, WineCountry, WineRegion, WineRegionID, WineType, WineBrand, PercentAlcohol) VALUES " &
+            "(1, 'Chateau Margaux', 'France', 'Bordeaux', 1, 'Red', 'Rothschild', 13), (2, 'Riesling Kabinett', 'Germany', 'Mosel', 2, 'White', 'Loosen', 8);" &
+            "INSERT INTO WineText (TextCounter, WineCounter, WineLanguage, WineDescription, WinePrice, WinePriceDim, WineSupplierID, WineSupplierName, WinePurchaseNumber) VALUES " &
+            "(1, 1, 'English', 'Dark and deep', 500, 'EUR', 1, 'Vinhuset', '4711'), (2, 2, 'English', 'Fresh', 20, 'EUR', 0, '', '')")
+    End Sub
+
+    ' The window just opened, activated as a window manager would on Show (Xvfb runs none).
+    Private Shared Function Shown(Of T As Form)() As T
+        Dim f = Child(Of T)()
+        Run(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
+        Return f
+    End Function
+
+    ' A click on a list (setting SelectedIndex raises no Click).
+    Private Shared Sub Clicked(c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function OpenWines(main As MDIRecipe) As frmWines
+        Run(Sub() main.WineToolStripButton.PerformClick())
+        Return Shown(Of frmWines)()
+    End Function
+
+    Private Shared Function Names(list As ListBox) As String
+        Return String.Join(",", list.Items.Cast(Of Object)())
+    End Function
+
+    <Fact>
+    Public Sub BrowseEditAddAndDeleteWines()
+        Dim main = Start(AddressOf Seed)
+        Dim w = OpenWines(main)
+        Run(Sub()
+                Assert.True(main.WineMenu.Visible)
+                Assert.Equal("Chateau Margaux,Riesling Kabinett", Names(w.List1))
+                Assert.Equal("Dark and deep", w.txtWineText2.Text)
+                w.cboCountry_0.Text = "Germany"
+                w.cmdCountry.PerformClick()
+                Assert.Equal("Riesling Kabinett", Names(w.List1))
+                w.cboCountry_0.SelectedItem = "France"
+                w.cmdRegion.PerformClick()
+                Assert.Equal("Chateau Margaux", Names(w.List1))
+                w.cboBrand_0.Text = "Loosen"
+                w.cmdBrand.PerformClick()
+                Assert.Equal("Riesling Kabinett", Names(w.List1))
+                w.cboType_0.Text = "Red"
+                w.cmdType.PerformClick()
+                Assert.Equal("Chateau Margaux", Names(w.List1))
+                ' An edit is saved when another filter is chosen; a new wine's text when its name and language are left.
+                w.txtWineText2.Text = "Crisp"
+                w.Text1_1.Text = "8.5"
+                w.cboCountry_0.SelectedItem = "Germany"
+                w.cmdNew.PerformClick()
+                w.Text1.Text = "spätlese trocken"
+                w.List1.Focus()
+                Assert.Equal("Spätlese Trocken", w.List1.SelectedItem)
+                w.btnNewLanguage.PerformClick()
+                w.cboLanguageText.Text = "Norwegian"
+                w.List1.Focus()
+                Assert.Equal("English,Norwegian", Names(w.List2))
+            End Sub)
+        Assert.Equal("8.5|Crisp", Sql("Wine", "SELECT PercentAlcohol, WineDescription FROM Wine JOIN WineText USING (WineCounter) WHERE WineCounter = 1"))
+        Assert.Equal("Germany|Mosel|Red|12.0|English,Norwegian", Sql("Wine", "SELECT WineCountry, WineRegion, WineType, PercentAlcohol, group_concat(WineLanguage) FROM Wine JOIN WineText USING (WineCounter) WHERE WineName = 'Spätlese Trocken'"))
+        Run(Sub()
+                w.List2.SelectedIndex = 1
+                Clicked(w.List2)
+                w.btnDeleteLanguage.PerformClick()
+                Assert.Equal("English", Names(w.List2))
+                w.List1.SelectedIndex = 0
+                w.cmdDelete.PerformClick()
+                w.Close()
+            End Sub)
+        Assert.Equal("Chateau Margaux,Spätlese Trocken|English", Sql("Wine", "SELECT group_concat(WineName), (SELECT group_concat(WineLanguage) FROM WineText WHERE WineCounter = 3) FROM Wine"))
+    End Sub
+    ' Mono 6.8's shell start (Process.Start of a document or URL) finds xdg-open but never starts it;
+    ' it runs the document itself when that is executable. So what a job opens is made a script that
+    ' writes down its own path into opened.txt beside it.
+    Private Shared Function Opener(document As String) As String
+        Dim log = Path.Combine(Path.GetDirectoryName(document), "opened.txt")
+        File.Delete(log)
+        File.WriteAllText(document, "#!/bin/sh" & vbLf & "echo ""$0"" >> """ & log & """" & vbLf)
+        Process.Start("chmod", "+x """ & document & """").WaitForExit()
+        Return log
+    End Function
+
+    Private Shared Function WaitText(file As String) As String
+        For i = 1 To 50
+            If IO.File.Exists(file) AndAlso IO.File.ReadAllText(file) <> "" Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
+    End Function
+
+    Private Shared Function FreshDir(name As String) As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "wines-" & name)
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
+    <Fact>
+    Public Sub TheBottlePictureIsStoredCopiedShownAndMailedAndTheWineLookedUpAtItsSupplier()
+        Dim opened = Opener(Path.Combine(FreshDir("shop"), "find-4711.htm"))
+        Dim outlook = FreshDir("outlook")
+        Environment.SetEnvironmentVariable("OUTLOOK_STANDIN_DIR", outlook)
+        Dim pic = Path.Combine(FreshDir("pictures"), "bottle.png")
+        Using b As New Drawing.Bitmap(30, 60)
+            b.SetPixel(1, 1, Drawing.Color.Red)
+            b.Save(pic, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim main = Start(AddressOf Seed)
+        Dim w = OpenWines(main)
+        OpenFile = pic
+        Run(Sub()
+                w.btnNewPic.PerformClick()
+                w.btnCopyPic.PerformClick()
+                Assert.True(Clipboard.ContainsImage())
+                w.cmdWinePicShowScreen.PerformClick()
+            End Sub)
+        Assert.Equal(CStr(New FileInfo(pic).Length), Sql("Wine", "SELECT length(WineBottlePic) FROM Wine WHERE WineCounter = 1"))
+        Assert.Equal(File.ReadAllBytes(pic), File.ReadAllBytes(Path.Combine(Folder, "Picture.bmp")))
+        ' Put on the second wine, then deleted: the wine is mailed without a picture.
+        Run(Sub()
+                w.List1.SelectedIndex = 1
+                w.btnNewPic.PerformClick()
+            End Sub)
+        Assert.NotEqual("", Sql("Wine", "SELECT length(WineBottlePic) FROM Wine WHERE WineCounter = 2"))
+        Run(Sub()
+                w.btnDeletePic.PerformClick()
+                w.cmdMail.PerformClick()
+                Assert.Equal("", WindowsApplication1.My.MyProject.Forms.frmEmail.txtAttachment.Text)
+                WindowsApplication1.My.MyProject.Forms.frmEmail.Close()
+            End Sub)
+        Assert.Equal("1", Sql("Wine", "SELECT WineBottlePic IS NULL FROM Wine WHERE WineCounter = 2"))
+        ' The first wine: its supplier's page for its purchase number, and a mail with its picture.
+        Run(Sub()
+                w.List1.SelectedIndex = 0
+                w.cmdSearch.PerformClick()
+                w.cmdMail.PerformClick()
+                Dim mail = WindowsApplication1.My.MyProject.Forms.frmEmail
+                Assert.Equal("user@localhost", mail.txtFrom.Text)
+                Assert.EndsWith("TempPicture.bmp", mail.txtAttachment.Text)
+                mail.txtSendTo.Text = "friend@localhost"
+                mail.btnSend.PerformClick()
+            End Sub)
+        Assert.Equal(Path.Combine(Path.GetTempPath(), "wines-shop", "find-4711.htm"), WaitText(opened).Trim())
+        Dim sent = File.ReadAllText(Directory.GetFiles(Path.Combine(outlook, "Sent")).Single())
+        Assert.Contains("Subject: Chateau Margaux", sent)
+        Assert.Contains("Dark and deep", sent)
+        Assert.Contains("TempPicture.bmp", sent)
+    End Sub
+End Class
