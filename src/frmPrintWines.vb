@@ -435,6 +435,22 @@ Public Class frmPrintWines
     ''' </summary>
     Private Sub btnPrint_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
 
+        'Printing type for the document
+        Select Case True
+            Case Option1_1.Checked
+                strType = "Print all wines, one Country = " & cboCountry.Text
+            Case Option1_2.Checked
+                strType = "Print all wines, one Region = " & cboRegion.Text
+            Case Option1_3.Checked
+                strType = "Print all wines, one Brand = " & cboBrand.Text
+            Case Option1_4.Checked
+                strType = "Print all wines, one Type = " & cboType.Text
+            Case Option1_5.Checked
+                strType = "Print all wines"
+            Case Option1_6.Checked
+                strType = "Print the shown wine"
+        End Select
+
         'Output selected recordsets
         If Option2_0.Checked Then
             If Option1_1.Checked Then
@@ -492,22 +508,6 @@ Public Class frmPrintWines
                 WriteShownWine()
             End If
         End If
-
-        'Printing type for the document
-        Select Case iPrint
-            Case 2
-                strType = "Print all wines, one Country = " & cboCountry.Text
-            Case 3
-                strType = "Print all wines, one Region = " & cboRegion.Text
-            Case 4
-                strType = "Print all wines, one Brand = " & cboBrand.Text
-            Case 5
-                strType = "Print all wines, one Type = " & cboType.Text
-            Case 6
-                strType = "Print all wines"
-            Case 7
-                strType = "Print the shown wine"
-        End Select
 
         ' The form closes after a single print request, so mPD and its landscape setting are never
         ' reused.
@@ -831,7 +831,7 @@ Public Class frmPrintWines
             .ActiveWindow.Selection.Font.Size = 10
             .Selection.TypeText(rsLanguage2.Fields("Label11").Value & " " & rsWines.Fields("WineryName").Value)
             .Selection.TypeParagraph()
-            .Selection.TypeText(rsLanguage2.Fields("Label5").Value)
+            .Selection.TypeText(rsLanguage2.Fields("Label15").Value)
             .Selection.TypeParagraph()
             .Selection.TypeText(rsWineText.Fields("WineDescription").Value)
             .Selection.TypeParagraph()
@@ -893,6 +893,7 @@ Public Class frmPrintWines
         ' Fires at the start of every render, including each preview pass, so cPrint starts a
         ' fresh document each time.
         cPrint.pStartDoc()
+        rsWines.MoveFirst()
     End Sub
 
     Private Sub mPD_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles mPD.PrintPage

@@ -99,6 +99,17 @@ Public Class WineTests
         Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
     End Function
 
+    ' The newest document the Word stand-in wrote (it writes a visible one again once the program is idle).
+    Private Shared Function LastDoc(dir As String) As String()
+        Dim lines As String() = {}
+        For i = 1 To 50
+            Threading.Thread.Sleep(100)
+            lines = File.ReadAllLines(Directory.GetFiles(dir).OrderBy(Function(f) File.GetLastWriteTime(f)).Last())
+            If lines.Length > 0 Then Exit For
+        Next
+        Return lines
+    End Function
+
     Private Shared Function FreshDir(name As String) As String
         Dim dir = Path.Combine(Path.GetTempPath(), "wines-" & name)
         If Directory.Exists(dir) Then Directory.Delete(dir, True)
@@ -156,5 +167,63 @@ Public Class WineTests
         Assert.Contains("Subject: Chateau Margaux", sent)
         Assert.Contains("Dark and deep", sent)
         Assert.Contains("TempPicture.bmp", sent)
+    End Sub
+    <Fact>
+    Public Sub EachScopePrintsToThePreviewAndToWordAndTheShownWineGetsItsSheet()
+        Dim office = FreshDir("office")
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
+        Dim main = Start(Sub()
+                             Seed()
+                             Sql("Wine", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 80) " &
+                                 "INSERT INTO Wine (WineName, WineCountry, WineRegion, WineRegionID, WineType, WineBrand) SELECT 'Cru ' || i, 'France', 'Bordeaux', 1, 'Red', 'Rothschild' FROM n")
+                         End Sub)
+        Dim w = OpenWines(main)
+        ' Each scope: its check box, the pick, and the wines it prints.
+        Dim scopes = New(Box As Func(Of frmPrintWines, CheckBox), Pick As Action(Of frmPrintWines), Title As String, Wines As Integer)() {
+            (Function(p) p.Option1_1, Sub(p) p.cboCountry.Text = "Germany", "one Country = Germany", 1),
+            (Function(p) p.Option1_2, Sub(p) p.cboRegion.SelectedItem = "Bordeaux", "one Region = Bordeaux", 81),
+            (Function(p) p.Option1_3, Sub(p) p.cboBrand.Text = "Loosen", "one Brand = Loosen", 1),
+            (Function(p) p.Option1_4, Sub(p) p.cboType.Text = "Red", "one Type = Red", 81),
+            (Function(p) p.Option1_5, Sub(p) p.cboType.Text = "", "Print all wines", 82)}
+        Dim pages As New List(Of String)
+        For Each toWord In {True, False}
+            For Each s In scopes
+                PreviewPages.Clear()
+                Run(Sub() w.cmdPrint.PerformClick())
+                Dim p = Shown(Of frmPrintWines)()
+                Run(Sub()
+                        p.Option2_1.Checked = toWord
+                        p.Option2_0.Checked = Not toWord
+                        s.Box(p).Checked = True
+                        s.Pick(p)
+                        p.btnPrint.PerformClick()
+                    End Sub)
+                If toWord Then
+                    Dim doc = LastDoc(office)
+                    Assert.EndsWith(s.Title, doc(3))
+                    Assert.Equal(s.Wines, doc.SkipWhile(Function(l) l <> "[Body]").Count(Function(l) l.Contains(vbTab)))
+                Else
+                    pages.Add(String.Join(",", PreviewPages))
+                End If
+            Next
+        Next
+        ' A list longer than a page keeps its rows when printed from the preview.
+        Assert.Equal("1,1 2,2 1,1 2,2 2,2", String.Join(" ", pages))
+        ' The sheet of the wine shown.
+        PreviewPages.Clear()
+        For Each toWord In {False, True}
+            Run(Sub() w.cmdPrint.PerformClick())
+            Dim p = Shown(Of frmPrintWines)()
+            Run(Sub()
+                    p.Option2_1.Checked = toWord
+                    p.Option2_0.Checked = Not toWord
+                    p.Option1_6.Checked = True
+                    p.btnPrint.PerformClick()
+                End Sub)
+        Next
+        Assert.Equal("1,1", String.Join(",", PreviewPages))
+        Dim sheet = LastDoc(office)
+        Assert.Equal("Chateau Margaux (France)", sheet(1))
+        Assert.Equal({"Wine Description:", "Dark and deep"}, sheet.SkipWhile(Function(l) Not l.StartsWith("Wineyard")).Skip(1).Take(2))
     End Sub
 End Class
