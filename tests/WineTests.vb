@@ -226,4 +226,33 @@ Public Class WineTests
         Assert.Equal("Chateau Margaux (France)", sheet(1))
         Assert.Equal({"Wine Description:", "Dark and deep"}, sheet.SkipWhile(Function(l) Not l.StartsWith("Wineyard")).Skip(1).Take(2))
     End Sub
+    Private Shared Function Rows(grid As DataGridView) As String
+        Return String.Join(" ", grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value))
+    End Function
+
+    <Fact>
+    Public Sub TheStatisticCountsWinesPerTypeAndCountryAndTextsPerLanguage()
+        Dim main = Start(Sub()
+                             Seed()
+                             Sql("Wine", "INSERT INTO Wine (WineCounter, WineName, WineCountry, WineType) VALUES (3, 'Pinot Noir', 'France', 'Red');" &
+                                 "INSERT INTO WineText (WineCounter, WineLanguage) VALUES (3, 'Norwegian')")
+                         End Sub)
+        Dim w = OpenWines(main)
+        Run(Sub() w.cmdLanguage.PerformClick())
+        Dim stat = Shown(Of frmWineStatistic)()
+        Run(Sub()
+                Assert.Equal("3", w.cmdLanguage.Text)
+                Assert.Equal("Red=2 White=1 Sum:=3", Rows(stat.Grid1))
+                Assert.Equal("France=2 Germany=1 Sum:=3", Rows(stat.Grid2))
+                Assert.Equal("English=2 Norwegian=1 Sum:=3", Rows(stat.Grid3))
+            End Sub)
+    End Sub
+    <Fact>
+    Public Sub TheWinegrapeGlossaryOpensItsPage()
+        Dim main = Start()
+        Dim opened = Opener(Path.Combine(Folder, "GrapeGlossary.htm"))
+        Run(Sub() main.WinegrapeGlossaryToolStripMenuItem.PerformClick())
+        Assert.Equal(Path.Combine(Folder, "GrapeGlossary.htm"), WaitText(opened).Trim())
+        Assert.Empty(Messages)
+    End Sub
 End Class
