@@ -255,4 +255,37 @@ Public Class WineTests
         Assert.Equal(Path.Combine(Folder, "GrapeGlossary.htm"), WaitText(opened).Trim())
         Assert.Empty(Messages)
     End Sub
+    <Fact>
+    Public Sub WineTypesAndBrandsAreAddedRenamedAndDeleted()
+        Dim main = Start(AddressOf Seed)
+        OpenWines(main)
+        Run(Sub() main.WineTypeToolStripMenuItem.PerformClick())
+        Dim t = Child(Of frmWineType)()
+        Run(Sub()
+                Assert.Equal("Dessert,Fortified,Red,Rose,Sparkling,White", Names(t.List1))
+                t.List1.SelectedItem = "Rose"
+                t.TextBox1.Text = "Rosé"
+                t.btnNew.PerformClick()
+                t.TextBox1.Text = "Orange"
+                t.List1.Focus()
+                t.List1.SelectedItem = "Fortified"
+                t.btnDelete.PerformClick()
+                t.Close()
+            End Sub)
+        Assert.Equal("Dessert,Orange,Red,Rosé,Sparkling,White", Sql("Wine", "SELECT group_concat(WineType) FROM (SELECT WineType FROM WineType ORDER BY WineType)"))
+        Run(Sub() main.WineBrandToolStripMenuItem.PerformClick())
+        Dim b = Shown(Of frmWineBrand)()
+        Run(Sub()
+                Assert.Equal("Loosen,Rothschild", Names(b.List1))
+                b.txtDescription.Text = "Mosel estate"
+                b.btnNew.PerformClick()
+                b.txtBrand.Text = "Antinori"
+                b.List1.Focus()
+                b.txtDescription.Text = "Tuscany"
+                b.List1.SelectedItem = "Rothschild"
+                b.btnDelete.PerformClick()
+                b.Close()
+            End Sub)
+        Assert.Equal("Antinori|Tuscany,Loosen|Mosel estate", Sql("Wine", "SELECT group_concat(WineBrand || '|' || Description) FROM (SELECT * FROM WineBrand ORDER BY WineBrand)"))
+    End Sub
 End Class
