@@ -113,8 +113,8 @@ Public Class frmWineSupplier
             rsWineSupplier.Delete(ADODB.AffectEnum.adAffectCurrent)
 
             'Remove from list
-            List1.Items.RemoveAt(List1.SelectedIndex)
             List1_1.Items.RemoveAt(List1_1.SelectedIndex)
+            List1.Items.RemoveAt(List1.SelectedIndex)
 
         Else
             Exit Sub
@@ -140,6 +140,7 @@ Public Class frmWineSupplier
     Private Sub frmWineSupplier_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         'Close Database
         On Error Resume Next
+        UpdateFields()
         rsWineSupplier.Close()
         rsLanguage.Close()
         rsMyRec.Close()

@@ -288,4 +288,48 @@ Public Class WineTests
             End Sub)
         Assert.Equal("Antinori|Tuscany,Loosen|Mosel estate", Sql("Wine", "SELECT group_concat(WineBrand || '|' || Description) FROM (SELECT * FROM WineBrand ORDER BY WineBrand)"))
     End Sub
+    <Fact>
+    Public Sub SuppliersAreAddedEditedAndDeletedAndMailedAndTheirWebsiteOpened()
+        Dim outlook = FreshDir("outlook")
+        Environment.SetEnvironmentVariable("OUTLOOK_STANDIN_DIR", outlook)
+        Dim site = Path.Combine(FreshDir("site"), "vinhuset.htm")
+        Dim opened = Opener(site)
+        Dim main = Start(AddressOf Seed)
+        OpenWines(main)
+        Run(Sub() main.WineSuppliersToolStripMenuItem.PerformClick())
+        Dim s = Shown(Of frmWineSupplier)()
+        Run(Sub()
+                Assert.Equal("Vinhuset", s.TextBox1.Text)
+                s.TextBox5.Text = "shop@localhost"
+                s.TabControl1.SelectedTab = s.TabPage2
+                s.TextBox7.Text = site
+                s.btnConnectInternet.PerformClick()
+                s.TabControl1.SelectedTab = s.TabPage1
+                s.btnConnectMail.PerformClick()
+                Dim mail = WindowsApplication1.My.MyProject.Forms.frmEmail
+                mail.txtSubject.Text = "Order"
+                mail.btnSend.PerformClick()
+                s.btnNew.PerformClick()
+                s.TextBox1.Text = "Aaron Wines"
+                s.TextBox8.Text = "http://aaron.example/?q="
+                s.List1.SelectedIndex = 0
+                s.btnNew.PerformClick()
+                s.TextBox1.Text = "Zeta Cellars"
+                s.Close()
+            End Sub)
+        Assert.Equal(site, WaitText(opened).Trim())
+        Assert.StartsWith("To: shop@localhost", File.ReadAllText(Directory.GetFiles(Path.Combine(outlook, "Sent")).Single()))
+        Assert.Equal("Aaron Wines,Vinhuset,Zeta Cellars", Sql("Wine", "SELECT group_concat(SupplierName) FROM (SELECT * FROM WineSupplier ORDER BY SupplierName)"))
+        Assert.Equal("http://aaron.example/?q=|shop@localhost", Sql("Wine", "SELECT a.WineSearch1, v.SupplierEmail FROM WineSupplier a, WineSupplier v WHERE a.SupplierName = 'Aaron Wines' AND v.SupplierName = 'Vinhuset'"))
+        Run(Sub() main.WineSuppliersToolStripMenuItem.PerformClick())
+        s = Shown(Of frmWineSupplier)()
+        Run(Sub()
+                Assert.Equal("Aaron Wines,Vinhuset,Zeta Cellars", Names(s.List1))
+                s.List1.SelectedIndex = 1
+                s.btnDelete.PerformClick()
+                s.List1.SelectedIndex = 1
+                Assert.Equal("Zeta Cellars", s.TextBox1.Text)
+            End Sub)
+        Assert.Equal("Aaron Wines,Zeta Cellars", Sql("Wine", "SELECT group_concat(SupplierName) FROM (SELECT * FROM WineSupplier ORDER BY SupplierName)"))
+    End Sub
 End Class
