@@ -265,7 +265,7 @@ Public Class frmWineTips
         lstCategory1_1.Items.Clear()
         ' Selecting index 0 raises cboCategory0_SelectedIndexChanged, which loads that category's
         ' tips.
-        If LoadCategory() = True Then cboCategory0.SelectedIndex = 0
+        If LoadCategory() = True AndAlso cboCategory0.Items.Count > 0 Then cboCategory0.SelectedIndex = 0
 
     End Sub
     Private Sub frmWineTips_Activated(sender As System.Object, e As System.EventArgs) Handles MyBase.Activated

@@ -34,6 +34,10 @@ Public Class WineTests
         Return String.Join(",", list.Items.Cast(Of Object)())
     End Function
 
+    Private Shared Function Names2(list As ComboBox) As String
+        Return String.Join(",", list.Items.Cast(Of Object)())
+    End Function
+
     <Fact>
     Public Sub BrowseEditAddAndDeleteWines()
         Dim main = Start(AddressOf Seed)
@@ -331,5 +335,54 @@ Public Class WineTests
                 Assert.Equal("Zeta Cellars", s.TextBox1.Text)
             End Sub)
         Assert.Equal("Aaron Wines,Zeta Cellars", Sql("Wine", "SELECT group_concat(SupplierName) FROM (SELECT * FROM WineSupplier ORDER BY SupplierName)"))
+    End Sub
+    <Fact>
+    Public Sub WineTipsAndTheirCategoriesAreKeptPrintedAndMailed()
+        Dim office = FreshDir("office")
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
+        Dim main = Start(AddressOf Seed)
+        OpenWines(main)
+        Run(Sub() main.WineTipsToolStripMenuItem.PerformClick())
+        Dim t = Shown(Of frmWineTips)()
+        Run(Sub()
+                t.TabControl1.SelectedTab = t.TabPage2
+                t.cboLanguage2.SelectedItem = "English"
+                For Each c In {"Storage", "Servng"}
+                    t.btnNewCategory.PerformClick()
+                    t.txtCategory.Text = c
+                    t.List2.SelectedIndex = t.List2.Items.Count - 1
+                Next
+                t.txtCategory.Text = "Serving"
+                t.List2.SelectedIndex = 0
+                Assert.Equal("Storage", t.txtCategory.Text)
+                t.btnDeleteCategory.PerformClick()
+                t.TabControl1.SelectedTab = t.TabPage1
+                t.cboLanguage0.SelectedItem = "Norwegian"
+                t.cboLanguage0.SelectedItem = "English"
+                Assert.Equal("Serving", Names2(t.cboCategory0))
+                t.btnNew.PerformClick()
+                t.TextBox1.Text = "Decant young reds"
+                t.List1.Focus()
+                t.TextBox2.Text = "Sommelier"
+                t.TextBox3.Text = "An hour before serving."
+                t.btnMail.PerformClick()
+                t.btnPrint.PerformClick()
+                Dim mail = WindowsApplication1.My.MyProject.Forms.frmEmail
+                Assert.Equal("Decant young reds", mail.txtSubject.Text)
+                Assert.Contains("An hour before serving.", mail.txtBody.Text)
+                mail.Close()
+                t.Close()
+            End Sub)
+        Assert.Equal("English|Serving", Sql("Wine", "SELECT group_concat(Language || '|' || CategoryText) FROM WineTipsCategory"))
+        Assert.Equal("English|Serving|1|Decant young reds|Sommelier|An hour before serving.", Sql("Wine", "SELECT Language, CategoryText, CategoryNo = (SELECT CategoryNo FROM WineTipsCategory), TipsName, TipSource, TipsText FROM WineTips"))
+        Assert.Contains("An hour before serving.", LastDoc(office))
+        Run(Sub() main.WineTipsToolStripMenuItem.PerformClick())
+        t = Shown(Of frmWineTips)()
+        Run(Sub()
+                Assert.Equal("Decant young reds", t.TextBox1.Text)
+                t.btnDelete.PerformClick()
+                Assert.Equal(0, t.List1.Items.Count)
+            End Sub)
+        Assert.Equal("0", Sql("Wine", "SELECT count(*) FROM WineTips"))
     End Sub
 End Class
