@@ -54,7 +54,11 @@ Public Module Program
                 For pass = 1 To 2
                     Dim c As New Drawing.Printing.PreviewPrintController
                     doc.PrintController = c
-                    doc.Print()
+                    Try
+                        doc.Print()
+                    Catch ex As Exception
+                        Messages.Add(ex.ToString())
+                    End Try
                     PreviewPages.Add(c.GetPreviewPageInfo().Length)
                 Next
                 f.Close()
