@@ -218,6 +218,7 @@ err_:
         Response = MsgBox(Msg, style, title)
         If Response = vbYes Then
             rsWineStock.Delete(AffectEnum.adAffectCurrent)
+            SelectAll()
             LoadList1()
             ' Raises List1_SelectedIndexChanged, which loads the first entry. On an empty list the
             ' error is swallowed.
@@ -420,10 +421,11 @@ err_:
     ''' </summary>
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         On Error Resume Next
+        SelectAll()
         With rsWineStock
             .AddNew()
             .Fields("WineName").Value = "???"
-            .Fields("PurchaseDate").Value = Format(Now, "dd.MM.yyyy")
+            .Fields("PurchaseDate").Value = Format(Now, m_strDateFormat)
             .Fields("StockNumber").Value = 1
             .Update()
             .MoveLast()
@@ -553,6 +555,7 @@ err_:
 
         ' init   
         cPrint.pStartDoc()
+        rsWineStock.MoveFirst()
 
     End Sub
 

@@ -385,4 +385,51 @@ Public Class WineTests
             End Sub)
         Assert.Equal("0", Sql("Wine", "SELECT count(*) FROM WineTips"))
     End Sub
+    <Fact>
+    Public Sub StockEntriesAreKeptAndPrintedShownOrAllToThePreviewAndToWord()
+        Dim office = FreshDir("office")
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
+        Dim main = Start(Sub()
+                             Seed()
+                             Sql("Wine", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 150) " &
+                                 "INSERT INTO WineStock (WineName, WineType, WineCountry, StockNumber, StockLocation, PurchaseDate) SELECT 'Vin ' || (100 + i), 'Red', 'France', i, 'Cellar', '2026-01-15' FROM n")
+                         End Sub)
+        OpenWines(main)
+        Run(Sub() main.WineStockToolStripMenuItem.PerformClick())
+        Dim s = Shown(Of frmWineStock)()
+        Run(Sub()
+                Assert.Equal(150, s.List1.Items.Count)
+                Assert.Equal("Vin 101", s.cboWine.Text)
+                s.btnNew.PerformClick()
+                Assert.Equal(151, s.List1.Items.Count)
+                s.List1.SelectedItem = "???"
+                s.cboWine.SelectedItem = "Riesling Kabinett"
+                Assert.Equal("White", s.cboType.Text)
+                s.Text3.Text = "12"
+                s.Text5.Text = "For the summer"
+                s.List1.SelectedItem = "Vin 101"
+                s.btnDelete.PerformClick()
+                s.List1.SelectedItem = "Riesling Kabinett"
+            End Sub)
+        Assert.Equal("White|Germany|12|For the summer", Sql("Wine", "SELECT WineType, WineCountry, StockNumber, Note FROM WineStock WHERE WineName = 'Riesling Kabinett'"))
+        Assert.Equal("0", Sql("Wine", "SELECT count(*) FROM WineStock WHERE WineName = 'Vin 101'"))
+        ' The entry shown, then all, each to the preview and to Word.
+        For Each all In {False, True}
+            For Each toPrinter In {True, False}
+                Run(Sub()
+                        s.btnPrint.PerformClick()
+                        s.RadioButton2.Checked = all
+                        s.RadioButton1.Checked = Not all
+                        s.CheckBox1.Checked = toPrinter
+                        s.btnPrintStock.PerformClick()
+                    End Sub)
+                If Not toPrinter Then
+                    Dim doc = LastDoc(office)
+                    If all Then Assert.Equal(150, doc.Count(Function(l) l.Contains("Cellar") OrElse l.StartsWith("Riesling Kabinett" & vbTab)))
+                    If Not all Then Assert.Contains("For the summer", doc)
+                End If
+            Next
+        Next
+        Assert.Equal("1,1,2,2", String.Join(",", PreviewPages))
+    End Sub
 End Class
