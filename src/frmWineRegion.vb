@@ -324,7 +324,7 @@ Public Class frmWineRegion
 
     Private Sub btnDeletePic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeletePic.Click
         With rsWineRegion
-            .Fields("RegionMap").Value = ""
+            .Fields("RegionMap").Value = DBNull.Value
             .Update()
         End With
         Picture1.Image = Nothing

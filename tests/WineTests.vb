@@ -432,4 +432,41 @@ Public Class WineTests
         Next
         Assert.Equal("1,1,2,2", String.Join(",", PreviewPages))
     End Sub
+    <Fact>
+    Public Sub WineRegionsAreAddedRenamedMappedDescribedAndDeleted()
+        Dim pic = Path.Combine(FreshDir("maps"), "map.png")
+        Using b As New Drawing.Bitmap(40, 20)
+            b.Save(pic, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Dim main = Start(AddressOf Seed)
+        OpenWines(main)
+        Run(Sub() main.WineRegionToolStripMenuItem.PerformClick())
+        Dim r = Child(Of frmWineRegion)()
+        OpenFile = pic
+        Run(Sub()
+                r.cboCountry.SelectedItem = "France"
+                Assert.Equal("Bordeaux", Names(r.List1))
+                r.btnNew.PerformClick()
+                r.Text1.Text = "Loire"
+                r.List1.Focus()
+                Assert.Equal("Bordeaux,Loire", Names(r.List1))
+                r.btnNewLanguage.PerformClick()
+                r.Text2.Text = "Chenin country"
+                r.btnOpenPic.PerformClick()
+                r.List1.SelectedItem = "Bordeaux"
+                r.Text1.Text = "Bordeaux Rive Gauche"
+                r.btnOpenPic.PerformClick()
+                r.btnDeletePic.PerformClick()
+                r.List1.SelectedIndex = 1
+                Assert.Equal("Chenin country", r.Text2.Text)
+                Assert.NotNull(r.Picture1.Image)
+            End Sub)
+        Assert.Equal("Bordeaux Rive Gauche|France|1,Loire|France|0", Sql("Wine", "SELECT group_concat(WineRegion || '|' || WineCountry || '|' || (RegionMap IS NULL)) FROM WineRegion WHERE WineCountry = 'France'"))
+        Assert.Equal("English|Chenin country", Sql("Wine", "SELECT Descriptionlanguage, Description FROM WineRegionDescription WHERE LineCounter = (SELECT LineCounter FROM WineRegion WHERE WineRegion = 'Loire')"))
+        Run(Sub()
+                r.btnDelete.PerformClick()
+                r.Close()
+            End Sub)
+        Assert.Equal("Bordeaux Rive Gauche|0", Sql("Wine", "SELECT group_concat(WineRegion), (SELECT count(*) FROM WineRegionDescription) FROM WineRegion WHERE WineCountry = 'France'"))
+    End Sub
 End Class
