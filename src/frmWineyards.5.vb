@@ -129,6 +129,7 @@ GoToExit:
 	Private Sub btnNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnNew.Click
 		
 		On Error Resume Next
+		UpdateWinery()
 		
 		With rsWineyards
 			.AddNew()

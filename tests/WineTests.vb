@@ -469,4 +469,44 @@ Public Class WineTests
             End Sub)
         Assert.Equal("Bordeaux Rive Gauche|0", Sql("Wine", "SELECT group_concat(WineRegion), (SELECT count(*) FROM WineRegionDescription) FROM WineRegion WHERE WineCountry = 'France'"))
     End Sub
+    <Fact>
+    Public Sub WineyardsAreBrowsedKeptMailedOpenedAndShowTheirWines()
+        Dim site = Path.Combine(FreshDir("winery"), "margaux.htm")
+        Dim opened = Opener(site)
+        Dim main = Start(Sub()
+                             Seed()
+                             Sql("Wine", "INSERT INTO Wineyards (WineryCounter, WineryCountry, WineRegion, WineRegionID, WineryName, WineryEmail, WineryInternet) VALUES (1, 'France', 'Bordeaux', 1, 'Margaux Estate', 'estate@localhost', '" & site & "');" &
+                                 "UPDATE Wine SET WineryName = 'Margaux Estate', WineryNameID = 1 WHERE WineCounter = 1")
+                         End Sub)
+        Dim w = OpenWines(main)
+        Run(Sub() main.WineyardsToolStripMenuItem.PerformClick())
+        Dim y = Shown(Of frmWineyards)()
+        Run(Sub()
+                y.cboCountry.SelectedItem = "France"
+                Assert.Equal("Margaux Estate", Names(y.List1))
+                Assert.Equal("Chateau Margaux", Names(y.List3))
+                y.txtYard3.Text = "Paul Pontallier"
+                y.btnConnectInternet.PerformClick()
+                y.btnConnectMail.PerformClick()
+                Assert.Equal("estate@localhost", WindowsApplication1.My.MyProject.Forms.frmEmail.txtSendTo.Text)
+                WindowsApplication1.My.MyProject.Forms.frmEmail.Close()
+                y.btnNew.PerformClick()
+                y.txtYard0.Text = "Chateau Latour"
+                y.List1.Focus()
+                Assert.Equal("Margaux Estate,Chateau Latour", Names(y.List1))
+                y.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal(site, WaitText(opened).Trim())
+        Assert.Equal("Paul Pontallier|Margaux Estate,Chateau Latour", Sql("Wine", "SELECT (SELECT WineryContact FROM Wineyards WHERE WineryCounter = 1), group_concat(WineryName) FROM Wineyards WHERE WineRegionID = 1"))
+        Run(Sub()
+                y.List1.SelectedIndex = 1
+                y.btnDelete.PerformClick()
+                Assert.Equal("Margaux Estate", Names(y.List1))
+                y.Tab1.SelectedTab = y.TabPage5
+                y.List3.SelectedIndex = 0
+                Clicked(y.List3)
+                Assert.Equal("Chateau Margaux", w.Text1.Text)
+            End Sub)
+        Assert.Equal("Margaux Estate", Sql("Wine", "SELECT group_concat(WineryName) FROM Wineyards"))
+    End Sub
 End Class
