@@ -509,4 +509,36 @@ Public Class WineTests
             End Sub)
         Assert.Equal("Margaux Estate", Sql("Wine", "SELECT group_concat(WineryName) FROM Wineyards"))
     End Sub
+    <Fact>
+    Public Sub WineyardsPrintThisOrAllToThePreviewAndToWord()
+        Dim office = FreshDir("office")
+        Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
+        Dim main = Start(Sub()
+                             Seed()
+                             Sql("Wine", "INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName, WineryContact) VALUES ('France', 'Bordeaux', 1, 'Margaux Estate', 'Paul Pontallier'), ('Germany', 'Mosel', 2, 'Weingut Loosen', 'Ernst Loosen')")
+                         End Sub)
+        OpenWines(main)
+        Run(Sub() main.WineyardsToolStripMenuItem.PerformClick())
+        Dim y = Shown(Of frmWineyards)()
+        Dim docs As New List(Of String)
+        For Each all In {False, True}
+            For Each toPrinter In {True, False}
+                Run(Sub()
+                        y.cboCountry.SelectedItem = "France"
+                        y.btnPrint.PerformClick()
+                        y.Option1.Checked = all
+                        y.Option0.Checked = Not all
+                        y.Option3.Checked = Not toPrinter
+                        y.Option2.Checked = toPrinter
+                        y.btnStartPrinting.PerformClick()
+                    End Sub)
+                If Not toPrinter Then docs.Add(String.Join("|", LastDoc(office)))
+            Next
+        Next
+        Assert.Equal("1,1,1,1", String.Join(",", PreviewPages))
+        Assert.Contains("Paul Pontallier", docs(0))
+        Assert.DoesNotContain("Weingut Loosen", docs(0))
+        Assert.Contains("Margaux Estate" & vbTab & "France", docs(1))
+        Assert.Contains("Weingut Loosen" & vbTab & "Germany", docs(1))
+    End Sub
 End Class
