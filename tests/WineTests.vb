@@ -541,4 +541,24 @@ Public Class WineTests
         Assert.Contains("Margaux Estate" & vbTab & "France", docs(1))
         Assert.Contains("Weingut Loosen" & vbTab & "Germany", docs(1))
     End Sub
+    <Fact>
+    Public Sub TheWineyardOfAWineIsShownWithItsRegionsAndItsOwnText()
+        Dim main = Start(Sub()
+                             Seed()
+                             Sql("Wine", "INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName, WineryDescription) VALUES ('France', 'Bordeaux', 1, 'Margaux Estate', 'First growth since 1855');" &
+                                 "INSERT INTO WineRegionDescription (LineCounter, Descriptionlanguage, Description) VALUES (1, 'English', 'Gravel and Cabernet'), (1, 'Norwegian', 'Grus og Cabernet')")
+                         End Sub)
+        Dim w = OpenWines(main)
+        Run(Sub()
+                w.cmdWinery.PerformClick()
+                Clicked(w.cboRegion_1)
+                Assert.Equal("Margaux Estate", w.cboWineyard.Text)
+                w.btnShow.PerformClick()
+            End Sub)
+        Dim show = Shown(Of frmWineyardShow)()
+        Run(Sub()
+                Assert.Equal("Gravel and Cabernet", show.Text0.Text)
+                Assert.Equal("First growth since 1855", show.Text1.Text)
+            End Sub)
+    End Sub
 End Class
