@@ -11,6 +11,8 @@ Public Module Program
     Public Answer As DialogResult = DialogResult.Yes
     ''' <summary>The page count of each print preview the code showed, in order.</summary>
     Public ReadOnly Previews As New List(Of Integer)
+    ''' <summary>The page count of each of those previews printed from the preview.</summary>
+    Public ReadOnly Reprints As New List(Of Integer)
     ''' <summary>Pages the last print preview rendered (-1 before one is shown).</summary>
     Public ReadOnly Property PreviewPages As Integer
         Get
@@ -87,6 +89,15 @@ Public Module Program
                     GetType(PrintPreviewControl).GetMethod("GeneratePreview", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(preview, Nothing)
                 End If
                 Previews.Add(CType(pages.GetValue(preview), Array).Length)
+                ' Then printed from the preview, as its print button does.
+                Dim printed As New Drawing.Printing.PreviewPrintController
+                preview.Document.PrintController = printed
+                Try
+                    preview.Document.Print()
+                Catch ex As Exception
+                    Messages.Add(ex.ToString())
+                End Try
+                Reprints.Add(printed.GetPreviewPageInfo().Length)
                 f.DialogResult = DialogResult.Cancel
             End If
         Next
@@ -129,6 +140,7 @@ Public Module Program
             End Sub)
         Messages.Clear()
         Previews.Clear()
+        Reprints.Clear()
         Answer = DialogResult.Yes
         For Each f In Directory.GetFiles(Path.Combine(Folder, "pristine"))
             File.Copy(f, Path.Combine(Folder, Path.GetFileName(f)), True)
