@@ -30,12 +30,9 @@ Public Class WineTests
         Return Shown(Of frmWines)()
     End Function
 
-    Private Shared Function Names(list As ListBox) As String
-        Return String.Join(",", list.Items.Cast(Of Object)())
-    End Function
-
-    Private Shared Function Names2(list As ComboBox) As String
-        Return String.Join(",", list.Items.Cast(Of Object)())
+    ' The items of a list or combo box.
+    Private Shared Function Names(list As Object) As String
+        Return String.Join(",", CType(list.Items, Collections.IEnumerable).Cast(Of Object)())
     End Function
 
     <Fact>
@@ -84,6 +81,7 @@ Public Class WineTests
             End Sub)
         Assert.Equal("Chateau Margaux,Spätlese Trocken|English", Sql("Wine", "SELECT group_concat(WineName), (SELECT group_concat(WineLanguage) FROM WineText WHERE WineCounter = 3) FROM Wine"))
     End Sub
+
     ' Mono 6.8's shell start (Process.Start of a document or URL) finds xdg-open but never starts it;
     ' it runs the document itself when that is executable. So what a job opens is made a script that
     ' writes down its own path into opened.txt beside it.
@@ -359,7 +357,7 @@ Public Class WineTests
                 t.TabControl1.SelectedTab = t.TabPage1
                 t.cboLanguage0.SelectedItem = "Norwegian"
                 t.cboLanguage0.SelectedItem = "English"
-                Assert.Equal("Serving", Names2(t.cboCategory0))
+                Assert.Equal("Serving", Names(t.cboCategory0))
                 t.btnNew.PerformClick()
                 t.TextBox1.Text = "Decant young reds"
                 t.List1.Focus()
