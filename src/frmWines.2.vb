@@ -124,6 +124,8 @@ Partial Public Class frmWines
             Me.WindowState = FormWindowState.Maximized
 
             MDIRecipe.WineMenu.Enabled = True
+            ' Mono activates a maximized MDI child before its Load: that activation runs here.
+            If MdiParent IsNot Nothing AndAlso MdiParent.ActiveMdiChild Is Me Then frmWines_Activated(Me, EventArgs.Empty)
 
         Catch ex As Exception
 

@@ -13,11 +13,11 @@ Public Class WineTests
             "(1, 1, 'English', 'Dark and deep', 500, 'EUR', 1, 'Vinhuset', '4711'), (2, 2, 'English', 'Fresh', 20, 'EUR', 0, '', '')")
     End Sub
 
-    ' The window just opened, activated as a window manager would on Show (Xvfb runs none).
+    ' The window just opened, once the window manager has activated it.
     Private Shared Function Shown(Of T As Form)() As T
-        Dim f = Child(Of T)()
-        Run(Sub() GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
-        Return f
+        Threading.Thread.Sleep(300)
+        Run(Sub() Application.DoEvents())
+        Return Child(Of T)()
     End Function
 
     ' A click on a list (setting SelectedIndex raises no Click).
