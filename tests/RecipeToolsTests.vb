@@ -355,6 +355,29 @@ Public Class RecipeToolsTests
         Assert.Equal("0|0|1|Lato|URW Gothic", Sql("Recipe_English", "SELECT UseDefault, UseWord, UseHTML, FontNameFront, FontNameIn FROM Cookbook"))
     End Sub
 
+    <Fact>
+    Public Sub ACookbookWithFrontAndWatermarkPicturesIsPrintedToWord()
+        Dim office = OfficeDir()
+        Dim picture = Path.Combine(Path.GetTempPath(), "RecipeToolsTests-cookbook.bmp")
+        File.WriteAllBytes(picture, PictureBytes())
+        Dim main = OpenRecipes()
+        Run(Sub() main.CookbookStripMenuItem1.PerformClick())
+        Dim book = Shown(Of frmCookbook)()
+        FileToOpen = picture
+        Run(Sub()
+                book.cmdOpen_0.PerformClick()
+                book.cmdOpen_1.PerformClick()
+                book.Option1_0.PerformClick()
+                book.Option2_1.PerformClick()
+                book.btnPrint.PerformClick()
+            End Sub)
+        Assert.Equal(PictureBytes().Length & "|" & PictureBytes().Length, Sql("Recipe_English", "SELECT length(FrontPicture), length(WatermarkPicture) FROM Cookbook"))
+        Dim doc = WordText(office, "Sole Meuniere")
+        Assert.Contains("My Cookbook", doc)
+        Assert.Contains("Fish Pie", doc)
+        Assert.Contains("Lasagne", doc)
+    End Sub
+
     ' The mail the SMTP server received with this line.
     Private Function MailWith(line As String) As String
         Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
