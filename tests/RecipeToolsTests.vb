@@ -378,6 +378,26 @@ Public Class RecipeToolsTests
         Assert.Contains("Lasagne", doc)
     End Sub
 
+    <Fact>
+    Public Sub ARecipeFromAnHtmlFileIsSavedWithItsPicture()
+        Dim picture = Path.Combine(Path.GetTempPath(), "RecipeToolsTests-html.bmp")
+        File.WriteAllBytes(picture, PictureBytes())
+        Dim main = OpenRecipes()
+        Run(Sub() main.HTMLToolStripMenuItem1.PerformClick())
+        Dim html = Shown(Of frmImportHTML)()
+        Run(Sub()
+                html.txtName.Text = "Leek Soup"
+                html.cboCountry.SelectedItem = "England"
+                html.cboType.SelectedItem = "Soups"
+                html.txtIngredients.Text = "leeks, potatoes"
+                html.txtServes.Text = "4"
+                html.txtPicturePath.Text = picture
+                html.cmdSave.PerformClick()
+            End Sub)
+        Assert.Equal("4|England|Soups|2|leeks, potatoes|4", Sql("Recipe_English", "SELECT RecipeCounter, RecipeCountry, RecipeType, RecipeTypeCounter, Ingredients, Serves FROM Recipe WHERE Name = 'Leek Soup'"))
+        Assert.Equal("4|" & PictureBytes().Length, Sql("RecipePictures_English", "SELECT RecipeCounter, length(Picture) FROM RecipePictures"))
+    End Sub
+
     ' The mail the SMTP server received with this line.
     Private Function MailWith(line As String) As String
         Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
