@@ -15,11 +15,11 @@ Public Class RecipeToolsTests
         Return main
     End Function
 
-    ' The window just opened, activated as a window manager would on Show (Xvfb runs none).
+    ' The window just opened, once the window manager has activated it.
     Private Function Shown(Of T As Form)() As T
-        Dim f = Child(Of T)()
-        Run(Sub() Raise(f, "OnActivated"))
-        Return f
+        Threading.Thread.Sleep(300)
+        Run(Sub() Application.DoEvents())
+        Return Child(Of T)()
     End Function
 
     ' Raises an event the user causes with the mouse (a click on a list item, ...).
