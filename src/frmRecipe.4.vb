@@ -123,7 +123,7 @@ Partial Public Class frmRecipe
                 If IsPicture = False Then
                     .txtAttachment.Text = ""
                 Else
-                    Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+                    Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
                     .txtAttachment.Text = My.Application.Info.DirectoryPath & "\TempPicture.bmp"
                 End If
                 .Show()

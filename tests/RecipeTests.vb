@@ -371,8 +371,7 @@ Public Class RecipeTests
         Assert.Contains("Mail Send !", Messages.Last())
         Dim sent = Directory.GetFiles(Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")).Select(Function(m) File.ReadAllText(m)).Where(Function(m) m.Contains(name)).Single()
         Assert.Contains("leeks, potatoes", sent)
-        ' The picture is not attached on Mono: Image.Save(path with "\") is native (libgdiplus), which
-        ' MONO_IOMAP does not map, so TempPicture.bmp lands beside the program folder (frmRecipe.4.vb:249).
+        Assert.Contains("filename=TempPicture.bmp", sent)
     End Sub
 
     <Fact>
