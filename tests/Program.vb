@@ -23,8 +23,10 @@ Public Module Program
     Public FileToOpen As String
     Private ReadOnly Ready As New ManualResetEvent(False)
     Private Waiting As Form
-    Private Clicking As Boolean
+    Private Clicking As Form
     Private Ui As Control
+    ' Set when a step did not end in time: the windows are stuck, so the tests after it fail at once.
+    Private Stuck As String
 
     ' Started on first use, not from the module's initialiser, which the UI thread would wait for.
     Private Sub EnsureStarted()
@@ -33,7 +35,7 @@ Public Module Program
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True
         t.Start()
-        Ready.WaitOne()
+        If Not Ready.WaitOne(TimeSpan.FromMinutes(1)) Then Stuck = "the windows' thread did not start"
     End Sub
 
     Private Sub Loop_()
@@ -66,14 +68,14 @@ Public Module Program
                     GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog).Text = FileToOpen
                 End If
                 ' Clicked after this tick, so that a message box the click shows is answered by the next.
-                If Not Clicking Then
-                    Clicking = True
+                If Clicking IsNot f Then
+                    Clicking = f
                     f.BeginInvoke(New Action(Sub()
                                                  CType(f.AcceptButton, Button).PerformClick()
                                                  ' Mono's PrintDialog leaves its printer controller on the document (Windows does not),
                                                  ' so a print preview after it would send the pages to the printer instead of showing them.
                                                  If TypeOf dialog Is PrintDialog Then CType(dialog, PrintDialog).Document.PrintController = Nothing
-                                                 Clicking = False
+                                                 If Clicking Is f Then Clicking = Nothing
                                              End Sub))
                 End If
             ElseIf TypeOf f Is PrintPreviewDialog Then
@@ -107,14 +109,27 @@ Public Module Program
     Public Sub Run(action As Action)
         Dim failure As Exception = Nothing
         EnsureStarted()
-        Ui.Invoke(Sub()
-                      Try
-                          action()
-                          Application.DoEvents()
-                      Catch ex As Exception
-                          failure = ex
-                      End Try
-                  End Sub)
+        If Stuck IsNot Nothing Then Throw New TimeoutException(Stuck)
+        Dim stepOf As Action = Sub()
+                                   Try
+                                       action()
+                                       Application.DoEvents()
+                                   Catch ex As Exception
+                                       failure = ex
+                                   End Try
+                               End Sub
+        ' A step within a step runs at once.
+        If Not Ui.InvokeRequired Then
+            stepOf()
+            If failure IsNot Nothing Then Throw failure
+            Return
+        End If
+        Dim done = Ui.BeginInvoke(stepOf)
+        If Not done.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(2)) Then
+            Stuck = "a step did not end within two minutes; open windows: " &
+                String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name & " '" & f.Text & "'"))
+            Throw New TimeoutException(Stuck)
+        End If
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
