@@ -28,21 +28,6 @@ Public Class CigarTests
         Run(Sub() tick.Start())
     End Sub
 
-    ' The SMTP sink on localhost:25 writes each mail it takes as a file.
-    Private Shared Function Mail(text As String) As String
-        Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
-        For i = 1 To 50
-            If Directory.Exists(dir) Then
-                For Each f In Directory.GetFiles(dir)
-                    Dim m = File.ReadAllText(f)
-                    If m.Contains(text) Then Return m
-                Next
-            End If
-            Threading.Thread.Sleep(100)
-        Next
-        Return ""
-    End Function
-
     ' Opens a screen of the Cigars menu, which shows while the cigar window is open.
     Private Shared Function OpenFromMenu(Of T As Form)(item As Func(Of MDIRecipe, ToolStripMenuItem), Optional again As Boolean = False, Optional prepare As Action = Nothing) As T
         Dim main = WindowsApplication1.My.MyProject.Forms.MDIRecipe
@@ -245,7 +230,7 @@ Public Class CigarTests
                 mail.txtSubject.Text = "A cigar tip"
                 mail.btnSend.PerformClick()
             End Sub)
-        Dim sent = Mail(text)
+        Dim sent = Mails(text).Single()
         Assert.Contains("Tip Name: Humidity", sent)
         Assert.Contains("friend@example.com", sent)
     End Sub
@@ -321,13 +306,7 @@ Public Class CigarTests
     End Function
 
     Private Shared Function Other(statement As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & Path.Combine(Path.GetTempPath(), "CigarTests-other", "Cigars.accdb") & """") With {
-            .RedirectStandardInput = True, .RedirectStandardOutput = True, .UseShellExecute = False})
-        p.StandardInput.WriteLine(statement)
-        p.StandardInput.Close()
-        Dim output = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return output.Trim()
+        Return Sql(Path.Combine(Path.GetTempPath(), "CigarTests-other", "Cigars"), statement)
     End Function
 
     <Fact>

@@ -7,12 +7,6 @@ Public Class CoreTests
             "(1, 2, 'Food Recipes', 'Cooking Tips', 'English', 'USA', 'Tips Site', 'http://food.example/tips', 0, NULL)")
     End Sub
 
-    ' The window just opened, once the window manager has activated it.
-    Private Shared Function Shown(Of T As Form)() As T
-        Threading.Thread.Sleep(300)
-        Run(Sub() Application.DoEvents())
-        Return Child(Of T)()
-    End Function
 
     ' Mono's shell start (Process.Start of a document) runs the document itself when it is
     ' executable; Mono 6.8 finds xdg-open but never starts it. So the document a job opens is made
@@ -22,7 +16,7 @@ Public Class CoreTests
     Private Shared Sub Opener(document As String)
         File.Delete(ShellLog)
         File.WriteAllText(document, "#!/bin/sh" & vbLf & "echo ""$0"" >> """ & ShellLog & """" & vbLf)
-        Process.Start("chmod", "+x """ & document & """").WaitForExit()
+        Process.Start("chmod", "+x """ & document & """").WaitForExit(10000)
     End Sub
 
     Private Shared Function Opened() As String
@@ -256,21 +250,6 @@ Public Class CoreTests
         Assert.Empty(Messages)
     End Sub
 
-    ' The SMTP sink on localhost:25 writes each mail it takes as a file.
-    Private Shared Function Mail(text As String) As String
-        Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
-        For i = 1 To 50
-            If Directory.Exists(dir) Then
-                For Each f In Directory.GetFiles(dir)
-                    Dim m = File.ReadAllText(f)
-                    If m.Contains(text) Then Return m
-                Next
-            End If
-            Threading.Thread.Sleep(100)
-        Next
-        Return ""
-    End Function
-
     <Fact>
     Public Sub MailToTheSupplierArrives()
         Dim text = "Please add a wine cellar " & Guid.NewGuid().ToString("N")
@@ -281,7 +260,7 @@ Public Class CoreTests
                 writer.Tex1.Text = text
                 writer.btnSend.PerformClick()
             End Sub)
-        Dim m = Mail(text)
+        Dim m = Mails(text).Single()
         Assert.Contains("support@localhost", m)
         Assert.Contains("Mail from a TheGoodLife_Net user", m)
         Assert.Contains(Messages, Function(x) x.EndsWith("Mail Send !"))
@@ -382,7 +361,7 @@ Public Class CoreTests
                 form.txtLastName.Text = "Hansen"
                 form.btnSend.PerformClick()
             End Sub)
-        Dim m = Mail(name)
+        Dim m = Mails(name).Single()
         Assert.Contains("TheGoodLife_Net Registration Application", m)
         Assert.Contains("Hansen", m)
         Assert.Contains("Bergen", m)

@@ -139,7 +139,7 @@ Public Class DrinkTests
                 mail.btnSend.PerformClick()
             End Sub)
         Assert.Contains(Messages, Function(m) m.Contains("Mail Send !"))
-        Dim text = Written("/tmp/thegoodlife-mail/new", name)
+        Dim text = Mails(name).Single()
         Assert.Contains("friend@localhost", text)
         Assert.Contains("4 cl gin", text)
     End Sub
@@ -305,7 +305,7 @@ Public Class DrinkTests
                 mail.txtSendTo.Text = "friend@localhost"
                 mail.btnSend.PerformClick()
             End Sub)
-        Assert.Contains("Put it in the freezer.", Written("/tmp/thegoodlife-mail/new", name))
+        Assert.Contains("Put it in the freezer.", Mails(name).Single())
         ' Delete the tip, then the category.
         Run(Sub() tips.cmdDelete.PerformClick())
         Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinkTips"))

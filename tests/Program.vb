@@ -24,6 +24,7 @@ Public Module Program
     Private ReadOnly Ready As New ManualResetEvent(False)
     Private Waiting As Form
     Private Clicking As Form
+    Private Previewing As Form
     Private Ui As Control
     ' Set when a step did not end in time: the windows are stuck, so the tests after it fail at once.
     Private Stuck As String
@@ -50,6 +51,8 @@ Public Module Program
 
     ' Message boxes are modal: each is read and answered so that the job goes on.
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
+        ' A preview is read once the pages it is making are done (no message box open).
+        Dim busy = Application.OpenForms.Cast(Of Form)().Any(Function(x) x.GetType().Name = "MessageBoxForm")
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
                 Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -78,31 +81,37 @@ Public Module Program
                                                  If Clicking Is f Then Clicking = Nothing
                                              End Sub))
                 End If
-            ElseIf TypeOf f Is PrintPreviewDialog Then
-                ' The preview's pages are made (as its first paint does), counted and the preview
-                ' closed. Mono's preview keeps a document's first preview controller, so a document
-                ' previewed again gives its pages to the first preview: then the controller is
-                ' dropped and the pages made again, as .NET's preview sets its own each time.
-                Dim preview = CType(f, PrintPreviewDialog).PrintPreviewControl
-                Dim pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                If pages.GetValue(preview) Is Nothing OrElse CType(pages.GetValue(preview), Array).Length = 0 Then
-                    preview.Document.PrintController = Nothing
-                    pages.SetValue(preview, Nothing)
-                    GetType(PrintPreviewControl).GetMethod("GeneratePreview", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(preview, Nothing)
-                End If
-                Previews.Add(CType(pages.GetValue(preview), Array).Length)
-                ' Then printed from the preview, as its print button does.
-                Dim printed As New Drawing.Printing.PreviewPrintController
-                preview.Document.PrintController = printed
-                Try
-                    preview.Document.Print()
-                Catch ex As Exception
-                    Messages.Add(ex.ToString())
-                End Try
-                Reprints.Add(printed.GetPreviewPageInfo().Length)
-                f.DialogResult = DialogResult.Cancel
+            ElseIf TypeOf f Is PrintPreviewDialog AndAlso Previewing IsNot f AndAlso Not busy Then
+                ' Handled after this tick, so that the message boxes the pages show are answered by the next.
+                Previewing = f
+                f.BeginInvoke(New Action(Sub() Preview(CType(f, PrintPreviewDialog))))
             End If
         Next
+    End Sub
+
+    Private Sub Preview(f As PrintPreviewDialog)
+        ' The preview's pages are made (as its first paint does), counted and the preview
+        ' closed. Mono's preview keeps a document's first preview controller, so a document
+        ' previewed again gives its pages to the first preview: then the controller is
+        ' dropped and the pages made again, as .NET's preview sets its own each time.
+        Dim preview = f.PrintPreviewControl
+        Dim pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If pages.GetValue(preview) Is Nothing OrElse CType(pages.GetValue(preview), Array).Length = 0 Then
+            preview.Document.PrintController = Nothing
+            pages.SetValue(preview, Nothing)
+            GetType(PrintPreviewControl).GetMethod("GeneratePreview", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(preview, Nothing)
+        End If
+        Previews.Add(CType(pages.GetValue(preview), Array).Length)
+        ' Then printed from the preview, as its print button does.
+        Dim printed As New Drawing.Printing.PreviewPrintController
+        preview.Document.PrintController = printed
+        Try
+            preview.Document.Print()
+        Catch ex As Exception
+            Messages.Add(ex.ToString())
+        End Try
+        Reprints.Add(printed.GetPreviewPageInfo().Length)
+        f.DialogResult = DialogResult.Cancel
     End Sub
 
     ''' <summary>Runs a step of a test on the UI thread, then lets the windows handle what it caused.</summary>
@@ -168,15 +177,43 @@ Public Module Program
                    End Function)
     End Function
 
-    ''' <summary>Runs SQL on a database of the program folder with the sqlite3 command.</summary>
+    ''' <summary>
+    ''' Runs SQL on a database of the program folder (or at a path) with the sqlite3 command. One that
+    ''' gives no answer in half a minute is killed and started again, so a hung start cannot hold the run.
+    ''' </summary>
     Public Function Sql(db As String, statement As String) As String
-        Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & Path.Combine(Folder, db & ".accdb") & """") With {
-            .RedirectStandardInput = True, .RedirectStandardOutput = True, .UseShellExecute = False})
-        p.StandardInput.WriteLine(statement)
-        p.StandardInput.Close()
-        Dim output = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return output.Trim()
+        For attempt = 1 To 3
+            Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & Path.Combine(Folder, db & ".accdb") & """") With {
+                .RedirectStandardInput = True, .RedirectStandardOutput = True, .UseShellExecute = False})
+            Dim output = p.StandardOutput.ReadToEndAsync()
+            p.StandardInput.WriteLine(statement)
+            p.StandardInput.Close()
+            If output.Wait(TimeSpan.FromSeconds(30)) Then
+                p.WaitForExit(5000)
+                Return output.Result.Trim()
+            End If
+            p.Kill()
+        Next
+        Throw New TimeoutException("sqlite3 gave no answer: " & statement)
+    End Function
+
+    ''' <summary>The window just opened, once the window manager has activated it.</summary>
+    Public Function Shown(Of T As Form)() As T
+        Thread.Sleep(300)
+        Run(Sub() Application.DoEvents())
+        Return Child(Of T)()
+    End Function
+
+    ''' <summary>The mails with the text that the SMTP sink on localhost:25 wrote, once as many as wanted arrived (or five seconds passed).</summary>
+    Public Function Mails(text As String, Optional count As Integer = 1) As String()
+        Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
+        Dim found As String() = {}
+        For i = 1 To 50
+            If Directory.Exists(dir) Then found = Directory.GetFiles(dir).Select(Function(f) File.ReadAllText(f)).Where(Function(m) m.Contains(text)).ToArray()
+            If found.Length >= count Then Exit For
+            Thread.Sleep(100)
+        Next
+        Return found
     End Function
 
     Public Function Child(Of T As Form)() As T

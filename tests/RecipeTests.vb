@@ -369,7 +369,7 @@ Public Class RecipeTests
                 mail.btnSend.PerformClick()
             End Sub)
         Assert.Contains("Mail Send !", Messages.Last())
-        Dim sent = Directory.GetFiles(Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")).Select(Function(m) File.ReadAllText(m)).Where(Function(m) m.Contains(name)).Single()
+        Dim sent = Mails(name).Single()
         Assert.Contains("leeks, potatoes", sent)
         Assert.Contains("filename=TempPicture.bmp", sent)
     End Sub

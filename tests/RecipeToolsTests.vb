@@ -15,12 +15,6 @@ Public Class RecipeToolsTests
         Return main
     End Function
 
-    ' The window just opened, once the window manager has activated it.
-    Private Function Shown(Of T As Form)() As T
-        Threading.Thread.Sleep(300)
-        Run(Sub() Application.DoEvents())
-        Return Child(Of T)()
-    End Function
 
     ' Raises an event the user causes with the mouse (a click on a list item, ...).
     Private Sub Raise(c As Control, onEvent As String)
@@ -246,7 +240,7 @@ Public Class RecipeToolsTests
                 tips.Close()
             End Sub)
         Assert.Equal(1, PreviewPages)
-        Assert.Contains("A pinch of salt makes the beans green.", MailWith("Subject: Salt the water"))
+        Assert.Contains("A pinch of salt makes the beans green.", Mails("Subject: Salt the water").First())
         Assert.Equal("Salt the water|Grandma|3|Vegetables|A pinch of salt makes the beans green.", Sql("Recipe_English", "SELECT TipsName, TipSource, CategoryNo, CategoryText, TipsText FROM CookTips"))
         Assert.Equal("Baking,General,Herbs,Meat and Fish,Vegetables", Sql("Recipe_English", "SELECT group_concat(CategoryText) FROM (SELECT CategoryText FROM CookTipsCategory ORDER BY CategoryText)"))
     End Sub
@@ -356,6 +350,21 @@ Public Class RecipeToolsTests
     End Sub
 
     <Fact>
+    Public Sub ACookbookIsPrintedToThePreviewAFrontPageThenAPageARecipe()
+        Dim main = OpenRecipes(Sub() Sql("RecipePictures_English", "INSERT INTO RecipePictures (RecipeCounter, Picture) VALUES (1, X'" & PictureHex() & "'), (2, X'" & PictureHex() & "')"))
+        Run(Sub() main.CookbookStripMenuItem1.PerformClick())
+        Dim book = Shown(Of frmCookbook)()
+        Run(Sub()
+                book.Option1_1.PerformClick()
+                book.cboType.SelectedItem = "Fish"
+                book.Option2_0.PerformClick()
+                book.btnPrint.PerformClick()
+            End Sub)
+        Assert.Equal("4,4", String.Join(",", Previews.Concat(Reprints)))
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
     Public Sub ACookbookWithFrontAndWatermarkPicturesIsPrintedToWord()
         Dim office = OfficeDir()
         Dim picture = Path.Combine(Path.GetTempPath(), "RecipeToolsTests-cookbook.bmp")
@@ -397,17 +406,6 @@ Public Class RecipeToolsTests
         Assert.Equal("4|England|Soups|2|leeks, potatoes|4", Sql("Recipe_English", "SELECT RecipeCounter, RecipeCountry, RecipeType, RecipeTypeCounter, Ingredients, Serves FROM Recipe WHERE Name = 'Leek Soup'"))
         Assert.Equal("4|" & PictureBytes().Length, Sql("RecipePictures_English", "SELECT RecipeCounter, length(Picture) FROM RecipePictures"))
     End Sub
-
-    ' The mail the SMTP server received with this line.
-    Private Function MailWith(line As String) As String
-        Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("MAIL_DIR"), "/tmp/thegoodlife-mail"), "new")
-        For i = 1 To 50
-            Dim mail = Directory.GetFiles(dir).Select(Function(f) File.ReadAllText(f)).FirstOrDefault(Function(m) m.Contains(line))
-            If mail IsNot Nothing Then Return mail
-            Threading.Thread.Sleep(100)
-        Next
-        Throw New Exception("No mail with " & line)
-    End Function
 
     ' The program's start lays only the databases it ships; one made by a test goes again.
     Private Sub RemoveDatabases(language As String)

@@ -13,12 +13,6 @@ Public Class WineTests
             "(1, 1, 'English', 'Dark and deep', 500, 'EUR', 1, 'Vinhuset', '4711'), (2, 2, 'English', 'Fresh', 20, 'EUR', 0, '', '')")
     End Sub
 
-    ' The window just opened, once the window manager has activated it.
-    Private Shared Function Shown(Of T As Form)() As T
-        Threading.Thread.Sleep(300)
-        Run(Sub() Application.DoEvents())
-        Return Child(Of T)()
-    End Function
 
     ' A click on a list (setting SelectedIndex raises no Click).
     Private Shared Sub Clicked(c As Control)
@@ -89,7 +83,7 @@ Public Class WineTests
         Dim log = Path.Combine(Path.GetDirectoryName(document), "opened.txt")
         File.Delete(log)
         File.WriteAllText(document, "#!/bin/sh" & vbLf & "echo ""$0"" >> """ & log & """" & vbLf)
-        Process.Start("chmod", "+x """ & document & """").WaitForExit()
+        Process.Start("chmod", "+x """ & document & """").WaitForExit(10000)
         Return log
     End Function
 
