@@ -29,7 +29,7 @@ Public Class CoreTests
 
     ' The Word stand-in writes later changes when the program is idle.
     Private Shared Function Documents(folder As String) As String
-        Threading.Thread.Sleep(500)
+        Idle()
         Return Run(Function() String.Join(vbLf, Directory.GetFiles(folder).OrderBy(Function(f) f).Select(Function(f) File.ReadAllText(f))))
     End Function
 

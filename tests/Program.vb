@@ -216,6 +216,11 @@ Public Module Program
         Return found
     End Function
 
+    ''' <summary>The program goes idle, as its message loop does when it has nothing to do: the Office stand-ins then write their visible documents again.</summary>
+    Public Sub Idle()
+        Run(Sub() Application.RaiseIdle(EventArgs.Empty))
+    End Sub
+
     Public Function Child(Of T As Form)() As T
         Return Run(Function() Application.OpenForms.OfType(Of T)().LastOrDefault())
     End Function

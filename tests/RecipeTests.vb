@@ -208,8 +208,7 @@ Public Class RecipeTests
                 Tick(p.Option2_2)
                 p.btnPrint.PerformClick()
             End Sub)
-        ' Word's stand-in writes what was typed into a visible document once the program is idle.
-        Threading.Thread.Sleep(500)
+        Idle()
         Dim docs = Directory.GetFiles(office).Select(Function(d) File.ReadAllText(d)).ToList()
         Assert.Equal(2, docs.Count)
         Assert.Contains(docs, Function(d) d.Contains("Fish Pie") AndAlso d.Contains("Fried Cod") AndAlso d.Contains("Leek Soup"))
@@ -330,7 +329,7 @@ Public Class RecipeTests
                 m.CheckBox4.Checked = True
                 m.cmdStartPrint.PerformClick()
             End Sub)
-        Threading.Thread.Sleep(500)
+        Idle()
         Assert.Contains("Fried Cod", File.ReadAllText(Directory.GetFiles(office).Single()))
         Run(Sub() m.cmdDeleteMenu.PerformClick())
         Assert.Equal("0|0", Sql("Recipe_English", "SELECT (SELECT count(*) FROM Menus), (SELECT count(*) FROM MenuHead)"))
