@@ -30,7 +30,7 @@ Public Class CoreTests
     ' The Word stand-in writes later changes when the program is idle.
     Private Shared Function Documents(folder As String) As String
         Idle()
-        Return Run(Function() String.Join(vbLf, Directory.GetFiles(folder).OrderBy(Function(f) f).Select(Function(f) File.ReadAllText(f))))
+        Return Run(Function() String.Join(vbLf, Directory.GetFiles(folder).OrderBy(Function(f) f.Length).ThenBy(Function(f) f).Select(Function(f) File.ReadAllText(f))))
     End Function
 
     Private Shared Function OfficeDir() As String
