@@ -7,7 +7,6 @@ Public Class CoreTests
             "(1, 2, 'Food Recipes', 'Cooking Tips', 'English', 'USA', 'Tips Site', 'http://food.example/tips', 0, NULL)")
     End Sub
 
-
     ' Mono's shell start (Process.Start of a document) runs the document itself when it is
     ' executable; Mono 6.8 finds xdg-open but never starts it. So the document a job opens is made
     ' a script that writes down its own path when started.
@@ -27,10 +26,8 @@ Public Class CoreTests
         Return ""
     End Function
 
-    ' The Word stand-in writes later changes when the program is idle.
     Private Shared Function Documents(folder As String) As String
-        Idle()
-        Return Run(Function() String.Join(vbLf, Directory.GetFiles(folder).OrderBy(Function(f) f.Length).ThenBy(Function(f) f).Select(Function(f) File.ReadAllText(f))))
+        Return String.Join(vbLf, OfficeTexts(folder))
     End Function
 
     Private Shared Function OfficeDir() As String

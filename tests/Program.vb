@@ -221,6 +221,16 @@ Public Module Program
         Run(Sub() Application.RaiseIdle(EventArgs.Empty))
     End Sub
 
+    ''' <summary>
+    ''' The text of the files the Word and Excel stand-ins wrote into a folder, once the program has gone
+    ''' idle, in the order they were made (Document9 before Document10).
+    ''' </summary>
+    Public Function OfficeTexts(dir As String, Optional pattern As String = "*") As String()
+        Idle()
+        If Not Directory.Exists(dir) Then Return {}
+        Return Directory.GetFiles(dir, pattern).OrderBy(Function(f) f.Length).ThenBy(Function(f) f).Select(Function(f) File.ReadAllText(f)).ToArray()
+    End Function
+
     Public Function Child(Of T As Form)() As T
         Return Run(Function() Application.OpenForms.OfType(Of T)().LastOrDefault())
     End Function

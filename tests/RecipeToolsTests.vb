@@ -15,7 +15,6 @@ Public Class RecipeToolsTests
         Return main
     End Function
 
-
     ' Raises an event the user causes with the mouse (a click on a list item, ...).
     Private Sub Raise(c As Control, onEvent As String)
         c.GetType().GetMethod(onEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(EventArgs)}, Nothing).Invoke(c, {EventArgs.Empty})

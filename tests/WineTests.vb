@@ -13,7 +13,6 @@ Public Class WineTests
             "(1, 1, 'English', 'Dark and deep', 500, 'EUR', 1, 'Vinhuset', '4711'), (2, 2, 'English', 'Fresh', 20, 'EUR', 0, '', '')")
     End Sub
 
-
     ' A click on a list (setting SelectedIndex raises no Click).
     Private Shared Sub Clicked(c As Control)
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
