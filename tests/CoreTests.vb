@@ -20,7 +20,9 @@ Public Class CoreTests
 
     Private Shared Function Opened() As String
         For i = 1 To 50
-            If File.Exists(ShellLog) Then Return File.ReadAllText(ShellLog).Trim()
+            ' The script's shell makes the file before it writes the line.
+            Dim text = If(File.Exists(ShellLog), File.ReadAllText(ShellLog).Trim(), "")
+            If text <> "" Then Return text
             Threading.Thread.Sleep(100)
         Next
         Return ""
