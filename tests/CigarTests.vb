@@ -14,20 +14,6 @@ Public Class CigarTests
         Return Child(Of frmCigars)()
     End Function
 
-    ' Mono's file dialog is modal: a timer types the file into it and presses its OK button.
-    Private Shared Sub ChooseFileInNextDialog(file As String)
-        Dim tick As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler tick.Tick, Sub()
-                                  For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                                      Dim dialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
-                                      GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog).Text = file
-                                      tick.Stop()
-                                      CType(f.AcceptButton, Button).PerformClick()
-                                  Next
-                              End Sub
-        Run(Sub() tick.Start())
-    End Sub
-
     ' Opens a screen of the Cigars menu, which shows while the cigar window is open.
     Private Shared Function OpenFromMenu(Of T As Form)(item As Func(Of MDIRecipe, ToolStripMenuItem), Optional again As Boolean = False, Optional prepare As Action = Nothing) As T
         Dim main = WindowsApplication1.My.MyProject.Forms.MDIRecipe
@@ -127,7 +113,7 @@ Public Class CigarTests
                 frm.TextBox5.Text = "info@habanos.example"
                 frm.TextBox8.Text = "Since 1994"
             End Sub)
-        ChooseFileInNextDialog(picture)
+        FileToOpen = picture
         Run(Sub()
                 frm.btnNewPic.PerformClick()
                 Assert.NotNull(frm.Picture1.Image)

@@ -55,9 +55,7 @@ Public Module Program
         Dim busy = Application.OpenForms.Cast(Of Form)().Any(Function(x) x.GetType().Name = "MessageBoxForm")
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
-                Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                Messages.Add(f.Text & ": " & CStr(fi?.GetValue(f)))
-                f.DialogResult = Answer
+                AnswerBox(f)
             ElseIf f.GetType().Name = "DialogForm" Then
                 ' Answered from the next tick on: clicked at once, Mono's file dialog may hang while it still fills its folder view.
                 If f IsNot Waiting Then
@@ -74,6 +72,7 @@ Public Module Program
                 If Clicking IsNot f Then
                     Clicking = f
                     f.BeginInvoke(New Action(Sub()
+                                                 If TypeOf dialog Is FileDialog Then StopThumbnails(CType(dialog, FileDialog))
                                                  CType(f.AcceptButton, Button).PerformClick()
                                                  ' Mono's PrintDialog leaves its printer controller on the document (Windows does not),
                                                  ' so a print preview after it would send the pages to the printer instead of showing them.
@@ -87,6 +86,30 @@ Public Module Program
                 f.BeginInvoke(New Action(Sub() Preview(CType(f, PrintPreviewDialog))))
             End If
         Next
+    End Sub
+
+    Private Sub AnswerBox(f As Form)
+        Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Messages.Add(f.Text & ": " & CStr(fi?.GetValue(f)))
+        f.DialogResult = Answer
+    End Sub
+
+    ' Mono's file dialog draws the thumbnails of a folder's pictures on a thread that holds a lock while it
+    ' waits for the windows' thread; closing the dialog takes that lock, so both could wait for ever. The
+    ' thumbnails are stopped before the click, the windows' thread answering the other's calls meanwhile.
+    Private Sub StopThumbnails(dialog As FileDialog)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim view = GetType(FileDialog).GetField("mwfFileView", flags).GetValue(dialog)
+        Dim creatorField = view.GetType().GetField("thumbCreator", flags)
+        Dim creator = creatorField.GetValue(view)
+        If creator Is Nothing Then Return
+        Dim thumbnailLock = creator.GetType().GetField("lockobject", flags).GetValue(creator)
+        Do Until Monitor.TryEnter(thumbnailLock, 10)
+            Application.DoEvents()
+        Loop
+        creator.GetType().GetField("stopped", flags).SetValue(creator, True)
+        Monitor.Exit(thumbnailLock)
+        creatorField.SetValue(view, Nothing)
     End Sub
 
     Private Sub Preview(f As PrintPreviewDialog)
@@ -119,22 +142,34 @@ Public Module Program
         Dim failure As Exception = Nothing
         EnsureStarted()
         If Stuck IsNot Nothing Then Throw New TimeoutException(Stuck)
-        Dim stepOf As Action = Sub()
-                                   Try
-                                       action()
-                                       Application.DoEvents()
-                                   Catch ex As Exception
-                                       failure = ex
-                                   End Try
-                               End Sub
+        Dim nested = Not Ui.InvokeRequired
+        Dim finished As New ManualResetEvent(False)
+        Dim stepOf As Action = Nothing
+        stepOf = Sub()
+                     ' A user acts once the message box in front is answered: the windows behind it are disabled.
+                     Dim box = If(nested, Nothing, Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm"))
+                     If box IsNot Nothing Then
+                         If box.DialogResult = DialogResult.None Then AnswerBox(box)
+                         Ui.BeginInvoke(stepOf)
+                         Return
+                     End If
+                     Try
+                         action()
+                         Application.DoEvents()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         finished.Set()
+                     End Try
+                 End Sub
         ' A step within a step runs at once.
-        If Not Ui.InvokeRequired Then
+        If nested Then
             stepOf()
             If failure IsNot Nothing Then Throw failure
             Return
         End If
-        Dim done = Ui.BeginInvoke(stepOf)
-        If Not done.AsyncWaitHandle.WaitOne(TimeSpan.FromMinutes(2)) Then
+        Ui.BeginInvoke(stepOf)
+        If Not finished.WaitOne(TimeSpan.FromMinutes(2)) Then
             Stuck = "a step did not end within two minutes; open windows: " &
                 String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name & " '" & f.Text & "'"))
             Throw New TimeoutException(Stuck)
