@@ -7,27 +7,6 @@ Public Class CoreTests
             "(1, 2, 'Food Recipes', 'Cooking Tips', 'English', 'USA', 'Tips Site', 'http://food.example/tips', 0, NULL)")
     End Sub
 
-    ' Mono's shell start (Process.Start of a document) runs the document itself when it is
-    ' executable; Mono 6.8 finds xdg-open but never starts it. So the document a job opens is made
-    ' a script that writes down its own path when started.
-    Private Shared ReadOnly ShellLog As String = Path.Combine(Path.GetTempPath(), "CoreTests-opened.txt")
-
-    Private Shared Sub Opener(document As String)
-        File.Delete(ShellLog)
-        File.WriteAllText(document, "#!/bin/sh" & vbLf & "echo ""$0"" >> """ & ShellLog & """" & vbLf)
-        Process.Start("chmod", "+x """ & document & """").WaitForExit(10000)
-    End Sub
-
-    Private Shared Function Opened() As String
-        For i = 1 To 50
-            ' The script's shell makes the file before it writes the line.
-            Dim text = If(File.Exists(ShellLog), File.ReadAllText(ShellLog).Trim(), "")
-            If text <> "" Then Return text
-            Threading.Thread.Sleep(100)
-        Next
-        Return ""
-    End Function
-
     Private Shared Function Documents(folder As String) As String
         Return String.Join(vbLf, OfficeTexts(folder))
     End Function

@@ -52,7 +52,7 @@ Public Module Program
     ' Message boxes are modal: each is read and answered so that the job goes on.
     Private Sub AnswerDialogs(sender As Object, e As EventArgs)
         ' A preview is read once the pages it is making are done (no message box open).
-        Dim busy = Application.OpenForms.Cast(Of Form)().Any(Function(x) x.GetType().Name = "MessageBoxForm")
+        Dim busy = OpenBox() IsNot Nothing
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
                 AnswerBox(f)
@@ -87,6 +87,11 @@ Public Module Program
             End If
         Next
     End Sub
+
+    ' The program's message box that is open, if one is.
+    Private Function OpenBox() As Form
+        Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm")
+    End Function
 
     Private Sub AnswerBox(f As Form)
         Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
@@ -147,7 +152,7 @@ Public Module Program
         Dim stepOf As Action = Nothing
         stepOf = Sub()
                      ' A user acts once the message box in front is answered: the windows behind it are disabled.
-                     Dim box = If(nested, Nothing, Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm"))
+                     Dim box = If(nested, Nothing, OpenBox())
                      If box IsNot Nothing Then
                          If box.DialogResult = DialogResult.None Then AnswerBox(box)
                          Ui.BeginInvoke(stepOf)
@@ -249,6 +254,27 @@ Public Module Program
             Thread.Sleep(100)
         Next
         Return found
+    End Function
+
+    ' Mono's shell start (Process.Start of a document) runs the document itself when it is
+    ' executable; Mono 6.8 finds xdg-open but never starts it. So the document a job opens is made
+    ' a script that writes down its own path when started.
+    Private ReadOnly ShellLog As String = Path.Combine(Path.GetTempPath(), "Tests-opened.txt")
+
+    Public Sub Opener(document As String)
+        File.Delete(ShellLog)
+        File.WriteAllText(document, "#!/bin/sh" & vbLf & "echo ""$0"" >> """ & ShellLog & """" & vbLf)
+        Process.Start("chmod", "+x """ & document & """").WaitForExit(10000)
+    End Sub
+
+    Public Function Opened() As String
+        For i = 1 To 50
+            ' The script's shell makes the file before it writes the line.
+            Dim text = If(File.Exists(ShellLog), File.ReadAllText(ShellLog).Trim(), "")
+            If text <> "" Then Return text
+            Thread.Sleep(100)
+        Next
+        Return ""
     End Function
 
     ''' <summary>The program goes idle, as its message loop does when it has nothing to do: the Office stand-ins then write their visible documents again.</summary>

@@ -75,25 +75,6 @@ Public Class WineTests
         Assert.Equal("Chateau Margaux,Spätlese Trocken|English", Sql("Wine", "SELECT group_concat(WineName), (SELECT group_concat(WineLanguage) FROM WineText WHERE WineCounter = 3) FROM Wine"))
     End Sub
 
-    ' Mono 6.8's shell start (Process.Start of a document or URL) finds xdg-open but never starts it;
-    ' it runs the document itself when that is executable. So what a job opens is made a script that
-    ' writes down its own path into opened.txt beside it.
-    Private Shared Function Opener(document As String) As String
-        Dim log = Path.Combine(Path.GetDirectoryName(document), "opened.txt")
-        File.Delete(log)
-        File.WriteAllText(document, "#!/bin/sh" & vbLf & "echo ""$0"" >> """ & log & """" & vbLf)
-        Process.Start("chmod", "+x """ & document & """").WaitForExit(10000)
-        Return log
-    End Function
-
-    Private Shared Function WaitText(file As String) As String
-        For i = 1 To 50
-            If IO.File.Exists(file) AndAlso IO.File.ReadAllText(file) <> "" Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
-    End Function
-
     ' The newest document the Word stand-in wrote (it writes a visible one again once the program is idle).
     Private Shared Function LastDoc(dir As String) As String()
         Dim lines As String() = {}
@@ -114,7 +95,7 @@ Public Class WineTests
 
     <Fact>
     Public Sub TheBottlePictureIsStoredCopiedShownAndMailedAndTheWineLookedUpAtItsSupplier()
-        Dim opened = Opener(Path.Combine(FreshDir("shop"), "find-4711.htm"))
+        Opener(Path.Combine(FreshDir("shop"), "find-4711.htm"))
         Dim outlook = FreshDir("outlook")
         Environment.SetEnvironmentVariable("OUTLOOK_STANDIN_DIR", outlook)
         Dim pic = Path.Combine(FreshDir("pictures"), "bottle.png")
@@ -157,7 +138,7 @@ Public Class WineTests
                 mail.txtSendTo.Text = "friend@localhost"
                 mail.btnSend.PerformClick()
             End Sub)
-        Assert.Equal(Path.Combine(Path.GetTempPath(), "wines-shop", "find-4711.htm"), WaitText(opened).Trim())
+        Assert.Equal(Path.Combine(Path.GetTempPath(), "wines-shop", "find-4711.htm"), Opened())
         Dim sent = File.ReadAllText(Directory.GetFiles(Path.Combine(outlook, "Sent")).Single())
         Assert.Contains("Subject: Chateau Margaux", sent)
         Assert.Contains("Dark and deep", sent)
@@ -245,9 +226,9 @@ Public Class WineTests
     <Fact>
     Public Sub TheWinegrapeGlossaryOpensItsPage()
         Dim main = Start()
-        Dim opened = Opener(Path.Combine(Folder, "GrapeGlossary.htm"))
+        Opener(Path.Combine(Folder, "GrapeGlossary.htm"))
         Run(Sub() main.WinegrapeGlossaryToolStripMenuItem.PerformClick())
-        Assert.Equal(Path.Combine(Folder, "GrapeGlossary.htm"), WaitText(opened).Trim())
+        Assert.Equal(Path.Combine(Folder, "GrapeGlossary.htm"), Opened())
         Assert.Empty(Messages)
     End Sub
     <Fact>
@@ -288,7 +269,7 @@ Public Class WineTests
         Dim outlook = FreshDir("outlook")
         Environment.SetEnvironmentVariable("OUTLOOK_STANDIN_DIR", outlook)
         Dim site = Path.Combine(FreshDir("site"), "vinhuset.htm")
-        Dim opened = Opener(site)
+        Opener(site)
         Dim main = Start(AddressOf Seed)
         OpenWines(main)
         Run(Sub() main.WineSuppliersToolStripMenuItem.PerformClick())
@@ -312,7 +293,7 @@ Public Class WineTests
                 s.TextBox1.Text = "Zeta Cellars"
                 s.Close()
             End Sub)
-        Assert.Equal(site, WaitText(opened).Trim())
+        Assert.Equal(site, Opened())
         Assert.StartsWith("To: shop@localhost", File.ReadAllText(Directory.GetFiles(Path.Combine(outlook, "Sent")).Single()))
         Assert.Equal("Aaron Wines,Vinhuset,Zeta Cellars", Sql("Wine", "SELECT group_concat(SupplierName) FROM (SELECT * FROM WineSupplier ORDER BY SupplierName)"))
         Assert.Equal("http://aaron.example/?q=|shop@localhost", Sql("Wine", "SELECT a.WineSearch1, v.SupplierEmail FROM WineSupplier a, WineSupplier v WHERE a.SupplierName = 'Aaron Wines' AND v.SupplierName = 'Vinhuset'"))
@@ -463,7 +444,7 @@ Public Class WineTests
     <Fact>
     Public Sub WineyardsAreBrowsedKeptMailedOpenedAndShowTheirWines()
         Dim site = Path.Combine(FreshDir("winery"), "margaux.htm")
-        Dim opened = Opener(site)
+        Opener(site)
         Dim main = Start(Sub()
                              Seed()
                              Sql("Wine", "INSERT INTO Wineyards (WineryCounter, WineryCountry, WineRegion, WineRegionID, WineryName, WineryEmail, WineryInternet) VALUES (1, 'France', 'Bordeaux', 1, 'Margaux Estate', 'estate@localhost', '" & site & "');" &
@@ -487,7 +468,7 @@ Public Class WineTests
                 Assert.Equal("Margaux Estate,Chateau Latour", Names(y.List1))
                 y.List1.SelectedIndex = 0
             End Sub)
-        Assert.Equal(site, WaitText(opened).Trim())
+        Assert.Equal(site, Opened())
         Assert.Equal("Paul Pontallier|Margaux Estate,Chateau Latour", Sql("Wine", "SELECT (SELECT WineryContact FROM Wineyards WHERE WineryCounter = 1), group_concat(WineryName) FROM Wineyards WHERE WineRegionID = 1"))
         Run(Sub()
                 y.List1.SelectedIndex = 1
