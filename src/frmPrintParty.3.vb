@@ -99,6 +99,30 @@ Partial Public Class frmPrintParty
 
     Private Sub WritePlacingCards()
 
+        m_wdApp = CreateObject("word.application")
+        ' From here a failing statement is skipped and the cards go on.
+        On Error Resume Next
+
+        ' One card a page for each guest, the name large, bold and centred.
+        With m_wdApp
+            .Documents.Add()
+            .Application.Visible = True
+            .ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView
+            .Selection.ParagraphFormat.Alignment = Word.WdParagraphAlignment.wdAlignParagraphCenter
+            .Selection.Font.Size = 36
+            .Selection.Font.Bold = True
+
+            While Not rsPartyParticipants.EOF
+                .Selection.TypeText(Text:=rsPartyParticipants.Fields("ParticipantFirstName").Value & " " & rsPartyParticipants.Fields("ParticipantLastName").Value)
+                rsPartyParticipants.MoveNext()
+                ' Every card but the last ends in a page break.
+                If Not rsPartyParticipants.EOF Then .Selection.InsertBreak()
+            End While
+        End With
+
+        ' Word stays open and visible with the cards. Only this reference is dropped.
+        m_wdApp = Nothing
+
     End Sub
 
 

@@ -19,6 +19,10 @@ Partial Public Class frmPrintParty
                     End If
                 End If
             Case 2 'participants
+                bSelected = SelectParticipants()
+                If bSelected = True Then
+                    WritePlacingCards()
+                End If
             Case 3 'food
                 bSelected = SelectFoods()
                 If bSelected = True Then

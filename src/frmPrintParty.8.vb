@@ -37,9 +37,10 @@ Partial Public Class frmPrintParty
         ' Colour index 3 is red in Excel's default palette.
         ExcelWorksheets.Font.ColorIndex = 3
 
-        ' Row 3 stays blank between the heading and the details. The twelve label and value pairs
-        ' then fill rows 4 to 15.
+        ' Row 3 stays blank between the heading and the details. Each location's twelve label and
+        ' value pairs then follow from row 4.
         intLine = 4
+        Do Until rsPartyLocation.EOF
         objExcelSheet.Range("A" & intLine).Value = rsLanguage2.Fields("Label94").Value
         ' Appending "" turns a DBNull field into an empty string.
         objExcelSheet.Range("B" & intLine).Value = rsPartyLocation.Fields("LocationName").Value & ""
@@ -92,6 +93,9 @@ Partial Public Class frmPrintParty
         intLine = intLine + 1
         objExcelSheet.Range("A" & intLine).Value = rsLanguage2.Fields("Label100").Value
         objExcelSheet.Range("B" & intLine).Value = rsPartyLocation.Fields("LocationNote").Value & ""
+        intLine = intLine + 1
+        rsPartyLocation.MoveNext()
+        Loop
 
         ExcelWorksheets = objExcel.Range("A4", "B" & intLine)
         ExcelWorksheets.EntireColumn.AutoFit()
