@@ -308,7 +308,7 @@ Public Class frmCigarTips
         ' LoadList1 reopens rsCigarTips filtered by the selected category, which lists the new row.
         LoadList1()
         rsCigarTips.MoveLast()
-        TextBox1.Text = "???"
+        ShowTip()
         TextBox1.Focus()
     End Sub
 

@@ -116,10 +116,10 @@ Public Class frmTransferCigars
         On Error Resume Next
         cboDatabase0.Items.Clear()
         cboDatabase1.Items.Clear()
-        ' Both sides offer only Cigars.accdb, so source and target must be told apart by the
-        ' database each combo connects to.
-        cboDatabase0.Items.Add("Cigars.accdb")
-        cboDatabase1.Items.Add(("Cigars.accdb"))
+        For Each strFile As String In IO.Directory.GetFiles(My.Application.Info.DirectoryPath, "Cigars*.accdb")
+            cboDatabase0.Items.Add(IO.Path.GetFileName(strFile))
+            cboDatabase1.Items.Add(IO.Path.GetFileName(strFile))
+        Next
     End Sub
     ''' <summary>
     ''' cboDrinks0 and the hidden lstDrinks0 are filled in step, so an index in the combo picks the
@@ -343,9 +343,8 @@ Public Class frmTransferCigars
         End With
     End Sub
     ''' <summary>
-    ''' Copies the record at rsCigarFrom's current position into rsCigarTo as a new row. Both the
-    ''' normal path and the Catch return True, so callers always hide the progress bar and show
-    ''' lblDone.
+    ''' Copies the record at rsCigarFrom's current position into rsCigarTo as a new row. The Catch
+    ''' returns False, so btnStart4 then shows no lblDone.
     ''' </summary>
     Private Function WriteDrinks() As Boolean
         Try
@@ -418,7 +417,7 @@ Public Class frmTransferCigars
         Catch
             MsgBox(Err.Description)
             Err.Clear()
-            Return True
+            Return False
         End Try
     End Function
     Private Sub WriteType()
@@ -523,9 +522,9 @@ Public Class frmTransferCigars
 
         Try
             FromCon = New ADODB.Connection
-            ' The combo text is used directly as Data Source, and the password comes from the
+            ' The chosen file of the program folder is the Data Source, and the password comes from the
             ' PaswordDatabase field of rsMyRec. Any failure is cleared without a message.
-            Dim strCon As String = "Provider=Microsoft.ACE.OLEDB.12.0;" & "Data Source=" & cboDatabase0.Text & ";" & "Jet OLEDB:Database Password=" & rsMyRec.Fields("PaswordDatabase").Value & ";"
+            Dim strCon As String = "Provider=Microsoft.ACE.OLEDB.12.0;" & "Data Source=" & m_Path & "\" & cboDatabase0.Text & ";" & "Jet OLEDB:Database Password=" & rsMyRec.Fields("PaswordDatabase").Value & ";"
             FromCon.ConnectionString = strCon
             FromCon.Open()
             rsCigarFrom = New ADODB.Recordset
@@ -546,7 +545,7 @@ Public Class frmTransferCigars
         lblDone.Visible = False
         Try
             ToCon = New ADODB.Connection
-            Dim strCon As String = "Provider=Microsoft.ACE.OLEDB.12.0;" & "Data Source=" & cboDatabase1.Text & ";" & "Jet OLEDB:Database Password=" & rsMyRec.Fields("PaswordDatabase").Value & ";"
+            Dim strCon As String = "Provider=Microsoft.ACE.OLEDB.12.0;" & "Data Source=" & m_Path & "\" & cboDatabase1.Text & ";" & "Jet OLEDB:Database Password=" & rsMyRec.Fields("PaswordDatabase").Value & ";"
             ToCon.ConnectionString = strCon
             ToCon.Open()
             rsCigarTo = New ADODB.Recordset

@@ -194,19 +194,23 @@ Public Class CigarTests
         Dim frm = OpenFromMenu(Of frmCigarTips)(Function(m) m.CigarBrandsToolStripMenuItem, prepare:=Sub()
                                                                                                           Sql("Main", "UPDATE MyRec SET UseOutlook = 0")
                                                                                                           Sql("Cigars", "INSERT INTO CigarTips (Language, CategoryNo, CategoryText, TipsName) VALUES ('English', '1', 'Storing', 'Cedar')")
+                                                                                                          Sql("Cigars", "INSERT INTO CigarTipsCategory (CategoryNo, Language, CategoryText) VALUES (1, 'Norwegian', 'Oppbevaring')")
                                                                                                       End Sub)
         Run(Sub()
                 frm.cboCategory0.SelectedItem = "Storing"
                 Assert.Equal({"Cedar"}, frm.List1.Items.Cast(Of String)())
                 frm.btnNew.PerformClick()
-                frm.cboLanguage1.SelectedItem = "English"
-                frm.cboCategory1.SelectedItem = "Storing"
                 frm.TextBox1.Text = "Humidity"
                 frm.TextBox2.Text = "A smoker"
                 frm.TextBox3.Text = text
+                frm.btnNew.PerformClick()
+                frm.TextBox1.Text = "Cellar"
                 frm.List1.SelectedIndex = 0
+                frm.cboCategory0.SelectedItem = "Cutting"
+                frm.cboCategory0.SelectedItem = "Storing"
+                Assert.Equal({"Cedar", "Humidity", "Cellar"}, frm.List1.Items.Cast(Of String)())
             End Sub)
-        Assert.Equal("English|1|Storing|A smoker", Sql("Cigars", "SELECT Language, CategoryNo, CategoryText, TipSource FROM CigarTips WHERE TipsName = 'Humidity'"))
+        Assert.Equal("English|1|Storing|A smoker" & vbLf & "English|1|Storing|", Sql("Cigars", "SELECT Language, CategoryNo, CategoryText, TipSource FROM CigarTips WHERE TipsName IN ('Humidity', 'Cellar') ORDER BY RecordNo"))
         Run(Sub()
                 frm.List1.SelectedIndex = 1
                 frm.btnMail.PerformClick()
@@ -219,6 +223,14 @@ Public Class CigarTests
         Dim sent = Mails(text).Single()
         Assert.Contains("Tip Name: Humidity", sent)
         Assert.Contains("friend@example.com", sent)
+        ' The categories of each language share their CategoryNo; the tip is filed under that number.
+        Run(Sub()
+                frm.cboLanguage0.SelectedItem = "Norwegian"
+                frm.btnNew.PerformClick()
+                frm.TextBox1.Text = "Fukt"
+                frm.List1.SelectedIndex = 0
+            End Sub)
+        Assert.Equal("Norwegian|1|Oppbevaring", Sql("Cigars", "SELECT Language, CategoryNo, CategoryText FROM CigarTips WHERE TipsName = 'Fukt'"))
     End Sub
 
     <Fact>
@@ -256,43 +268,25 @@ Public Class CigarTests
         Assert.Equal("Cutting,Lighting,Smoking,Storing", Sql("Cigars", "SELECT group_concat(CategoryText) FROM (SELECT CategoryText FROM CigarTipsCategory ORDER BY 1)"))
     End Sub
 
-    ' The categories of each language share their CategoryNo; the tip is filed under that number.
-    <Fact>
-    Public Sub ATipOfAnotherLanguageIsFiledUnderItsCategoryNumber()
-        Dim frm = OpenFromMenu(Of frmCigarTips)(Function(m) m.CigarBrandsToolStripMenuItem, prepare:=Sub() Sql("Cigars", "INSERT INTO CigarTipsCategory (CategoryNo, Language, CategoryText) VALUES (1, 'Norwegian', 'Oppbevaring')"))
-        Run(Sub()
-                frm.cboLanguage0.SelectedItem = "Norwegian"
-                frm.cboCategory0.SelectedItem = "Oppbevaring"
-                frm.btnNew.PerformClick()
-                frm.cboLanguage1.SelectedItem = "Norwegian"
-                frm.cboCategory1.SelectedItem = "Oppbevaring"
-                frm.TextBox1.Text = "Fukt"
-                frm.List1.SelectedIndex = 0
-            End Sub)
-        Assert.Equal("Norwegian|1|Oppbevaring", Sql("Cigars", "SELECT Language, CategoryNo, CategoryText FROM CigarTips WHERE TipsName = 'Fukt'"))
-    End Sub
-
-    ' Another Cigars database: a fresh one in a folder of its own. Its path is typed into the target
-    ' combo, which lists only the program's Cigars.accdb and has no event for typing, so the routine
-    ' that opens the chosen target is driven directly.
+    ' Another Cigars database in the program folder: a copy of Cigars.accdb without cigars, picked as the target.
     Private Shared Function OpenTransfer(Optional prepare As Action = Nothing) As frmTransferCigars
-        Dim other = Path.Combine(Path.GetTempPath(), "CigarTests-other", "Cigars.accdb")
-        Directory.CreateDirectory(Path.GetDirectoryName(other))
-        File.Copy(Path.Combine(Folder, "pristine", "Cigars.accdb"), other, True)
-        Dim cigars = OpenCigars(Start(prepare))
+        Dim cigars = OpenCigars(Start(Sub()
+                                          prepare?.Invoke()
+                                          File.Copy(Path.Combine(Folder, "Cigars.accdb"), Path.Combine(Folder, "Cigars_Other.accdb"), True)
+                                          Other("DELETE FROM Cigars")
+                                      End Sub))
         Run(Sub() cigars.cmdTransfer.PerformClick())
         Settle()
         Dim frm = Child(Of frmTransferCigars)()
         Run(Sub()
                 frm.cboDatabase0.SelectedItem = "Cigars.accdb"
-                frm.cboDatabase1.Text = other
-                GetType(frmTransferCigars).GetMethod("cboDatabase1_SelectedIndexChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.cboDatabase1, EventArgs.Empty})
+                frm.cboDatabase1.SelectedItem = "Cigars_Other.accdb"
             End Sub)
         Return frm
     End Function
 
     Private Shared Function Other(statement As String) As String
-        Return Sql(Path.Combine(Path.GetTempPath(), "CigarTests-other", "Cigars"), statement)
+        Return Sql("Cigars_Other", statement)
     End Function
 
     <Fact>
