@@ -1,6 +1,6 @@
 -- Cigars.accdb: cigars, types, brands, groups, manufacturers, suppliers, ratings, tips (m_ConCigars).
 CREATE TABLE Cigars (
-  CigarCounter INTEGER PRIMARY KEY,
+  CigarCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   CigarLanguage TEXT DEFAULT '',
   CigarCountry TEXT DEFAULT '',
   CigarName TEXT DEFAULT '',
@@ -33,25 +33,25 @@ CREATE TABLE Cigars (
 );
 
 CREATE TABLE CigarType (
-  RecordNo INTEGER PRIMARY KEY,
+  RecordNo INTEGER PRIMARY KEY AUTOINCREMENT,
   CigarType TEXT DEFAULT '',
   CigarTypeNote TEXT DEFAULT ''
 );
 
 CREATE TABLE CigarBrand (
-  RecordNo INTEGER PRIMARY KEY,
+  RecordNo INTEGER PRIMARY KEY AUTOINCREMENT,
   CigarBrand TEXT DEFAULT '',
   CigarBrandNote TEXT DEFAULT ''
 );
 
 CREATE TABLE CigarGroup (
-  RecordNo INTEGER PRIMARY KEY,
+  RecordNo INTEGER PRIMARY KEY AUTOINCREMENT,
   CigarGroup TEXT DEFAULT '',
   CigarGroupNote TEXT DEFAULT ''
 );
 
 CREATE TABLE CigarManufactur (
-  RecordNo INTEGER PRIMARY KEY,
+  RecordNo INTEGER PRIMARY KEY AUTOINCREMENT,
   CigarManufactur TEXT DEFAULT '',
   CigarManufacturCountry TEXT DEFAULT '',
   CigarManufacturAddress TEXT DEFAULT '',
@@ -65,7 +65,7 @@ CREATE TABLE CigarManufactur (
 );
 
 CREATE TABLE CigarSupplier (
-  LineCounter INTEGER PRIMARY KEY,
+  LineCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   SupplierName TEXT DEFAULT '',
   SupplierAddress TEXT DEFAULT '',
   SupplierPhone TEXT DEFAULT '',
@@ -76,14 +76,14 @@ CREATE TABLE CigarSupplier (
 );
 
 CREATE TABLE CigarRatings (
-  RatingID INTEGER PRIMARY KEY,
+  RatingID INTEGER PRIMARY KEY AUTOINCREMENT,
   RatingNo TEXT DEFAULT '',
   RatingText TEXT DEFAULT ''
 );
 
 -- CategoryNo is text here: frmCigarTips.vb:109 compares it with "" before CLng.
 CREATE TABLE CigarTips (
-  RecordNo INTEGER PRIMARY KEY,
+  RecordNo INTEGER PRIMARY KEY AUTOINCREMENT,
   Language TEXT DEFAULT '',
   CategoryNo TEXT DEFAULT '',
   CategoryText TEXT DEFAULT '',
@@ -93,7 +93,7 @@ CREATE TABLE CigarTips (
 );
 
 CREATE TABLE CigarTipsCategory (
-  RecordNumber INTEGER PRIMARY KEY,
+  RecordNumber INTEGER PRIMARY KEY AUTOINCREMENT,
   CategoryNo INTEGER DEFAULT 0,
   Language TEXT DEFAULT '',
   CategoryText TEXT DEFAULT '',

@@ -1,6 +1,6 @@
 -- Drinks.accdb: drinks, groups, types, tips (m_ConDrinks).
 CREATE TABLE Drinks (
-  LineCounter INTEGER PRIMARY KEY,
+  LineCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   DrinkName TEXT DEFAULT '',
   DrinkType TEXT DEFAULT '',
   DrinkGroup TEXT DEFAULT '',
@@ -17,20 +17,20 @@ CREATE TABLE Drinks (
 );
 
 CREATE TABLE DrinkGroup (
-  DrinkGroupNo INTEGER PRIMARY KEY,
+  DrinkGroupNo INTEGER PRIMARY KEY AUTOINCREMENT,
   DrinkGroup TEXT DEFAULT '',
   DrinkGroupYourText TEXT DEFAULT '',
   DrinkGroupDescription TEXT DEFAULT ''
 );
 
 CREATE TABLE DrinkType (
-  TypeID INTEGER PRIMARY KEY,
+  TypeID INTEGER PRIMARY KEY AUTOINCREMENT,
   DrinkType TEXT DEFAULT '',
   DrinkTypeComment TEXT DEFAULT ''
 );
 
 CREATE TABLE DrinkTips (
-  DrinkNo INTEGER PRIMARY KEY,
+  DrinkNo INTEGER PRIMARY KEY AUTOINCREMENT,
   Language TEXT DEFAULT '',
   CategoryNo INTEGER DEFAULT 0,
   CategoryText TEXT DEFAULT '',
@@ -40,7 +40,7 @@ CREATE TABLE DrinkTips (
 );
 
 CREATE TABLE DrinksTipsCategory (
-  CategoryNo INTEGER PRIMARY KEY,
+  CategoryNo INTEGER PRIMARY KEY AUTOINCREMENT,
   Language TEXT DEFAULT '',
   CategoryText TEXT DEFAULT ''
 );

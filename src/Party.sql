@@ -1,6 +1,6 @@
 -- Party.accdb: parties and their sections, all tables start empty (m_ConParty).
 CREATE TABLE PartyHeading (
-  PartyCounter INTEGER PRIMARY KEY,
+  PartyCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyName TEXT DEFAULT '',
   PartyDate DATETIME,
   PartyTime DATETIME,
@@ -70,7 +70,7 @@ CREATE TABLE PartyText (
 );
 
 CREATE TABLE PartyParticipants (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   ParticipantFirstName TEXT DEFAULT '',
   ParticipantLastName TEXT DEFAULT '',
@@ -93,7 +93,7 @@ CREATE TABLE PartyParticipants (
 );
 
 CREATE TABLE PartyToDo (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   ToName TEXT DEFAULT '',
   ToDoWhat TEXT DEFAULT '',
@@ -103,7 +103,7 @@ CREATE TABLE PartyToDo (
 );
 
 CREATE TABLE PartyAttire (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   ClotheName TEXT DEFAULT '',
   ClotheSupplier TEXT DEFAULT '',
@@ -117,7 +117,7 @@ CREATE TABLE PartyAttire (
 );
 
 CREATE TABLE PartyBakery (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   BakeryName TEXT DEFAULT '',
   BakerySupplier TEXT DEFAULT '',
@@ -130,7 +130,7 @@ CREATE TABLE PartyBakery (
 );
 
 CREATE TABLE PartyEntertainment (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   EntertainmentPerformer TEXT DEFAULT '',
   EntertainmentOffice TEXT DEFAULT '',
@@ -145,7 +145,7 @@ CREATE TABLE PartyEntertainment (
 );
 
 CREATE TABLE PartyDecorations (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   DecorationName TEXT DEFAULT '',
   DecorationSupplier TEXT DEFAULT '',
@@ -161,7 +161,7 @@ CREATE TABLE PartyDecorations (
 );
 
 CREATE TABLE PartyLocation (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   LocationName TEXT DEFAULT '',
   LokationAddress TEXT DEFAULT '',
@@ -178,7 +178,7 @@ CREATE TABLE PartyLocation (
 );
 
 CREATE TABLE PartyAudioVisual (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   AudioVisualName TEXT DEFAULT '',
   AudioVisualSupplier TEXT DEFAULT '',
@@ -194,7 +194,7 @@ CREATE TABLE PartyAudioVisual (
 );
 
 CREATE TABLE PartyLodging (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   LodgingName TEXT DEFAULT '',
   LodgingAddress TEXT DEFAULT '',
@@ -212,7 +212,7 @@ CREATE TABLE PartyLodging (
 );
 
 CREATE TABLE PartySecurity (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   SecurityCompany TEXT DEFAULT '',
   SecurityAddress TEXT DEFAULT '',
@@ -228,7 +228,7 @@ CREATE TABLE PartySecurity (
 );
 
 CREATE TABLE PartyTransport (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   TransportName TEXT DEFAULT '',
   TransportWhom TEXT DEFAULT '',
@@ -238,7 +238,7 @@ CREATE TABLE PartyTransport (
 );
 
 CREATE TABLE PartyPhoto (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   PhotoName TEXT DEFAULT '',
   PhotoAddress TEXT DEFAULT '',
@@ -251,7 +251,7 @@ CREATE TABLE PartyPhoto (
 );
 
 CREATE TABLE PartyGifts (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   GiftName TEXT DEFAULT '',
   GiftDescription TEXT DEFAULT '',
@@ -263,7 +263,7 @@ CREATE TABLE PartyGifts (
 );
 
 CREATE TABLE PartyPromotional (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   PromotionalName TEXT DEFAULT '',
   PromotionalDescription TEXT DEFAULT '',
@@ -279,7 +279,7 @@ CREATE TABLE PartyPromotional (
 );
 
 CREATE TABLE PartyCleaning (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   CleaningName TEXT DEFAULT '',
   CleaningDescription TEXT DEFAULT '',
@@ -293,7 +293,7 @@ CREATE TABLE PartyCleaning (
 );
 
 CREATE TABLE PartyExtra (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   ExtraName TEXT DEFAULT '',
   ExtraDescription TEXT DEFAULT '',
@@ -306,7 +306,7 @@ CREATE TABLE PartyExtra (
 );
 
 CREATE TABLE PartyFood (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   FoodItem TEXT DEFAULT '',
   FoodNotes TEXT DEFAULT '',
@@ -316,7 +316,7 @@ CREATE TABLE PartyFood (
 );
 
 CREATE TABLE PartyBeverage (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   BeverageItem TEXT DEFAULT '',
   BeverageNotes TEXT DEFAULT '',
@@ -326,7 +326,7 @@ CREATE TABLE PartyBeverage (
 );
 
 CREATE TABLE PartyDrinks (
-  RecordID INTEGER PRIMARY KEY,
+  RecordID INTEGER PRIMARY KEY AUTOINCREMENT,
   PartyCounter INTEGER DEFAULT 0,
   DrinksItem TEXT DEFAULT '',
   DrinksNotes TEXT DEFAULT '',

@@ -1,6 +1,6 @@
 -- Recipe.accdb (template) and Recipe_English.accdb: recipes, types, cookbook, tips, menus (m_ConRecipe).
 CREATE TABLE Recipe (
-  RecipeCounter INTEGER PRIMARY KEY,
+  RecipeCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   RecipeLanguage TEXT DEFAULT '',
   RecipeCountry TEXT DEFAULT '',
   RecipeType TEXT DEFAULT '',
@@ -21,7 +21,7 @@ CREATE TABLE Recipe (
 );
 
 CREATE TABLE RecipeTypeLanguage (
-  TypeCounter INTEGER PRIMARY KEY,
+  TypeCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   TypeName TEXT DEFAULT ''
 );
 
@@ -40,7 +40,7 @@ CREATE TABLE Cookbook (
 );
 
 CREATE TABLE CookTips (
-  CookNo INTEGER PRIMARY KEY,
+  CookNo INTEGER PRIMARY KEY AUTOINCREMENT,
   TipsName TEXT DEFAULT '',
   TipSource TEXT DEFAULT '',
   CategoryNo INTEGER DEFAULT 0,
@@ -49,12 +49,12 @@ CREATE TABLE CookTips (
 );
 
 CREATE TABLE CookTipsCategory (
-  CategoryNo INTEGER PRIMARY KEY,
+  CategoryNo INTEGER PRIMARY KEY AUTOINCREMENT,
   CategoryText TEXT DEFAULT ''
 );
 
 CREATE TABLE Dimension (
-  RecordCounter INTEGER PRIMARY KEY,
+  RecordCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   DimMeasurement TEXT DEFAULT '',
   DimText TEXT DEFAULT ''
 );
@@ -67,7 +67,7 @@ CREATE TABLE SearchRecipe (
 );
 
 CREATE TABLE MenuHead (
-  MenuCounter INTEGER PRIMARY KEY,
+  MenuCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   MenuDate DATETIME
 );
 

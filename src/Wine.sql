@@ -1,6 +1,6 @@
 -- Wine.accdb: wines, texts, regions, wineyards, suppliers, brands, types, stock, tips (m_ConWine).
 CREATE TABLE Wine (
-  WineCounter INTEGER PRIMARY KEY,
+  WineCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   WineName TEXT DEFAULT '',
   WineCountry TEXT DEFAULT '',
   WineRegion TEXT DEFAULT '',
@@ -17,7 +17,7 @@ CREATE TABLE Wine (
 );
 
 CREATE TABLE WineText (
-  TextCounter INTEGER PRIMARY KEY,
+  TextCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   WineCounter INTEGER DEFAULT 0,
   WineLanguage TEXT DEFAULT '',
   WineDescription TEXT DEFAULT '',
@@ -34,7 +34,7 @@ CREATE TABLE WineText (
 );
 
 CREATE TABLE WineRegion (
-  LineCounter INTEGER PRIMARY KEY,
+  LineCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   WineRegion TEXT DEFAULT '',
   WineCountry TEXT DEFAULT '',
   Description TEXT DEFAULT '',
@@ -42,7 +42,7 @@ CREATE TABLE WineRegion (
 );
 
 CREATE TABLE WineRegionDescription (
-  Counter INTEGER PRIMARY KEY,
+  Counter INTEGER PRIMARY KEY AUTOINCREMENT,
   LineCounter INTEGER DEFAULT 0,
   Descriptionlanguage TEXT DEFAULT '',
   Description TEXT DEFAULT '',
@@ -51,7 +51,7 @@ CREATE TABLE WineRegionDescription (
 );
 
 CREATE TABLE Wineyards (
-  WineryCounter INTEGER PRIMARY KEY,
+  WineryCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   WineryCountry TEXT DEFAULT '',
   WineRegion TEXT DEFAULT '',
   WineRegionID INTEGER DEFAULT 0,
@@ -86,7 +86,7 @@ CREATE TABLE Wineyards (
 );
 
 CREATE TABLE WineyardPictures (
-  PictureCounter INTEGER PRIMARY KEY,
+  PictureCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   WineryCounter INTEGER DEFAULT 0,
   PictureName TEXT DEFAULT '',
   PictureDescription TEXT DEFAULT '',
@@ -94,7 +94,7 @@ CREATE TABLE WineyardPictures (
 );
 
 CREATE TABLE WineSupplier (
-  LineCounter INTEGER PRIMARY KEY,
+  LineCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   SupplierName TEXT DEFAULT '',
   SupplierAddress TEXT DEFAULT '',
   SupplierPhone TEXT DEFAULT '',
@@ -107,7 +107,7 @@ CREATE TABLE WineSupplier (
 );
 
 CREATE TABLE WineBrand (
-  BrandID INTEGER PRIMARY KEY,
+  BrandID INTEGER PRIMARY KEY AUTOINCREMENT,
   WineBrand TEXT DEFAULT '',
   Description TEXT DEFAULT ''
 );
@@ -117,7 +117,7 @@ CREATE TABLE WineType (
 );
 
 CREATE TABLE WineStock (
-  LineCounter INTEGER PRIMARY KEY,
+  LineCounter INTEGER PRIMARY KEY AUTOINCREMENT,
   WineName TEXT DEFAULT '',
   WineType TEXT DEFAULT '',
   WineCountry TEXT DEFAULT '',
@@ -131,7 +131,7 @@ CREATE TABLE WineStock (
 );
 
 CREATE TABLE WineTips (
-  TipNo INTEGER PRIMARY KEY,
+  TipNo INTEGER PRIMARY KEY AUTOINCREMENT,
   Language TEXT DEFAULT '',
   CategoryNo INTEGER DEFAULT 0,
   CategoryText TEXT DEFAULT '',
@@ -141,7 +141,7 @@ CREATE TABLE WineTips (
 );
 
 CREATE TABLE WineTipsCategory (
-  CategoryNo INTEGER PRIMARY KEY,
+  CategoryNo INTEGER PRIMARY KEY AUTOINCREMENT,
   Language TEXT DEFAULT '',
   CategoryText TEXT DEFAULT ''
 );

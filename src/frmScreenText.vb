@@ -26,12 +26,11 @@ Public Class frmScreenText
     End Sub
 
     Private Sub LoadTables()
-        Dim rs As New ADODB.Recordset
+        Dim rs As ADODB.Recordset
         cboTable.Items.Clear()
-        ' RecipeLang.accdb is an SQLite file here, whose tables are listed in sqlite_master.
-        rs.Open("SELECT name FROM sqlite_master WHERE type='table' AND name NOT LIKE 'sqlite_%' ORDER BY name", m_ConLanguage, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        rs = m_ConLanguage.OpenSchema(ADODB.SchemaEnum.adSchemaTables)
         Do While Not rs.EOF
-            cboTable.Items.Add(rs.Fields("name").Value)
+            If rs.Fields("TABLE_TYPE").Value = "TABLE" Then cboTable.Items.Add(rs.Fields("TABLE_NAME").Value)
             rs.MoveNext()
         Loop
         rs.Close()

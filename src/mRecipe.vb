@@ -76,15 +76,17 @@ Public Module mRecipe
     ''' English row under strLanguage.
     ''' </summary>
     Public Sub MakeAllNewRecordset(ByVal strLanguage As String)
-        Dim rsTables As New ADODB.Recordset
+        Dim rsTables As ADODB.Recordset
         Dim rs As ADODB.Recordset
 
-        rsTables.Open("SELECT name FROM sqlite_master WHERE type='table' AND name NOT LIKE 'sqlite_%'", m_ConLanguage, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        rsTables = m_ConLanguage.OpenSchema(ADODB.SchemaEnum.adSchemaTables)
         Do While Not rsTables.EOF
-            rs = New ADODB.Recordset
-            rs.Open(rsTables.Fields("name").Value, m_ConLanguage, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
-            If Not IsLanguagePresent(rs, strLanguage) Then MakeNewRecordset(rs, "English", strLanguage)
-            rs.Close()
+            If rsTables.Fields("TABLE_TYPE").Value = "TABLE" Then
+                rs = New ADODB.Recordset
+                rs.Open(rsTables.Fields("TABLE_NAME").Value, m_ConLanguage, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                If Not IsLanguagePresent(rs, strLanguage) Then MakeNewRecordset(rs, "English", strLanguage)
+                rs.Close()
+            End If
             rsTables.MoveNext()
         Loop
         rsTables.Close()

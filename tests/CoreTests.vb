@@ -166,7 +166,52 @@ Public Class CoreTests
         Assert.Contains("Tips Site", all)
         Assert.Contains("http://food.example/bbc" & vbTab & CStr(CDate("2026-01-15")), all)
         Assert.Empty(Messages)
+        ' A link opened, then printed: its used-last date prints as today's date.
+        Dim site = Path.Combine(Path.GetTempPath(), "CoreTests-site.html")
+        Opener(site)
+        Run(Sub() main.InternetToolStripButton.PerformClick())
+        links = Shown(Of frmInternetLinks)()
+        Assert.Contains(Format(Now, "dd.MM.yyyy"), PrintedFromPreview(Sub()
+                                                                          links.cboGroup_0.SelectedIndex = 0
+                                                                          links.cboType_0.SelectedIndex = links.cboType_0.Items.IndexOf("Recipes")
+                                                                          links.List1.SelectedIndex = 0
+                                                                          links.Text1_1.Text = site
+                                                                          links.btnConnect.PerformClick()
+                                                                          links.btnPrint.PerformClick()
+                                                                          links.radPrintShown.Checked = True
+                                                                          links.chckDefault.Checked = True
+                                                                          links.btnStartPrint.PerformClick()
+                                                                      End Sub))
     End Sub
+
+    ' The preview that a step shows, printed to the PDF printer as the preview's print button does, as text.
+    Private Shared Function PrintedFromPreview(action As Action) As String
+        Dim pdfs = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before = If(Directory.Exists(pdfs), Directory.GetFiles(pdfs), {})
+        Dim doc As Drawing.Printing.PrintDocument = Nothing
+        Run(Sub()
+                Dim t As New Windows.Forms.Timer With {.Interval = 10}
+                AddHandler t.Tick, Sub()
+                                       doc = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault()?.Document
+                                       If doc IsNot Nothing Then t.Stop()
+                                   End Sub
+                t.Start()
+                action()
+            End Sub)
+        Run(Sub()
+                doc.PrintController = New Drawing.Printing.StandardPrintController
+                doc.Print()
+            End Sub)
+        For i = 1 To 300
+            For Each f In If(Directory.Exists(pdfs), Directory.GetFiles(pdfs).Except(before), {})
+                Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & f & """ -") With {.RedirectStandardOutput = True, .UseShellExecute = False})
+                Dim text = p.StandardOutput.ReadToEnd()
+                If text.Contains("BBC Food") Then Return text
+            Next
+            Threading.Thread.Sleep(100)
+        Next
+        Return ""
+    End Function
 
     <Fact>
     Public Sub HelpShowsTheScreensTextFallingBackToEnglishAndKeepsEdits()

@@ -73,6 +73,7 @@ Public Class RecipeTests
             Dim f = OpenRecipes(Sub()
                                     File.Copy(Path.Combine(Folder, "Recipe_English.accdb"), german, True)
                                     Sql("Recipe_German", "UPDATE Recipe SET Name = 'Fischsuppe' WHERE Name = 'Fried Cod'")
+                                    Sql("Recipe_English", "INSERT INTO Menus (MenuCounter, MenuType, MenuRecipeCounter, MenuRecipe) VALUES (1, 2, 3, 'Fish Pie'); INSERT INTO RecipeWines VALUES (3, 'Fish Pie', 8, 'Rioja')")
                                 End Sub)
             Run(Sub()
                     f.cboLanguage.SelectedItem = "English"
@@ -89,6 +90,15 @@ Public Class RecipeTests
             Assert.Equal("Fish|3|England|trout, dill", Sql("Recipe_English", "SELECT RecipeType, RecipeTypeCounter, RecipeCountry, Ingredients FROM Recipe WHERE Name = 'Smoked Trout'"))
             Run(Sub() f.btnDelete.PerformClick())
             Assert.Equal("Fried Cod,Smoked Trout", Sql("Recipe_English", "SELECT group_concat(Name) FROM (SELECT Name FROM Recipe WHERE RecipeTypeCounter = 3 ORDER BY Name)"))
+            ' The newest recipe deleted too, a new one gets a number of its own, not Fish Pie's with its menu and wine.
+            Run(Sub()
+                    f.lstRecipes.SelectedItem = "Smoked Trout"
+                    f.btnDelete.PerformClick()
+                    f.btnNew.PerformClick()
+                    f.txtName.Text = "poached salmon"
+                    f.txtAuthor.Focus()
+                End Sub)
+            Assert.Equal("0|0", Sql("Recipe_English", "SELECT (SELECT COUNT(*) FROM Menus WHERE MenuRecipeCounter = RecipeCounter), (SELECT COUNT(*) FROM RecipeWines w WHERE w.RecipeCounter = Recipe.RecipeCounter) FROM Recipe WHERE Name = 'Poached Salmon'"))
             Run(Sub()
                     f.cboLanguage.SelectedItem = "German"
                     f.cboRecipeType_0.SelectedItem = "Fish"

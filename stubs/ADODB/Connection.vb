@@ -45,6 +45,16 @@ Namespace ADODB
             m_Db = db
         End Sub
 
+        ''' <summary>
+        ''' adSchemaTables: a row per table with TABLE_NAME and TABLE_TYPE ("TABLE", or "SYSTEM TABLE"
+        ''' for SQLite's own), ordered by type and name as in ADO.
+        ''' </summary>
+        Public Function OpenSchema(ByVal Schema As SchemaEnum) As Recordset
+            Dim rs As New Recordset
+            rs.Open("SELECT name AS TABLE_NAME, CASE WHEN name LIKE 'sqlite_%' THEN 'SYSTEM TABLE' ELSE 'TABLE' END AS TABLE_TYPE FROM sqlite_master WHERE type = 'table' ORDER BY TABLE_TYPE, TABLE_NAME", Me)
+            Return rs
+        End Function
+
         Public Sub Close()
             Db.Close()
             m_Db = Nothing

@@ -53,4 +53,8 @@ Namespace ADODB
         adOpenStreamUnspecified = -1
     End Enum
 
+    Public Enum SchemaEnum
+        adSchemaTables = 20
+    End Enum
+
 End Namespace

@@ -286,8 +286,10 @@ Namespace ADODB
             m_Deleted = True
         End Sub
 
+        ''' <summary>A text written to a date column reads as its Date at once, as after a reload.</summary>
         Friend Function GetValue(ByVal i As Integer) As Object
             CheckRow()
+            If m_Kinds(i) = "D" AndAlso TypeOf m_Rows(m_Pos)(i) Is String AndAlso IsDate(m_Rows(m_Pos)(i)) Then Return CDate(m_Rows(m_Pos)(i))
             Return m_Rows(m_Pos)(i)
         End Function
 
