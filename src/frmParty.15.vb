@@ -161,11 +161,11 @@ Partial Public Class frmParty
             For c = 0 To ListParticipants.Items.Count - 1
                 ListParticipants.SelectedIndex = c
                 If Len(txtParticipantMail.Text) <> 0 Then
-                    mySource = rsLanguage.Fields("lblDear").Value & " " & txtParticipantFirstName.Text & " " & txtParticipantLastName.Text & vbNewLine & vbNewLine & _
-                    rsLanguage.Fields("lblWeWouldLike").Value & " " & txtPartyDate.Text & "   " & rsLanguage.Fields("lblAt").Value & " " & _
-                    txtPartyTime.Text & vbNewLine & rsLanguage.Fields("lblPlace").Value & " " & txtPartyAddress.Text & vbNewLine & vbNewLine & _
-                    rsLanguage.Fields("lblWhat").Value & vbNewLine & txtPartyWhat.Text & vbNewLine & vbNewLine & vbNewLine & _
-                    rsLanguage.Fields("lblRegards").Value & vbNewLine & rsMyRec.Fields("FirstName").Value & " " & rsMyRec.Fields("LastName").Value & ""
+                    mySource = rsPartyText.Fields("lblDear").Value & " " & txtParticipantFirstName.Text & " " & txtParticipantLastName.Text & vbNewLine & vbNewLine & _
+                    rsPartyText.Fields("lblWeWouldLike").Value & " " & txtPartyDate.Text & "   " & rsPartyText.Fields("lblAt").Value & " " & _
+                    txtPartyTime.Text & vbNewLine & rsPartyText.Fields("lblPlace").Value & " " & txtPartyAddress.Text & vbNewLine & vbNewLine & _
+                    rsPartyText.Fields("lblWhat").Value & vbNewLine & txtPartyWhat.Text & vbNewLine & vbNewLine & vbNewLine & _
+                    rsPartyText.Fields("lblRegards").Value & vbNewLine & rsMyRec.Fields("FirstName").Value & " " & rsMyRec.Fields("LastName").Value & ""
 
                     ' UseOutlook picks the channel per guest: Outlook automation, or a direct send
                     ' through System.Net.Mail.

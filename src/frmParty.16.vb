@@ -418,6 +418,7 @@ Partial Public Class frmParty
 				ListToDo.Items.Add(txtDateToDo.Text)
 
 				ListToDo_1.Items.Add(CLng(.Fields("RecordID").Value))
+				ListToDo2.Items.Add(txtToDoName.Text)
 
 				ListToDo.SelectedIndex = ListToDo.Items.Count - 1
 
@@ -429,10 +430,10 @@ Partial Public Class frmParty
 
 	End Sub
 
-	Private Sub txtToDoName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtToDoName.TextChanged
+	Private Sub txtToDoName_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtToDoName.LostFocus
 
 		If m_NewRecord Then
-			' As soon as the name holds any text, focus moves on to the date box.
+			' Leaving the name box with text in it moves focus on to the date box.
 			If Len(txtToDoName.Text) = 0 Then
 				txtToDoName.Focus()
 			Else
@@ -458,7 +459,7 @@ Partial Public Class frmParty
 
 	End Sub
 
-	Private Sub dpAnswerBack_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpAnswerBack.CloseUp
+	Private Sub dpAnswerBack_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpAnswerBack.CloseUp, dpAnswerBack.LostFocus
 
 		txtAnswerBack.Text = dpAnswerBack.Value
 		txtAnswerBack.Text = Format(CDate(txtAnswerBack.Text), m_strDateFormat)

@@ -146,6 +146,7 @@ Partial Public Class frmParty
 		If chkCatering.Checked Then
 			chkCook.Checked = False
 			TabControl3.Visible = False
+			If SelectCatering() Then ShowCatering()
 		End If
 	End Sub
 	Private Sub chkCook_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCook.CheckedChanged

@@ -36,8 +36,8 @@ Partial Public Class frmParty
         ClearDrinks()
         'set field focus
         m_NewRecord = True
-        ' With m_NewRecord set, leaving the name box moves focus to the date, and closing the date
-        ' picker then adds the new party rows.
+        ' With m_NewRecord set, leaving the name box moves focus to the date, and closing or leaving
+        ' the date picker then adds the new party rows.
         txtPartyName.Focus()
     End Sub
 
@@ -130,7 +130,7 @@ Partial Public Class frmParty
         dpPartyDate.Visible = True
     End Sub
 
-    Private Sub dpPartyDate_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpPartyDate.CloseUp
+    Private Sub dpPartyDate_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpPartyDate.CloseUp, dpPartyDate.LostFocus
         'make date picker invisible
         'and transfer date value to textbox
         On Error Resume Next

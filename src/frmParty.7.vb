@@ -378,6 +378,16 @@ ErrorHandler:
             End If
         End If
 
+        ListFood.Items.Clear()
+        ListFood_1.Items.Clear()
+        txtFoodSumCost.Text = 0
+        ListBeverage.Items.Clear()
+        ListBeverage_1.Items.Clear()
+        txtBeverageSumCost.Text = 0
+        ListDrinks.Items.Clear()
+        ListDrinks_1.Items.Clear()
+        txtDrinksSumCost.Text = 0
+
         ' This decides which lists load. A catered party gets only the catering row. Otherwise
         ' food, beverages and drinks load, in that order, so that their sums add up in
         ' txtTotCatering.

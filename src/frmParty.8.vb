@@ -340,7 +340,9 @@ Partial Public Class frmParty
 
 
     Private Sub cmdToDoNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdToDoNew.Click
-        ' Only sets the flag; no record is added here.
+        ' Saves and clears the shown item, then sets the flag; no record is added here.
+        UpdatePartyToDo()
+        ClearPartyToDo()
         m_NewRecord = True
         txtToDoName.Focus()
 
