@@ -388,9 +388,9 @@ Public Class frmChef
 
     Private Sub btnNew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnNew.Click
 
-        ClearFields()
-        ' Because the fields were just cleared, the name is empty and this call writes nothing.
+        ' Saves the chef on screen before the fields are cleared.
         UpdateChef()
+        ClearFields()
 
         Try
             If rsChef.State = 0 Then

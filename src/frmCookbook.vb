@@ -341,8 +341,8 @@ Public Class frmCookbook
     End Sub
     ''' <summary>
     ''' Requires rsRecipe to be on a record, because the picture is matched by that recipe's
-    ''' RecipeCounter. Any failure, including a recipe with no RecipePictures row, shows the error
-    ''' text and returns False.
+    ''' RecipeCounter. Any failure, including a recipe with no RecipePictures row, returns False
+    ''' without a message box, since it runs while a page is drawn.
     ''' </summary>
     Private Function SelectPicture() As Boolean
         Try
@@ -364,7 +364,6 @@ Public Class frmCookbook
             StretchSourcePictureFromPicture(curPicture, imgRecipe)
             Return True
         Catch
-            MsgBox(Err.Description)
             Err.Clear()
             Return False
         End Try
@@ -681,7 +680,7 @@ Public Class frmCookbook
         If vAnswer = 6 Then
             With rsCookbook
                 Picture1.Image = Nothing
-                .Fields("FrontPicture").Value = ""
+                .Fields("FrontPicture").Value = DBNull.Value
                 .Update()
             End With
         End If

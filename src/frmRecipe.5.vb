@@ -39,6 +39,7 @@ Partial Public Class frmRecipe
         If Response = vbYes Then
             rsRecipePictures.Delete() '********************0.74 change the Sub PicShow
             Picture1.Image = Nothing
+            IsPicture = False
         End If
     End Sub
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

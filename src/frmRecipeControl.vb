@@ -76,22 +76,21 @@ Public Class frmRecipeControl
         If rsRecipe.State = ADODB.ObjectStateEnum.adStateClosed Then
             rsRecipe.Open("Recipe", m_ConRecipe, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
         End If
-        ' On the import path, the saved fields come from this dialog's own boxes. Type and type ID
-        ' come from the hidden "New" boxes.
+        ' On the import path, the saved fields come from the hidden "New" boxes.
         If txtForm.Text = 2 Then
             Dim strPath As String
             With rsRecipe
                 .AddNew()
                 .Fields("RecipeLanguage").Value = m_FileExt
-                .Fields("RecipeCountry").Value = Trim(Me.txtCountry.Text)
+                .Fields("RecipeCountry").Value = Trim(Me.txtNewCountry.Text)
                 .Fields("RecipeType").Value = Me.txtNewType.Text
                 .Fields("RecipeTypeCounter").Value = Me.txtNewTypeID.Text
-                .Fields("Name").Value = txtName.Text
-                .Fields("Author").Value = txtAuthor.Text
-                .Fields("Ingredients").Value = txtIngredients.Text
-                .Fields("Instructions").Value = txtInstructions.Text
-                .Fields("Serves").Value = txtServes.Text
-                .Fields("Notes").Value = txtNotes.Text
+                .Fields("Name").Value = txtNewName.Text
+                .Fields("Author").Value = txtNewAuthor.Text
+                .Fields("Ingredients").Value = txtNewIngredients.Text
+                .Fields("Instructions").Value = txtNewInstructions.Text
+                .Fields("Serves").Value = txtNewServes.Text
+                .Fields("Notes").Value = txtNewNotes.Text
                 .Update()
                 ' The picture row below takes RecipeCounter from the record that MoveLast lands
                 ' on.

@@ -309,6 +309,7 @@ Public Class frmRecipeWines
     Private Sub btnTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransfer.Click
 
         List2.Items.Add(Trim(List1.Items(List1.SelectedIndex)))
+        List2_1.Items.Add(List1_1.SelectedItem)
         Text2.Text = Text1.Text
         btnNewWine.Enabled = False
 

@@ -258,6 +258,9 @@ Public Class RecipeTests
                 w.btnTransfer.PerformClick()
             End Sub)
         Assert.Equal("3|Fish Pie|8|Rioja" & vbLf & "3|Fish Pie|9|Sancerre", Sql("Recipe_English", "SELECT * FROM RecipeWines ORDER BY WineCounter"))
+        ' The linked wine clicked in the recommended list shows its description and price.
+        Run(Sub() w.List2.SelectedItem = "Sancerre")
+        Assert.StartsWith("Crisp Loire white" & vbCrLf & vbCrLf & "Price:", Run(Function() w.Text2.Text))
         Run(Sub()
                 w.List2.SelectedItem = "Rioja"
                 w.btnDelete.PerformClick()
@@ -371,23 +374,15 @@ Public Class RecipeTests
         Dim sent = Mails(name).Single()
         Assert.Contains("leeks, potatoes", sent)
         Assert.Contains("filename=TempPicture.bmp", sent)
-    End Sub
-
-    <Fact>
-    Public Sub ARecipeFoundByIngredientIsShownInTheRecipeWindow()
-        Dim f = OpenRecipes()
-        Run(Sub() WindowsApplication1.My.MyProject.Forms.MDIRecipe.FindToolStripMenuItem1.PerformClick())
-        Dim h = Child(Of frmHaveIngredients)()
+        ' Mailed again after the picture is deleted: no attachment.
         Run(Sub()
-                h.Option1_1.Checked = True
-                h.Text1.Text = "cod"
-                h.btnCalculate.PerformClick()
-                h.List1_0.SelectedIndex = 0
-                ClickOn(h.List1_0)
-                h.btnShow.PerformClick()
+                f.btnDeletePic.PerformClick()
+                f.btnEmail.PerformClick()
+                Child(Of frmEmail)().txtSendTo.Text = "friend@localhost"
+                Child(Of frmEmail)().btnSend.PerformClick()
             End Sub)
-        Assert.Equal("Fried Cod", Listed(f))
-        Assert.Equal("cod, flour", Run(Function() f.txtIngredients.Text))
-        Assert.Empty(Messages)
+        Dim both = Mails(name, 2)
+        Assert.Equal(2, both.Length)
+        Assert.Single(both, Function(m) m.Contains("filename="))
     End Sub
 End Class

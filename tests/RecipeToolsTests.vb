@@ -56,8 +56,9 @@ Public Class RecipeToolsTests
         Assert.Equal("1", Sql("RecipeLang", "SELECT COUNT(*) FROM frmDimension WHERE Language = 'English'"))
     End Sub
 
+    ' Find Ingredients both ways, match all (the list) and match any (the box); the recipe chosen is shown in the recipe window.
     <Fact>
-    Public Sub RecipesWithAllIngredientsOneHasAreFoundAndShownInTheRecipeWindow()
+    Public Sub RecipesWithAllOrAnyOfTheIngredientsOneHasAreFoundAndShownInTheRecipeWindow()
         Dim main = OpenRecipes()
         Run(Sub() main.FindToolStripMenuItem1.PerformClick())
         Dim find = Shown(Of frmHaveIngredients)()
@@ -69,13 +70,17 @@ Public Class RecipeToolsTests
                 Next
                 find.btnCalculate.PerformClick()
                 Assert.Equal({"Fish Pie"}, find.List1_0.Items.Cast(Of String)())
-                find.List1_0.SelectedIndex = 0
+                find.Option1_1.Checked = True
+                find.Text1.Text = "milk"
+                find.btnCalculate.PerformClick()
+                Assert.Equal({"Fish Pie", "Lasagne"}, find.List1_0.Items.Cast(Of String)())
+                find.List1_0.SelectedIndex = 1
                 Raise(find.List1_0, "OnClick")
                 find.btnShow.PerformClick()
                 Dim recipe = WindowsApplication1.My.MyProject.Forms.frmRecipe
-                Assert.Equal({"Fish Pie"}, recipe.lstRecipes.Items.Cast(Of Object)().Select(Function(i) CStr(i)))
+                Assert.Equal({"Lasagne"}, recipe.lstRecipes.Items.Cast(Of Object)().Select(Function(i) CStr(i)))
+                Assert.Equal("beef" & vbCrLf & "pasta" & vbCrLf & "milk", recipe.txtIngredients.Text)
             End Sub)
-        Assert.Equal("Fish Pie", Sql("Recipe_English", "SELECT Name FROM SearchRecipe"))
         Assert.Empty(Messages)
     End Sub
 
@@ -269,9 +274,13 @@ Public Class RecipeToolsTests
                 Dim mail = WindowsApplication1.My.MyProject.Forms.frmEmail
                 mail.txtSendTo.Text = "friend@localhost"
                 mail.btnSend.PerformClick()
+                chef.btnNew.PerformClick()
+                chef.Text1.Text = "Jamie"
+                Raise(chef.Text1, "OnLostFocus")
+                chef.Text2.Text = "Simple food."
                 chef.Close()
             End Sub)
-        Assert.Equal("English|Gordon|Hot kitchens.|" & PictureBytes().Length, Sql("Main", "SELECT Language, ChefName, ChefNote, length(ChefPicture) FROM Chef"))
+        Assert.Equal("English|Gordon|Hot kitchens.|" & PictureBytes().Length & vbLf & "English|Jamie|Simple food.|", Sql("Main", "SELECT Language, ChefName, ChefNote, length(ChefPicture) FROM Chef ORDER BY LineCounter"))
         Dim doc = WordText(office, "Gordon")
         Assert.Contains("Chef Name: Gordon", doc)
         Assert.Contains("Notes:" & Environment.NewLine & "Hot kitchens.", doc)
@@ -350,17 +359,18 @@ Public Class RecipeToolsTests
 
     <Fact>
     Public Sub ACookbookIsPrintedToThePreviewAFrontPageThenAPageARecipe()
-        Dim main = OpenRecipes(Sub() Sql("RecipePictures_English", "INSERT INTO RecipePictures (RecipeCounter, Picture) VALUES (1, X'" & PictureHex() & "'), (2, X'" & PictureHex() & "')"))
+        Dim main = OpenRecipes(Sub() Sql("RecipePictures_English", "INSERT INTO RecipePictures (RecipeCounter, Picture) VALUES (1, X'" & PictureHex() & "')"))
         Run(Sub() main.CookbookStripMenuItem1.PerformClick())
         Dim book = Shown(Of frmCookbook)()
         Run(Sub()
+                book.cmdDelete_0.PerformClick()
                 book.Option1_1.PerformClick()
                 book.cboType.SelectedItem = "Fish"
                 book.Option2_0.PerformClick()
                 book.btnPrint.PerformClick()
             End Sub)
         Assert.Equal("4,4", String.Join(",", Previews.Concat(Reprints)))
-        Assert.Empty(Messages)
+        Assert.Equal({"DELETE RECORD: Do you really want to delete this Picture ?"}, Messages)
     End Sub
 
     <Fact>
@@ -404,6 +414,16 @@ Public Class RecipeToolsTests
             End Sub)
         Assert.Equal("4|England|Soups|2|leeks, potatoes|4", Sql("Recipe_English", "SELECT RecipeCounter, RecipeCountry, RecipeType, RecipeTypeCounter, Ingredients, Serves FROM Recipe WHERE Name = 'Leek Soup'"))
         Assert.Equal("4|" & PictureBytes().Length, Sql("RecipePictures_English", "SELECT RecipeCounter, length(Picture) FROM RecipePictures"))
+        ' A recipe whose name and country exist, written anyway: the new row has the new data.
+        Run(Sub()
+                html.txtName.Text = "Fish Pie"
+                html.cboType.SelectedItem = "Fish"
+                html.txtIngredients.Text = "salmon, cream"
+                html.txtServes.Text = "2"
+                html.cmdSave.PerformClick()
+                WindowsApplication1.My.MyProject.Forms.frmRecipeControl.btnWriteOver.PerformClick()
+            End Sub)
+        Assert.Equal("5|Fish Pie|N/A|England|Fish|3|salmon, cream|2", Sql("Recipe_English", "SELECT RecipeCounter, Name, Author, RecipeCountry, RecipeType, RecipeTypeCounter, Ingredients, Serves FROM Recipe WHERE RecipeCounter = 5"))
     End Sub
 
     ' The program's start lays only the databases it ships; one made by a test goes again.
