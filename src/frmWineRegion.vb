@@ -248,7 +248,7 @@ Public Class frmWineRegion
         ' Updates Region
         On Error Resume Next
         ' A blank region name skips both writes, so it never overwrites a stored name. Description
-        ' is written only when Text2 is not empty.
+        ' and its language are written only when Text2 is not empty.
         If Len(Text1.Text) = 0 Then Exit Sub
         With rsWineRegion
             .Fields("WineRegion").Value = Text1.Text
@@ -257,6 +257,7 @@ Public Class frmWineRegion
         If Len(Text2.Text) = 0 Then Exit Sub
         With rsWineRegionDescription
             .Fields("Description").Value = Text2.Text
+            .Fields("Descriptionlanguage").Value = cboCountry1.Text
             .Update()
         End With
 
@@ -477,8 +478,9 @@ Public Class frmWineRegion
     End Sub
 
     ''' <summary>
-    ''' Adds a description in the current interface language for the selected region. The Counter
-    ''' read after MoveLast goes into List2_1 at the same index as the new List2 entry.
+    ''' Adds a description in the current interface language for the selected region; the language
+    ''' box shows it, and UpdateRegion saves the language chosen there. The Counter read after
+    ''' MoveLast goes into List2_1 at the same index as the new List2 entry.
     ''' </summary>
     Private Sub btnNewLanguage_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewLanguage.Click
         Dim RS As ADODB.Recordset
@@ -494,6 +496,7 @@ Public Class frmWineRegion
             List2.Items.Add(m_FileExt)
             List2_1.Items.Add(CLng(.Fields("Counter").Value))
             List2.SelectedIndex = List2.Items.Count - 1
+            cboCountry1.Text = m_FileExt
         End With
     End Sub
 

@@ -417,7 +417,7 @@ err_:
 
     ''' <summary>
     ''' Adds a placeholder row named "???" with today's date as dd.MM.yyyy text and quantity 1, then
-    ''' rebuilds the list from rsWineStock.
+    ''' rebuilds the list from rsWineStock, where the new row comes last, and selects it.
     ''' </summary>
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         On Error Resume Next
@@ -431,9 +431,9 @@ err_:
             .MoveLast()
             LoadList1()
         End With
-        ' Gives the name a value so UpdateRecord will save this row, and focuses it for typing the
-        ' real name.
-        cboWine.Text = "???"
+        ' Shows the new row, so that UpdateRecord saves the values typed into it, and focuses the
+        ' name for typing the real one.
+        List1.SelectedIndex = List1.Items.Count - 1
         cboWine.Focus()
     End Sub
 

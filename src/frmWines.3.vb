@@ -237,7 +237,6 @@ Partial Public Class frmWines
     '--SELECT-
 
     Private Function SelectCountry() As Boolean
-        rsWines.MoveFirst()
         Try
             If rsWines.State <> ObjectStateEnum.adStateClosed Then rsWines.Close()
             strSql = "SELECT * FROM Wine WHERE Trim(WineCountry) ="
@@ -399,7 +398,14 @@ Partial Public Class frmWines
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         On Error Resume Next
         ' The current rsWines row is deleted with no confirmation, unlike the wine text delete.
+        ' Its texts go first, while the row still gives their WineCounter.
+        SelectWineText()
+        Do Until rsWineText.EOF
+            rsWineText.Delete(AffectEnum.adAffectCurrent)
+            rsWineText.MoveNext()
+        Loop
         rsWines.Delete(AffectEnum.adAffectCurrent)
+        SelectAll()
         LoadList1()
         ' Selects the first wine of the rebuilt list.
         List1.SelectedIndex = 0

@@ -322,8 +322,8 @@ Partial Public Class frmWines
 
     End Sub
     ''' <summary>
-    ''' Requeries rsWines down to the single wine with counter lngWine. Any error is cleared, and
-    ''' the form is left as it stands.
+    ''' Requeries rsWines down to the single wine with counter lngWine and selects it in List1, which
+    ''' loads its texts and picture. Any error is cleared, and the form is left as it stands.
     ''' </summary>
     Public Sub ShowWine(ByVal lngWine As Long)
         'find and show one specific wine
@@ -333,9 +333,8 @@ Partial Public Class frmWines
             strSql = strSql & Chr(34) & CStr(lngWine) & Chr(34) & ";"
             rsWines.Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             rsWines.MoveFirst()
-            List1.Items.Clear()
-            ConnectFieldsWine()
-            ConnectFieldsText()
+            LoadList1()
+            List1.SelectedIndex = 0
         Catch
             Err.Clear()
         End Try

@@ -130,6 +130,7 @@ GoToExit:
 		
 		On Error Resume Next
 		UpdateWinery()
+		ClearWinery()
 		
 		With rsWineyards
 			.AddNew()
@@ -251,7 +252,7 @@ GoToExit:
 				Check1.CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
 			' A price of 85 shows as "85.00".
-			txtYard8.Text = Format(.Fields("OvernightStayPrice").Value, "0.00") & ""
+			txtYard8.Text = Format(.Fields("OvernightStayPrice").Value & "", "0.00")
 			cboCurrency0.Text = .Fields("OvernightStayCurrency").Value & ""
 			txtYard9.Text = .Fields("OvernightStayPhone").Value & ""
 			txtYard10.Text = .Fields("OvernightStayFax").Value & ""
@@ -261,7 +262,7 @@ GoToExit:
 			Else
 				Check2.CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
-			txtYard12.Text = Format(.Fields("HolidayPrice").Value, "0.00") & ""
+			txtYard12.Text = Format(.Fields("HolidayPrice").Value & "", "0.00")
 			cboCurrency1.Text = .Fields("HolidayCurrency").Value & ""
 			txtYard13.Text = .Fields("HolidayPhone").Value & ""
 			txtYard14.Text = .Fields("HolidayFax").Value & ""

@@ -70,9 +70,16 @@ Public Class WineTests
                 Assert.Equal("English", Names(w.List2))
                 w.List1.SelectedIndex = 0
                 w.cmdDelete.PerformClick()
+                Assert.Equal("Chateau Margaux,Spätlese Trocken", Names(w.List1))
+                ' A brand without wines leaves an empty list; the Country button still shows its wines.
+                w.cboBrand_0.Text = "Antinori"
+                w.cmdBrand.PerformClick()
+                w.cboCountry_0.Text = "France"
+                w.cmdCountry.PerformClick()
+                Assert.Equal("Chateau Margaux", Names(w.List1))
                 w.Close()
             End Sub)
-        Assert.Equal("Chateau Margaux,Spätlese Trocken|English", Sql("Wine", "SELECT group_concat(WineName), (SELECT group_concat(WineLanguage) FROM WineText WHERE WineCounter = 3) FROM Wine"))
+        Assert.Equal("Chateau Margaux,Spätlese Trocken|English|0", Sql("Wine", "SELECT group_concat(WineName), (SELECT group_concat(WineLanguage) FROM WineText WHERE WineCounter = 3), (SELECT count(*) FROM WineText WHERE WineCounter = 2) FROM Wine"))
     End Sub
 
     ' The newest document the Word stand-in wrote (it writes a visible one again once the program is idle).
@@ -374,7 +381,7 @@ Public Class WineTests
                 Assert.Equal("Vin 101", s.cboWine.Text)
                 s.btnNew.PerformClick()
                 Assert.Equal(151, s.List1.Items.Count)
-                s.List1.SelectedItem = "???"
+                Assert.Equal("???", s.List1.SelectedItem)
                 s.cboWine.SelectedItem = "Riesling Kabinett"
                 Assert.Equal("White", s.cboType.Text)
                 s.Text3.Text = "12"
@@ -423,6 +430,7 @@ Public Class WineTests
                 r.List1.Focus()
                 Assert.Equal("Bordeaux,Loire", Names(r.List1))
                 r.btnNewLanguage.PerformClick()
+                r.cboCountry1.SelectedItem = "Norwegian"
                 r.Text2.Text = "Chenin country"
                 r.btnOpenPic.PerformClick()
                 r.List1.SelectedItem = "Bordeaux"
@@ -434,7 +442,7 @@ Public Class WineTests
                 Assert.NotNull(r.Picture1.Image)
             End Sub)
         Assert.Equal("Bordeaux Rive Gauche|France|1,Loire|France|0", Sql("Wine", "SELECT group_concat(WineRegion || '|' || WineCountry || '|' || (RegionMap IS NULL)) FROM WineRegion WHERE WineCountry = 'France'"))
-        Assert.Equal("English|Chenin country", Sql("Wine", "SELECT Descriptionlanguage, Description FROM WineRegionDescription WHERE LineCounter = (SELECT LineCounter FROM WineRegion WHERE WineRegion = 'Loire')"))
+        Assert.Equal("Norwegian|Chenin country", Sql("Wine", "SELECT Descriptionlanguage, Description FROM WineRegionDescription WHERE LineCounter = (SELECT LineCounter FROM WineRegion WHERE WineRegion = 'Loire')"))
         Run(Sub()
                 r.btnDelete.PerformClick()
                 r.Close()
@@ -445,12 +453,17 @@ Public Class WineTests
     Public Sub WineyardsAreBrowsedKeptMailedOpenedAndShowTheirWines()
         Dim site = Path.Combine(FreshDir("winery"), "margaux.htm")
         Opener(site)
+        Dim pic = Path.Combine(FreshDir("bottles"), "margaux.png")
+        Using b As New Drawing.Bitmap(10, 20)
+            b.Save(pic, Drawing.Imaging.ImageFormat.Png)
+        End Using
         Dim main = Start(Sub()
                              Seed()
                              Sql("Wine", "INSERT INTO Wineyards (WineryCounter, WineryCountry, WineRegion, WineRegionID, WineryName, WineryEmail, WineryInternet) VALUES (1, 'France', 'Bordeaux', 1, 'Margaux Estate', 'estate@localhost', '" & site & "');" &
-                                 "UPDATE Wine SET WineryName = 'Margaux Estate', WineryNameID = 1 WHERE WineCounter = 1")
+                                 "UPDATE Wine SET WineryName = 'Margaux Estate', WineryNameID = 1, WineBottlePic = readfile('" & pic & "') WHERE WineCounter = 1")
                          End Sub)
         Dim w = OpenWines(main)
+        Run(Sub() w.List1.SelectedIndex = 1)
         Run(Sub() main.WineyardsToolStripMenuItem.PerformClick())
         Dim y = Shown(Of frmWineyards)()
         Run(Sub()
@@ -463,6 +476,7 @@ Public Class WineTests
                 Assert.Equal("estate@localhost", WindowsApplication1.My.MyProject.Forms.frmEmail.txtSendTo.Text)
                 WindowsApplication1.My.MyProject.Forms.frmEmail.Close()
                 y.btnNew.PerformClick()
+                Assert.Equal("", y.txtYard3.Text)
                 y.txtYard0.Text = "Chateau Latour"
                 y.List1.Focus()
                 Assert.Equal("Margaux Estate,Chateau Latour", Names(y.List1))
@@ -478,6 +492,8 @@ Public Class WineTests
                 y.List3.SelectedIndex = 0
                 Clicked(y.List3)
                 Assert.Equal("Chateau Margaux", w.Text1.Text)
+                Assert.Equal("Dark and deep|500.00|English", w.txtWineText2.Text & "|" & w.txtWineText0.Text & "|" & Names(w.List2))
+                Assert.NotNull(w.Picture1.Image)
             End Sub)
         Assert.Equal("Margaux Estate", Sql("Wine", "SELECT group_concat(WineryName) FROM Wineyards"))
     End Sub
