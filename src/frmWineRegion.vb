@@ -478,9 +478,8 @@ Public Class frmWineRegion
     End Sub
 
     ''' <summary>
-    ''' Adds a description in the current interface language for the selected region; the language
-    ''' box shows it, and UpdateRegion saves the language chosen there. The Counter read after
-    ''' MoveLast goes into List2_1 at the same index as the new List2 entry.
+    ''' Adds a description in the current interface language for the selected region. The Counter
+    ''' read after MoveLast goes into List2_1 at the same index as the new List2 entry.
     ''' </summary>
     Private Sub btnNewLanguage_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewLanguage.Click
         Dim RS As ADODB.Recordset
@@ -496,7 +495,6 @@ Public Class frmWineRegion
             List2.Items.Add(m_FileExt)
             List2_1.Items.Add(CLng(.Fields("Counter").Value))
             List2.SelectedIndex = List2.Items.Count - 1
-            cboCountry1.Text = m_FileExt
         End With
     End Sub
 

@@ -72,9 +72,9 @@ Public Class WineTests
                 w.cmdDelete.PerformClick()
                 Assert.Equal("Chateau Margaux,Spätlese Trocken", Names(w.List1))
                 ' A brand without wines leaves an empty list; the Country button still shows its wines.
+                w.cboCountry_0.Text = "France"
                 w.cboBrand_0.Text = "Antinori"
                 w.cmdBrand.PerformClick()
-                w.cboCountry_0.Text = "France"
                 w.cmdCountry.PerformClick()
                 Assert.Equal("Chateau Margaux", Names(w.List1))
                 w.Close()
