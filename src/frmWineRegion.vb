@@ -248,7 +248,7 @@ Public Class frmWineRegion
         ' Updates Region
         On Error Resume Next
         ' A blank region name skips both writes, so it never overwrites a stored name. Description
-        ' is written only when Text2 is not empty.
+        ' and its language are written only when Text2 is not empty.
         If Len(Text1.Text) = 0 Then Exit Sub
         With rsWineRegion
             .Fields("WineRegion").Value = Text1.Text
@@ -257,6 +257,7 @@ Public Class frmWineRegion
         If Len(Text2.Text) = 0 Then Exit Sub
         With rsWineRegionDescription
             .Fields("Description").Value = Text2.Text
+            .Fields("Descriptionlanguage").Value = cboCountry1.Text
             .Update()
         End With
 
