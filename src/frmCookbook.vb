@@ -695,7 +695,7 @@ Public Class frmCookbook
         If vAnswer = 6 Then
             With rsCookbook
                 Picture2.Image = Nothing
-                .Fields("WatermarkPicture").Value = ""
+                .Fields("WatermarkPicture").Value = DBNull.Value
                 .Update()
             End With
         End If

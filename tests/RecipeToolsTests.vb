@@ -364,13 +364,14 @@ Public Class RecipeToolsTests
         Dim book = Shown(Of frmCookbook)()
         Run(Sub()
                 book.cmdDelete_0.PerformClick()
+                book.cmdDelete_1.PerformClick()
                 book.Option1_1.PerformClick()
                 book.cboType.SelectedItem = "Fish"
                 book.Option2_0.PerformClick()
                 book.btnPrint.PerformClick()
             End Sub)
         Assert.Equal("4,4", String.Join(",", Previews.Concat(Reprints)))
-        Assert.Equal({"DELETE RECORD: Do you really want to delete this Picture ?"}, Messages)
+        Assert.Equal({"DELETE RECORD: Do you really want to delete this Picture ?", "DELETE RECORD: Do you really want to delete this Picture ?"}, Messages)
     End Sub
 
     <Fact>
