@@ -334,6 +334,7 @@ Public Class frmCookbook
                 With New System.Windows.Forms.PrintPreviewDialog
                     .WindowState = FormWindowState.Maximized
                     .Document = mPD
+                    mPD.PrintController = New Drawing.Printing.StandardPrintController ' the print dialog's controller would send the pages to the printer
                     .ShowDialog()
                 End With
             End If

@@ -124,6 +124,7 @@ Partial Public Class frmInternetLinks
             With dlg
                 .WindowState = FormWindowState.Maximized
                 .Document = mPD
+                mPD.PrintController = New StandardPrintController ' the print dialog's controller would send the pages to the printer
                 .ShowDialog()
             End With
         End If

@@ -352,6 +352,7 @@ Public Class frmPrintDrinks
             With PrintPreviewDialog1
                 .WindowState = FormWindowState.Maximized
                 .Document = mPD
+                mPD.PrintController = New StandardPrintController ' the print dialog's controller would send the pages to the printer
                 .ShowDialog()
             End With
         End If

@@ -387,6 +387,7 @@ Partial Public Class frmPrintParty
             With pPV
                 .WindowState = FormWindowState.Maximized
                 .Document = mPD
+                mPD.PrintController = New Drawing.Printing.StandardPrintController ' the print dialog's controller would send the pages to the printer
                 .ShowDialog()
             End With
         End If

@@ -793,6 +793,7 @@ Partial Public Class frmPrintRecipe
 
                 .WindowState = FormWindowState.Maximized
                 .Document = mPD
+                mPD.PrintController = New StandardPrintController ' the print dialog's controller would send the pages to the printer
                 .ShowDialog()
             End With
         End If

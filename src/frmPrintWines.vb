@@ -626,6 +626,7 @@ Public Class frmPrintWines
                 .Document = mPD
                 ' The preview raises BeginPrint and PrintPage to render, and printing from the
                 ' preview raises them again.
+                mPD.PrintController = New StandardPrintController ' the print dialog's controller would send the pages to the printer
                 .ShowDialog()
             End With
         End If
@@ -659,6 +660,7 @@ Public Class frmPrintWines
             With pp
                 .WindowState = FormWindowState.Maximized
                 .Document = mPD
+                mPD.PrintController = New StandardPrintController ' the print dialog's controller would send the pages to the printer
                 .ShowDialog()
             End With
         End If

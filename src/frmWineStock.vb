@@ -536,6 +536,7 @@ err_:
                     .WindowState = FormWindowState.Maximized
 
                     .Document = mPD
+                    mPD.PrintController = New Drawing.Printing.StandardPrintController ' the print dialog's controller would send the pages to the printer
                     .ShowDialog()
 
                 End With

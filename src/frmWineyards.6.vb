@@ -208,6 +208,7 @@ Private Sub PrintWithPreview()
         With PPD
             .WindowState = FormWindowState.Maximized
             .Document = mPD
+            mPD.PrintController = New Drawing.Printing.StandardPrintController ' the print dialog's controller would send the pages to the printer
             .ShowDialog()
         End With
     End If

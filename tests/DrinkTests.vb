@@ -160,18 +160,8 @@ Public Class DrinkTests
                 print.Option2_0.Checked = True
                 print.btnPrint.PerformClick()
             End Sub)
-        Dim document = CType(GetType(frmPrintDrinks).GetField("_mPD", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(print), Drawing.Printing.PrintDocument)
-        Dim counts As New List(Of Integer)
-        For Each pass In {"preview", "print button"}
-            Dim pages As New Drawing.Printing.PreviewPrintController
-            Run(Sub()
-                    document.PrintController = pages
-                    document.Print()
-                End Sub)
-            counts.Add(pages.GetPreviewPageInfo().Length)
-        Next
-        Assert.True(counts(0) > 1)
-        Assert.Equal(counts(0), counts(1))
+        Assert.True(Previews.Single() > 1)
+        Assert.Equal(Previews, Reprints)
         ' One type to an HTML file.
         Run(Sub()
                 print.Option1.Checked = True

@@ -74,9 +74,6 @@ Public Module Program
                     f.BeginInvoke(New Action(Sub()
                                                  If TypeOf dialog Is FileDialog Then StopThumbnails(CType(dialog, FileDialog))
                                                  CType(f.AcceptButton, Button).PerformClick()
-                                                 ' Mono's PrintDialog leaves its printer controller on the document (Windows does not),
-                                                 ' so a print preview after it would send the pages to the printer instead of showing them.
-                                                 If TypeOf dialog Is PrintDialog Then CType(dialog, PrintDialog).Document.PrintController = Nothing
                                                  If Clicking Is f Then Clicking = Nothing
                                              End Sub))
                 End If
@@ -118,17 +115,10 @@ Public Module Program
     End Sub
 
     Private Sub Preview(f As PrintPreviewDialog)
-        ' The preview's pages are made (as its first paint does), counted and the preview
-        ' closed. Mono's preview keeps a document's first preview controller, so a document
-        ' previewed again gives its pages to the first preview: then the controller is
-        ' dropped and the pages made again, as .NET's preview sets its own each time.
+        ' The preview's pages are made (as its first paint does, once), counted and the preview closed.
         Dim preview = f.PrintPreviewControl
         Dim pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        If pages.GetValue(preview) Is Nothing OrElse CType(pages.GetValue(preview), Array).Length = 0 Then
-            preview.Document.PrintController = Nothing
-            pages.SetValue(preview, Nothing)
-            GetType(PrintPreviewControl).GetMethod("GeneratePreview", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(preview, Nothing)
-        End If
+        GetType(PrintPreviewControl).GetMethod("GeneratePreview", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(preview, Nothing)
         Previews.Add(CType(pages.GetValue(preview), Array).Length)
         ' Then printed from the preview, as its print button does.
         Dim printed As New Drawing.Printing.PreviewPrintController
