@@ -295,7 +295,7 @@ Public Class frmChef
     End Sub
 
     Private Sub btnPaste_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnPaste.Click
-        If My.Computer.Clipboard.ContainsImage = True Then
+        If Not My.Computer.Clipboard.GetImage() Is Nothing Then
             ' Only the display changes. ChefPicture is not updated.
             Me.Picture1.Image = My.Computer.Clipboard.GetImage
             btnCopy.Enabled = True

@@ -501,8 +501,8 @@ Public Class frmCigars
         img = My.Computer.Clipboard.GetImage()
         If Not img Is Nothing Then
             ' Saved to disk and loaded again so that the bytes stored are a BMP file.
-            img.Save(m_Path & "\TempPicture.bmp")
-            curPicture = New Bitmap(m_Path & "\TempPicture.bmp")
+            img.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
+            curPicture = New Bitmap(IO.Path.Combine(m_Path, "TempPicture.bmp"))
             curPicture.Save(memStream, curPicture.RawFormat)
             strPic = memStream.ToArray
             rsCigars.Fields("CigarLabelPicture").AppendChunk(strPic)

@@ -58,8 +58,8 @@ Public Class frmCookbook
             ' font, size and colour. Every later page holds one recipe.
             If .PageNumber = 1 Then
                 If Not IsDBNull(rsCookbook.Fields("FrontPicture").Value) Then
-                    Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
-                    cPrint.pPrintPicture(System.Drawing.Image.FromFile(mRecipe.m_Path & "\TempPicture.bmp"), -1, -1, 0, 0, False, False)
+                    Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
+                    cPrint.pPrintPicture(System.Drawing.Image.FromFile(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp")), -1, -1, 0, 0, False, False)
                 End If
                 .FontBold = True
                 .FontName = cboFont0.Text
@@ -112,8 +112,8 @@ Public Class frmCookbook
                     CurY = .CurrentY
                     If SelectPicture() = True Then
                         curPicture = New Bitmap(imgRecipe.Image)
-                        curPicture.Save(m_Path & "\TempPicture.bmp")
-                        cPrint.pPrintPicture(System.Drawing.Image.FromFile(mRecipe.m_Path & "\TempPicture.bmp"), 550, .CurrentY, 220, 220, False, False)
+                        curPicture.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
+                        cPrint.pPrintPicture(System.Drawing.Image.FromFile(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp")), 550, .CurrentY, 220, 220, False, False)
                         lng = .CurrentY + 220
                     End If
                     .CurrentY = CurY

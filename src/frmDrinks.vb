@@ -508,12 +508,12 @@ Public Class frmDrinks
         Dim rs As Recordset
         Dim strPic() As Byte
         Dim memStream As New System.IO.MemoryStream
-        If My.Computer.Clipboard.ContainsImage() Then
+        If Not My.Computer.Clipboard.GetImage() Is Nothing Then
             Picture1.Image = My.Computer.Clipboard.GetImage()
-            Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+            Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
             ' The clipboard image is saved to disk and loaded again so that RawFormat is BMP. The
             ' bytes stored are therefore a BMP file.
-            curPicture = New Bitmap(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+            curPicture = New Bitmap(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
 
             curPicture.Save(memStream, curPicture.RawFormat)
             strPic = memStream.ToArray
@@ -766,7 +766,7 @@ Public Class frmDrinks
             If IsDBNull(rsDrinks.Fields("DrinkPicture").Value) Then
                 .txtAttachment.Text = ""
             Else
-                Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+                Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
                 .txtAttachment.Text = My.Application.Info.DirectoryPath & "\TempPicture.bmp"
             End If
             .Show()

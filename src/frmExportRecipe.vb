@@ -367,7 +367,7 @@ Public Class frmExportRecipe
             StretchSourcePictureFromPicture(Bitmap1, Picture1)
             ' WriteWordFile inserts this file by path. It is overwritten for each recipe that has
             ' a picture.
-            Picture1.Image.Save(m_Path & "\TempPicture.bmp")
+            Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
 
             SelectPicture = True
         Catch

@@ -618,11 +618,11 @@ ErrorHandler:
         Dim ImageStream As New System.IO.MemoryStream()
         On Error Resume Next
 
-        If My.Computer.Clipboard.ContainsImage() = True Then
+        If Not My.Computer.Clipboard.GetImage() Is Nothing Then
             Picture1.Image = My.Computer.Clipboard.GetImage
             'Display it if the clipboard contains a valid image
-            Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
-            curPicture = New Bitmap(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+            Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
+            curPicture = New Bitmap(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
 
             curPicture.Save(ImageStream, curPicture.RawFormat)
             abBytes = ImageStream.ToArray

@@ -410,11 +410,14 @@ Public Class frmPrintDrinks
                     mRecipe.m_wdApp.ActiveWindow.Selection.TypeParagraph()
                     mRecipe.m_wdApp.ActiveWindow.Selection.TypeParagraph()
 
-                    ' A picture is inserted only for rows with picture data, taken from the
+                    ' A picture is inserted only for rows with picture data, written to the
                     ' TempPicture.bmp file in m_Path.
                     If Not IsDBNull(rsDrinks!DrinkPicture.Value) Then
 
                         strFileName = mRecipe.m_Path & "\TempPicture.bmp"
+                        abBytes = rsDrinks!DrinkPicture.Value
+                        curPicture = New Bitmap(Image.FromStream(New MemoryStream(abBytes)))
+                        curPicture.Save(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp"))
                         mRecipe.m_wdApp.Selection.InlineShapes.AddPicture(Filename:=strFileName, LinkToFile:=False, SaveWithDocument:=True)
                         mRecipe.m_wdApp.ActiveWindow.Selection.TypeParagraph()
                     End If
@@ -540,6 +543,9 @@ Public Class frmPrintDrinks
         If Not IsDBNull(rsDrinks!DrinkPicture.Value) Then
 
             strFileName = mRecipe.m_Path & "\TempPicture.bmp"
+            abBytes = rsDrinks!DrinkPicture.Value
+            curPicture = New Bitmap(Image.FromStream(New MemoryStream(abBytes)))
+            curPicture.Save(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp"))
             mRecipe.m_wdApp.Selection.InlineShapes.AddPicture(Filename:=strFileName, LinkToFile:=False, SaveWithDocument:=True)
             mRecipe.m_wdApp.ActiveWindow.Selection.TypeParagraph()
         End If
@@ -594,11 +600,11 @@ Public Class frmPrintDrinks
                 curPicture = New Bitmap(System.Drawing.Image.FromStream(memStream))
 
                 'Bitmap
-                curPicture.Save(mRecipe.m_Path & "\TempPicture.bmp")
+                curPicture.Save(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp"))
 
                 ' The picture is drawn at the right side from the current Y. CurrentY is then
                 ' moved down 220 so the recipe text starts below the 220 by 220 image.
-                .pPrintPicture(Image.FromFile(mRecipe.m_Path & "\TempPicture.bmp"), 550, .CurrentY, 220, 220, False, False)
+                .pPrintPicture(Image.FromFile(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp")), 550, .CurrentY, 220, 220, False, False)
                 .CurrentY += 220
 
             End If

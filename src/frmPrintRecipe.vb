@@ -998,7 +998,7 @@ Partial Public Class frmPrintRecipe
             bmp = New Bitmap(Image.FromStream(ms))
             Picture1.Image = bmp
             mRecipe.StretchSourcePictureFromPicture(bmp, Me.Picture1)
-            Picture1.Image.Save(mRecipe.m_Path & "\TempPicture.bmp")
+            Picture1.Image.Save(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp"))
 
             Return True
         Catch
@@ -1177,7 +1177,7 @@ Partial Public Class frmPrintRecipe
                 lCurY = CLng(.CurrentY)
 
                 If CheckPicture.Checked Then
-                    .pPrintPicture(Image.FromFile(mRecipe.m_Path & "\TempPicture.bmp"), 550, .CurrentY, 220, 220)
+                    .pPrintPicture(Image.FromFile(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp")), 550, .CurrentY, 220, 220)
                     lCurY2 = .CurrentY + 220
                 End If
 
@@ -1257,9 +1257,9 @@ Partial Public Class frmPrintRecipe
                     If SelectPicture() Then
                         curPicture = New System.Drawing.Bitmap(Picture1.Image)
 
-                        curPicture.Save(mRecipe.m_Path & "\TempPicture.bmp")
+                        curPicture.Save(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp"))
 
-                        .pPrintPicture(Image.FromFile(mRecipe.m_Path & "\TempPicture.bmp"), 550, .CurrentY, 220, 220)
+                        .pPrintPicture(Image.FromFile(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp")), 550, .CurrentY, 220, 220)
                         .CurrentY = .CurrentY + 220
 
                     End If

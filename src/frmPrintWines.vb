@@ -968,8 +968,8 @@ Public Class frmPrintWines
                 curPicture = New Bitmap(Picture1.Image)
                 ' The picture is copied to a bitmap and saved as TempPicture.bmp under m_Path.
                 ' Each run overwrites that file. pPrintPicture then draws the reloaded file.
-                curPicture.Save(m_Path & "\TempPicture.bmp")
-                .pPrintPicture(Image.FromFile(m_Path & "\TempPicture.bmp"), 550, .CurrentY, 220, 420, False, False)
+                curPicture.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
+                .pPrintPicture(Image.FromFile(IO.Path.Combine(m_Path, "TempPicture.bmp")), 550, .CurrentY, 220, 420, False, False)
                 ' CurrentY is moved down by 220 so the text that follows starts below the
                 ' picture's top by that amount.
                 .CurrentY = .CurrentY + 220

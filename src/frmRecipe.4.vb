@@ -243,15 +243,15 @@ L0:
 
         On Error Resume Next
 
-        If My.Computer.Clipboard.ContainsImage Then
+        If Not My.Computer.Clipboard.GetImage() Is Nothing Then
 
             Picture1.Image = My.Computer.Clipboard.GetImage
-            Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+            Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
 
             ' Reloading from the file gives a bitmap whose RawFormat is a real file format. A
             ' clipboard image's raw format may have no encoder, so saving it straight into the
             ' stream could fail.
-            curPicture = New System.Drawing.Bitmap(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+            curPicture = New System.Drawing.Bitmap(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
             curPicture.Save(Ms, curPicture.RawFormat)
 
             FirstByte = Ms.ToArray()
@@ -296,7 +296,7 @@ L0:
                 If IsPicture = True Then
                     .Picture1.Image = Picture1.Image
                     curPicture = New System.Drawing.Bitmap(Picture1.Image)
-                    curPicture.Save(m_Path & "\TempPicture.bmp")
+                    curPicture.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
                     frmPrintRecipe.CheckPicture.Checked = True
                 Else
                     frmPrintRecipe.CheckPicture.Checked = False

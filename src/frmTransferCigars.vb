@@ -402,7 +402,7 @@ Public Class frmTransferCigars
                     ' lives.
                     curPicture = New Bitmap(Bitmap.FromStream(memStream))
                     ImageFrom.Image = curPicture
-                    curPicture.Save(m_Path & "\TempPicture.bmp")
+                    curPicture.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
                     m_myStm = New ADODB.Stream
                     m_myStm.Type = 1 'Binary
                     m_myStm.Open()

@@ -447,7 +447,7 @@ Public Class frmTransferDrinks
                 memStream = New System.IO.MemoryStream(abBytes)
                 curPicture = New Bitmap(Image.FromStream(memStream))
                 Me.ImageFrom.Image = curPicture
-                curPicture.Save(m_Path & "\TempPicture.bmp")
+                curPicture.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
 
                 m_myStm = New ADODB.Stream
                 m_myStm.Type = ADODB.StreamTypeEnum.adTypeBinary

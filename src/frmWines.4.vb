@@ -493,11 +493,11 @@ Partial Public Class frmWines
     Private Sub btnPastePic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnPastePic.Click
         Dim bytBLOB As Byte()
         Dim ms As New IO.MemoryStream
-        If My.Computer.Clipboard.ContainsImage Then
+        If Not My.Computer.Clipboard.GetImage() Is Nothing Then
             '  PasteImage
             Picture1.Image = My.Computer.Clipboard.GetImage()
-            Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
-            curPicture = New System.Drawing.Bitmap(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+            Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
+            curPicture = New System.Drawing.Bitmap(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
             curPicture.Save(ms, curPicture.RawFormat)
             bytBLOB = ms.ToArray()
             With rsWines

@@ -85,13 +85,13 @@ End Sub
 Private Sub btnPasteMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPasteMap.Click
     Dim msBuffer As New System.IO.MemoryStream
     Dim Result() As Byte
-    If My.Computer.Clipboard.ContainsImage Then
+    If Not My.Computer.Clipboard.GetImage() Is Nothing Then
         Picture2.Image = My.Computer.Clipboard.GetImage
         ' The clipboard image is written to a file and reloaded so curPicture has a file-based
         ' RawFormat for the Save below. The same TempPicture.bmp is shared with btnPaste and
         ' overwritten each time.
-        Picture2.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
-        curPicture = New Bitmap(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+        Picture2.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
+        curPicture = New Bitmap(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
         curPicture.Save(msBuffer, curPicture.RawFormat)
         Result = msBuffer.ToArray()
         With rsWineyards
@@ -307,11 +307,11 @@ End Sub
 Private Sub btnPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPaste.Click
     Dim msBuffer As New System.IO.MemoryStream
     Dim Result() As Byte
-    If My.Computer.Clipboard.ContainsImage Then
+    If Not My.Computer.Clipboard.GetImage() Is Nothing Then
         Picture1.Image = My.Computer.Clipboard.GetImage
         ' Same round trip as btnPasteMap_Click, through the same temp file.
-        Picture1.Image.Save(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
-        curPicture = New Bitmap(My.Application.Info.DirectoryPath & "\TempPicture.bmp")
+        Picture1.Image.Save(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
+        curPicture = New Bitmap(IO.Path.Combine(My.Application.Info.DirectoryPath, "TempPicture.bmp"))
         curPicture.Save(msBuffer, curPicture.RawFormat)
         Result = msBuffer.ToArray()
         With rsWineyardPictures

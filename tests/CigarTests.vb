@@ -297,8 +297,9 @@ Public Class CigarTests
 
     <Fact>
     Public Sub TheCigarsOfALanguageAreTransferredToAnotherCigarsDatabase()
-        Dim frm = OpenTransfer(Sub() Sql("Cigars", "INSERT INTO Cigars (CigarLanguage, CigarName, CigarBrand, CigarBrandID, CigarComments) VALUES " &
-                                                   "('English', 'Lancero', 'Cohiba', 1, 'Long and thin'), ('English', 'Especial', 'Cohiba', 1, ''), ('Spanish', 'Numero 2', 'Montecristo', 2, '')"))
+        Dim colour = NewColour()
+        Dim frm = OpenTransfer(Sub() Sql("Cigars", "INSERT INTO Cigars (CigarLanguage, CigarName, CigarBrand, CigarBrandID, CigarComments, CigarLabelPicture) VALUES " &
+                                                   "('English', 'Lancero', 'Cohiba', 1, 'Long and thin', X'" & ColourHex(colour) & "'), ('English', 'Especial', 'Cohiba', 1, '', NULL), ('Spanish', 'Numero 2', 'Montecristo', 2, '', NULL)"))
         Run(Sub()
                 frm.cboLanguage0.SelectedItem = "English"
                 Assert.Equal("2", frm.txtTransfer.Text)
@@ -307,6 +308,7 @@ Public Class CigarTests
             End Sub)
         Assert.Equal("English|Especial|Cohiba|1|" & vbLf & "English|Lancero|Cohiba|1|Long and thin",
                      Other("SELECT CigarLanguage, CigarName, CigarBrand, CigarBrandID, CigarComments FROM Cigars ORDER BY CigarName"))
+        Assert.Equal(colour.ToArgb(), ColourOf(Other("SELECT hex(CigarLabelPicture) FROM Cigars WHERE CigarName = 'Lancero'")))
         Assert.Equal("3", Sql("Cigars", "SELECT count(*) FROM Cigars"))
         Assert.Empty(Messages)
     End Sub

@@ -99,7 +99,7 @@ Public Class DrinkTests
             End Sub)
         Assert.Equal("Gin and Tonic,Mojito", Names(drinks))
         Assert.Equal("English|USA|Cocktails|Rum|N/A|5 cl white rum, mint", Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkAuthor, DrinkRecipe FROM Drinks WHERE DrinkName = 'Mojito'"))
-        ' The picture: from a file, copied, shown at full size, deleted. Mono's clipboard gives no image back (GetImage is Nothing), so no paste.
+        ' The picture: from a file, copied, pasted, shown at full size, deleted. Mono's clipboard gives no image back (GetImage is Nothing): the paste says so and the picture stays.
         Dim file = Path.Combine(Path.GetTempPath(), "drink-picture.bmp")
         Using b As New Drawing.Bitmap(20, 10)
             b.Save(file, Drawing.Imaging.ImageFormat.Bmp)
@@ -114,8 +114,10 @@ Public Class DrinkTests
                 Clipboard.Clear()
                 drinks.cmdCopyPic.PerformClick()
                 Assert.True(Clipboard.ContainsImage())
+                drinks.btnPaste.PerformClick()
                 drinks.cmdDrinksPicShowScreen.PerformClick()
             End Sub)
+        Assert.Contains(Messages, Function(m) m.Contains("The Clipbord does not contain any valid image!"))
         Assert.Equal(IO.File.ReadAllBytes(file), IO.File.ReadAllBytes(Path.Combine(Folder, "Picture.bmp")))
         Run(Sub() drinks.cmdDeletePic.PerformClick())
         Assert.Equal("", Sql("Drinks", "SELECT length(DrinkPicture) FROM Drinks WHERE DrinkName = 'Mojito'"))
@@ -127,9 +129,10 @@ Public Class DrinkTests
     <Fact>
     Public Sub MailADrinkBySmtp()
         Dim name = "Mailed Sour " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim colour = NewColour()
         Dim main = Start(Sub()
                              Sql("Main", "UPDATE MyRec SET UseOutlook = 0")
-                             Sql("Drinks", "UPDATE Drinks SET DrinkName = '" & name & "'")
+                             Sql("Drinks", "UPDATE Drinks SET DrinkName = '" & name & "', DrinkPicture = X'" & ColourHex(colour) & "'")
                          End Sub)
         Dim drinks = OpenDrinks(main)
         Run(Sub() drinks.cmdMail.PerformClick())
@@ -142,13 +145,21 @@ Public Class DrinkTests
         Dim text = Mails(name).Single()
         Assert.Contains("friend@localhost", text)
         Assert.Contains("4 cl gin", text)
+        ' The drink's picture is attached.
+        Dim attached = text.Substring(text.IndexOf("filename=TempPicture.bmp")).Split({vbLf & "--"}, StringSplitOptions.None)(0).Split({vbLf & vbLf}, StringSplitOptions.None)(1)
+        Assert.Equal(colour.ToArgb(), ColourOf(Convert.FromBase64String(attached)))
     End Sub
 
     <Fact>
     Public Sub PrintAllOneTypeOneGroupAndTheShownDrinkToPreviewWordAndHtml()
         Dim office = NewFolder("office")
         Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
-        Dim main = Start(AddressOf AddDrinks)
+        ' Each drink has a picture of its own colour.
+        Dim colours = {NewColour(), NewColour(), NewColour()}
+        Dim main = Start(Sub()
+                             AddDrinks()
+                             Sql("Drinks", "UPDATE Drinks SET DrinkPicture = CASE DrinkName WHEN 'Gin and Tonic' THEN X'" & ColourHex(colours(0)) & "' WHEN 'Akevitt Toddy' THEN X'" & ColourHex(colours(1)) & "' ELSE X'" & ColourHex(colours(2)) & "' END")
+                         End Sub)
         Dim drinks = OpenDrinks(main)
         Run(Sub() drinks.cmdPrint.PerformClick())
         Dim print = Child(Of frmPrintDrinks)()
@@ -192,6 +203,7 @@ Public Class DrinkTests
         Dim word = Written(office, "Akevitt Toddy")
         Assert.Contains("Akevitt Toddy", word)
         Assert.DoesNotContain("Vodka Martini", word)
+        Assert.Equal(colours(1).ToArgb(), ColourOf(File.ReadAllBytes(Path.Combine(Folder, "TempPicture.bmp"))))
         ' The shown drink to its own HTML file.
         Run(Sub()
                 print.Option3.Checked = True
@@ -199,6 +211,24 @@ Public Class DrinkTests
                 print.btnPrint.PerformClick()
             End Sub)
         Assert.Contains("4 cl gin", File.ReadAllText(Path.Combine(Folder, "Gin and Tonic.html")))
+        ' The shown drink with its picture to the printer: the preview has its page.
+        Dim boxes = Messages.Count
+        Run(Sub()
+                print.Option2_0.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Assert.Equal(1, PreviewPages)
+        Assert.Equal(boxes, Messages.Count)
+        Assert.Equal(colours(0).ToArgb(), ColourOf(File.ReadAllBytes(Path.Combine(Folder, "TempPicture.bmp"))))
+        ' Another drink shown, to Word with its own picture.
+        Run(Sub()
+                drinks.List1.SelectedIndex = 1
+                drinks.cmdPrint.PerformClick()
+                print.Option2_1.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Assert.Contains("[picture: ", Written(office, "Vodka Martini"))
+        Assert.Equal(colours(2).ToArgb(), ColourOf(File.ReadAllBytes(Path.Combine(Folder, "TempPicture.bmp"))))
     End Sub
 
     Private Shared Function Rows(grid As DataGridView) As String
@@ -387,6 +417,7 @@ Public Class DrinkTests
     <Fact>
     Public Sub TransferDrinksByLanguageGroupAndOneDrinkFromAnotherDrinksDatabase()
         Dim bar = Path.Combine(Folder, "Drinks_Bar.accdb")
+        Dim colour = NewColour()
         Try
             Dim main = Start(Sub()
                                  ' The groups' own-language text differs from the group stored with each drink.
@@ -394,7 +425,8 @@ Public Class DrinkTests
                                  File.Copy(Path.Combine(Folder, "Drinks.accdb"), bar, True)
                                  Sql("Drinks_Bar", "DELETE FROM Drinks; INSERT INTO Drinks (DrinkName, DrinkLanguage, DrinkCountry, DrinkGroup, DrinkType, DrinkRecipe) VALUES " &
                                      "('Bar Flip', 'Swedish', 'Sweden', 'Cocktails', 'Brandy', 'egg, brandy'), ('Bar Punch', 'Danish', 'Denmark', 'Punches', 'Rum', 'rum, tea'), " &
-                                     "('Bar Bowle', 'Danish', 'Denmark', 'Punches', 'Wine', 'wine, fruit'), ('Bar Sour', 'Danish', 'Denmark', 'Shots', 'Whisky', 'whisky, lemon')")
+                                     "('Bar Bowle', 'Danish', 'Denmark', 'Punches', 'Wine', 'wine, fruit'), ('Bar Sour', 'Danish', 'Denmark', 'Shots', 'Whisky', 'whisky, lemon'); " &
+                                     "UPDATE Drinks SET DrinkPicture = X'" & ColourHex(colour) & "' WHERE DrinkName = 'Bar Flip'")
                              End Sub)
             OpenDrinks(main)
             Run(Sub() main.TransferDrinksToolStripMenuItem.PerformClick())
@@ -413,6 +445,7 @@ Public Class DrinkTests
                 End Sub)
             Assert.Equal("Bar Bowle|Punches,Bar Flip|Cocktails,Bar Punch|Punches,Bar Sour|Shots,Gin and Tonic|Long Drinks", Sql("Drinks", "SELECT DrinkName, DrinkGroup FROM Drinks ORDER BY DrinkName").Replace(vbLf, ","))
             Assert.Equal("Swedish|Sweden|Brandy|egg, brandy", Sql("Drinks", "SELECT DrinkLanguage, DrinkCountry, DrinkType, DrinkRecipe FROM Drinks WHERE DrinkName = 'Bar Flip'"))
+            Assert.Equal(colour.ToArgb(), ColourOf(Sql("Drinks", "SELECT hex(DrinkPicture) FROM Drinks WHERE DrinkName = 'Bar Flip'")))
         Finally
             Run(Sub() Application.OpenForms.OfType(Of frmTransferDrinks)().ToList().ForEach(Sub(f) f.Close()))
             File.Delete(bar)

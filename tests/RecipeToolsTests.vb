@@ -350,10 +350,15 @@ Public Class RecipeToolsTests
 
     <Fact>
     Public Sub ACookbookIsPrintedToThePreviewAFrontPageThenAPageARecipe()
+        Dim picture = Path.Combine(Path.GetTempPath(), "RecipeToolsTests-front.png")
+        File.WriteAllBytes(picture, PictureBytes())
         Dim main = OpenRecipes(Sub() Sql("RecipePictures_English", "INSERT INTO RecipePictures (RecipeCounter, Picture) VALUES (1, X'" & PictureHex() & "'), (2, X'" & PictureHex() & "')"))
         Run(Sub() main.CookbookStripMenuItem1.PerformClick())
         Dim book = Shown(Of frmCookbook)()
+        ' With a front picture.
+        FileToOpen = picture
         Run(Sub()
+                book.cmdOpen_0.PerformClick()
                 book.Option1_1.PerformClick()
                 book.cboType.SelectedItem = "Fish"
                 book.Option2_0.PerformClick()

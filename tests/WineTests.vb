@@ -110,8 +110,11 @@ Public Class WineTests
                 w.btnNewPic.PerformClick()
                 w.btnCopyPic.PerformClick()
                 Assert.True(Clipboard.ContainsImage())
+                ' Mono's clipboard gives no image back: the paste says so and the picture stays.
+                w.btnPastePic.PerformClick()
                 w.cmdWinePicShowScreen.PerformClick()
             End Sub)
+        Assert.Contains(Messages, Function(m) m.Contains("The Clipbord does not contain any valid image!"))
         Assert.Equal(CStr(New FileInfo(pic).Length), Sql("Wine", "SELECT length(WineBottlePic) FROM Wine WHERE WineCounter = 1"))
         Assert.Equal(File.ReadAllBytes(pic), File.ReadAllBytes(Path.Combine(Folder, "Picture.bmp")))
         ' Put on the second wine, then deleted: the wine is mailed without a picture.
