@@ -146,6 +146,7 @@ Public Class DrinkTests
         Assert.Contains("friend@localhost", text)
         Assert.Contains("4 cl gin", text)
         ' The drink's picture is attached.
+        Assert.Contains("filename=TempPicture.bmp", text)
         Dim attached = text.Substring(text.IndexOf("filename=TempPicture.bmp")).Split({vbLf & "--"}, StringSplitOptions.None)(0).Split({vbLf & vbLf}, StringSplitOptions.None)(1)
         Assert.Equal(colour.ToArgb(), ColourOf(Convert.FromBase64String(attached)))
     End Sub

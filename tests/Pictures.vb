@@ -24,8 +24,9 @@ Public Module Pictures
         End Using
     End Function
 
-    ''' <summary>The colour in the middle of a picture given as hex (SQL's hex()).</summary>
+    ''' <summary>The colour in the middle of a picture given as hex (SQL's hex()); 0 for none.</summary>
     Public Function ColourOf(hex As String) As Integer
+        If hex = "" Then Return 0
         Return ColourOf(Enumerable.Range(0, hex.Length \ 2).Select(Function(i) Convert.ToByte(hex.Substring(i * 2, 2), 16)).ToArray())
     End Function
 End Module
