@@ -359,9 +359,26 @@ Public Class RecipeToolsTests
 
     <Fact>
     Public Sub ACookbookIsPrintedToThePreviewAFrontPageThenAPageARecipe()
+        Dim picture = Path.Combine(Path.GetTempPath(), "RecipeToolsTests-front.png")
+        File.WriteAllBytes(picture, PictureBytes())
+        ' Fish Pie has a picture, Sole Meuniere none.
         Dim main = OpenRecipes(Sub() Sql("RecipePictures_English", "INSERT INTO RecipePictures (RecipeCounter, Picture) VALUES (1, X'" & PictureHex() & "')"))
         Run(Sub() main.CookbookStripMenuItem1.PerformClick())
         Dim book = Shown(Of frmCookbook)()
+        ' With a front picture.
+        FileToOpen = picture
+        Run(Sub()
+                book.cmdOpen_0.PerformClick()
+                book.Option1_1.PerformClick()
+                book.cboType.SelectedItem = "Fish"
+                book.Option2_0.PerformClick()
+                book.btnPrint.PerformClick()
+            End Sub)
+        Assert.Equal("4,4", String.Join(",", Previews.Concat(Reprints)))
+        Assert.Empty(Messages)
+        ' Then with the front and watermark pictures deleted.
+        Run(Sub() main.CookbookStripMenuItem1.PerformClick())
+        book = Shown(Of frmCookbook)()
         Run(Sub()
                 book.cmdDelete_0.PerformClick()
                 book.cmdDelete_1.PerformClick()
@@ -370,7 +387,7 @@ Public Class RecipeToolsTests
                 book.Option2_0.PerformClick()
                 book.btnPrint.PerformClick()
             End Sub)
-        Assert.Equal("4,4", String.Join(",", Previews.Concat(Reprints)))
+        Assert.Equal("4,4,4,4", String.Join(",", Previews.Concat(Reprints)))
         Assert.Equal({"DELETE RECORD: Do you really want to delete this Picture ?", "DELETE RECORD: Do you really want to delete this Picture ?"}, Messages)
     End Sub
 
