@@ -416,9 +416,7 @@ Public Class frmPrintDrinks
                     If Not IsDBNull(rsDrinks!DrinkPicture.Value) Then
 
                         strFileName = mRecipe.m_Path & "\TempPicture.bmp"
-                        abBytes = rsDrinks!DrinkPicture.Value
-                        curPicture = New Bitmap(Image.FromStream(New MemoryStream(abBytes)))
-                        curPicture.Save(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp"))
+                        SavePicture()
                         mRecipe.m_wdApp.Selection.InlineShapes.AddPicture(Filename:=strFileName, LinkToFile:=False, SaveWithDocument:=True)
                         mRecipe.m_wdApp.ActiveWindow.Selection.TypeParagraph()
                     End If
@@ -544,15 +542,24 @@ Public Class frmPrintDrinks
         If Not IsDBNull(rsDrinks!DrinkPicture.Value) Then
 
             strFileName = mRecipe.m_Path & "\TempPicture.bmp"
-            abBytes = rsDrinks!DrinkPicture.Value
-            curPicture = New Bitmap(Image.FromStream(New MemoryStream(abBytes)))
-            curPicture.Save(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp"))
+            SavePicture()
             mRecipe.m_wdApp.Selection.InlineShapes.AddPicture(Filename:=strFileName, LinkToFile:=False, SaveWithDocument:=True)
             mRecipe.m_wdApp.ActiveWindow.Selection.TypeParagraph()
         End If
         mRecipe.m_wdApp = Nothing
 
     End Sub
+    ''' <summary>
+    ''' The current drink's picture bytes, decoded into a bitmap and saved as TempPicture.bmp in m_Path:
+    ''' the file that the printout draws and the Word export inserts.
+    ''' </summary>
+    Private Sub SavePicture()
+        abBytes = rsDrinks!DrinkPicture.Value
+        memStream = New MemoryStream(abBytes)
+        curPicture = New Bitmap(System.Drawing.Image.FromStream(memStream))
+        curPicture.Save(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp"))
+    End Sub
+
     Private Sub PrintShownDrink()
 
         With cPrint
@@ -593,15 +600,8 @@ Public Class frmPrintDrinks
             .pPrint("", -1, False)
             'Picture
             If Not IsDBNull(rsDrinks!DrinkPicture.Value) Then
-                ' The picture bytes are decoded into a bitmap and saved as TempPicture.bmp, then
-                ' reloaded from that file for printing. The same file is what the Word export
-                ' inserts.
-                abBytes = rsDrinks!DrinkPicture.Value
-                memStream = New MemoryStream(abBytes)
-                curPicture = New Bitmap(System.Drawing.Image.FromStream(memStream))
-
-                'Bitmap
-                curPicture.Save(IO.Path.Combine(mRecipe.m_Path, "TempPicture.bmp"))
+                ' The picture is saved as TempPicture.bmp, then reloaded from that file for printing.
+                SavePicture()
 
                 ' The picture is drawn at the right side from the current Y. CurrentY is then
                 ' moved down 220 so the recipe text starts below the 220 by 220 image.

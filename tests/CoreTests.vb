@@ -188,19 +188,12 @@ Public Class CoreTests
     Private Shared Function PrintedFromPreview(action As Action) As String
         Dim pdfs = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before = If(Directory.Exists(pdfs), Directory.GetFiles(pdfs), {})
-        Dim doc As Drawing.Printing.PrintDocument = Nothing
+        Dim shown = Previews.Count
+        Run(action)
+        Assert.Equal(shown + 1, Previews.Count)
         Run(Sub()
-                Dim t As New Windows.Forms.Timer With {.Interval = 10}
-                AddHandler t.Tick, Sub()
-                                       doc = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault()?.Document
-                                       If doc IsNot Nothing Then t.Stop()
-                                   End Sub
-                t.Start()
-                action()
-            End Sub)
-        Run(Sub()
-                doc.PrintController = New Drawing.Printing.StandardPrintController
-                doc.Print()
+                PreviewDocument.PrintController = New Drawing.Printing.StandardPrintController
+                PreviewDocument.Print()
             End Sub)
         For i = 1 To 300
             For Each f In If(Directory.Exists(pdfs), Directory.GetFiles(pdfs).Except(before), {})

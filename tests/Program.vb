@@ -19,6 +19,8 @@ Public Module Program
             Return If(Previews.Count = 0, -1, Previews.Last())
         End Get
     End Property
+    ''' <summary>The document of the last print preview the code showed.</summary>
+    Public PreviewDocument As Drawing.Printing.PrintDocument
     ''' <summary>The file the next open/save file dialog chooses.</summary>
     Public FileToOpen As String
     Private ReadOnly Ready As New ManualResetEvent(False)
@@ -120,6 +122,7 @@ Public Module Program
         Dim pages = GetType(PrintPreviewControl).GetField("page_infos", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         GetType(PrintPreviewControl).GetMethod("GeneratePreview", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(preview, Nothing)
         Previews.Add(CType(pages.GetValue(preview), Array).Length)
+        PreviewDocument = preview.Document
         ' Then printed from the preview, as its print button does.
         Dim printed As New Drawing.Printing.PreviewPrintController
         preview.Document.PrintController = printed

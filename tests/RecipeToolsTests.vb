@@ -366,13 +366,17 @@ Public Class RecipeToolsTests
         Run(Sub() main.CookbookStripMenuItem1.PerformClick())
         Dim book = Shown(Of frmCookbook)()
         ' With a front picture.
+        ' The Fish recipes, one a page, to the printer (its preview).
+        Dim printFish = Sub()
+                            book.Option1_1.PerformClick()
+                            book.cboType.SelectedItem = "Fish"
+                            book.Option2_0.PerformClick()
+                            book.btnPrint.PerformClick()
+                        End Sub
         FileToOpen = picture
         Run(Sub()
                 book.cmdOpen_0.PerformClick()
-                book.Option1_1.PerformClick()
-                book.cboType.SelectedItem = "Fish"
-                book.Option2_0.PerformClick()
-                book.btnPrint.PerformClick()
+                printFish()
             End Sub)
         Assert.Equal("4,4", String.Join(",", Previews.Concat(Reprints)))
         Assert.Empty(Messages)
@@ -382,10 +386,7 @@ Public Class RecipeToolsTests
         Run(Sub()
                 book.cmdDelete_0.PerformClick()
                 book.cmdDelete_1.PerformClick()
-                book.Option1_1.PerformClick()
-                book.cboType.SelectedItem = "Fish"
-                book.Option2_0.PerformClick()
-                book.btnPrint.PerformClick()
+                printFish()
             End Sub)
         Assert.Equal("4,4,4,4", String.Join(",", Previews.Concat(Reprints)))
         Assert.Equal({"DELETE RECORD: Do you really want to delete this Picture ?", "DELETE RECORD: Do you really want to delete this Picture ?"}, Messages)
