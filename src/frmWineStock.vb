@@ -479,8 +479,8 @@ err_:
 
     ''' <summary>
     ''' RadioButton1 prints the shown wine and RadioButton2 prints all wines. CheckBox1 chooses
-    ''' printer preview, otherwise Word is used. SelectAll reopens rsWineStock over every row, so
-    ''' afterwards it no longer holds only the selected entry.
+    ''' printer preview, otherwise Word is used. SelectAll reopens rsWineStock over every row, and
+    ''' SelectWine puts it back on the shown entry afterwards.
     ''' </summary>
     Private Sub btnPrintStock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintStock.Click
 
@@ -498,6 +498,7 @@ err_:
                 SelectAll()
                 WriteAll()
             End If
+            SelectWine()
         End If
 
         Frame2.Visible = False

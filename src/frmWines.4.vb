@@ -176,6 +176,7 @@ Partial Public Class frmWines
                 .Update()
             End With
             LoadList2()
+            rsWineText.MoveLast()
             List2.SelectedIndex = List2.Items.Count - 1
         End If
         boolNewLanguage = False

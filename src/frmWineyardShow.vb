@@ -99,7 +99,7 @@ Public Class frmWineyardShow
         Dim strSql As String = "SELECT * FROM Wineyards WHERE Trim(WineRegion) ="
         strSql &= """" & Trim$(frmWines.cboRegion_1.Text).Replace("""", """""") & """"
         strSql &= " AND Trim(WineryName) ="
-        strSql &= """" & Trim$(frmWines.cboWineyard.Text).Replace("""", """""") & """"
+        strSql &= """" & Trim$(frmWines.Text4.Text).Replace("""", """""") & """"
 
         With rsWineyard
             .Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
@@ -133,9 +133,9 @@ Errhandle:
     ''' </summary>
     Private Sub frmWineyardShow_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         On Error Resume Next
-        Me.Text = rsLanguage.Fields("Form").Value & ": " & Trim(frmWines.cboWineyard.Text)
+        Me.Text = rsLanguage.Fields("Form").Value & ": " & Trim(frmWines.Text4.Text)
         Label1.Text = frmWines.Label8.Text & " " & Trim(frmWines.cboRegion_1.Text)
-        Label2.Text = frmWines.Label11.Text & " " & Trim(frmWines.cboWineyard.Text)
+        Label2.Text = frmWines.Label11.Text & " " & Trim(frmWines.Text4.Text)
         LoadRegionData()
         LoadWineyard()
     End Sub

@@ -173,6 +173,7 @@ Private Sub btnStartPrinting_Click(ByVal sender As System.Object, ByVal e As Sys
             Call SortWineyards()
             Call WriteAllWineyards()
         End If
+        If List1_1.SelectedIndex >= 0 Then SelectWinery()
     End If
     Frame5.Visible = False
 End Sub

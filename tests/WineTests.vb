@@ -60,9 +60,12 @@ Public Class WineTests
                 w.cboLanguageText.Text = "Norwegian"
                 w.List1.Focus()
                 Assert.Equal("English,Norwegian", Names(w.List2))
+                w.txtWineText2.Text = "Frisk"
+                w.List1.SelectedItem = "Riesling Kabinett"
+                w.List1.SelectedItem = "Spätlese Trocken"
             End Sub)
         Assert.Equal("8.5|Crisp", Sql("Wine", "SELECT PercentAlcohol, WineDescription FROM Wine JOIN WineText USING (WineCounter) WHERE WineCounter = 1"))
-        Assert.Equal("Germany|Mosel|Red|12.0|English,Norwegian", Sql("Wine", "SELECT WineCountry, WineRegion, WineType, PercentAlcohol, group_concat(WineLanguage) FROM Wine JOIN WineText USING (WineCounter) WHERE WineName = 'Spätlese Trocken'"))
+        Assert.Equal("Germany|Mosel|Red|12.0|English,Norwegian|Frisk", Sql("Wine", "SELECT WineCountry, WineRegion, WineType, PercentAlcohol, group_concat(WineLanguage), (SELECT WineDescription FROM WineText WHERE WineLanguage = 'Norwegian') FROM Wine JOIN WineText USING (WineCounter) WHERE WineName = 'Spätlese Trocken'"))
         Run(Sub()
                 w.List2.SelectedIndex = 1
                 Clicked(w.List2)
@@ -374,14 +377,14 @@ Public Class WineTests
         Dim main = Start(Sub()
                              Seed()
                              Sql("Wine", "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 150) " &
-                                 "INSERT INTO WineStock (WineName, WineType, WineCountry, StockNumber, StockLocation, PurchaseDate) SELECT 'Vin ' || (100 + i), 'Red', 'France', i, 'Cellar', '2026-01-15' FROM n")
+                                 "INSERT INTO WineStock (WineName, WineType, WineCountry, StockNumber, StockLocation, PurchaseDate) SELECT 'Cru ' || (100 + i), 'Red', 'France', i, 'Cellar', '2026-01-15' FROM n")
                          End Sub)
         OpenWines(main)
         Run(Sub() main.WineStockToolStripMenuItem.PerformClick())
         Dim s = Shown(Of frmWineStock)()
         Run(Sub()
                 Assert.Equal(150, s.List1.Items.Count)
-                Assert.Equal("Vin 101", s.cboWine.Text)
+                Assert.Equal("Cru 101", s.cboWine.Text)
                 s.btnNew.PerformClick()
                 Assert.Equal(151, s.List1.Items.Count)
                 Assert.Equal("???", s.List1.SelectedItem)
@@ -389,14 +392,14 @@ Public Class WineTests
                 Assert.Equal("White", s.cboType.Text)
                 s.Text3.Text = "12"
                 s.Text5.Text = "For the summer"
-                s.List1.SelectedItem = "Vin 101"
+                s.List1.SelectedItem = "Cru 101"
                 s.btnDelete.PerformClick()
                 s.List1.SelectedItem = "Riesling Kabinett"
             End Sub)
         Assert.Equal("White|Germany|12|For the summer", Sql("Wine", "SELECT WineType, WineCountry, StockNumber, Note FROM WineStock WHERE WineName = 'Riesling Kabinett'"))
-        Assert.Equal("0", Sql("Wine", "SELECT count(*) FROM WineStock WHERE WineName = 'Vin 101'"))
-        ' The entry shown, then all, each to the preview and to Word.
-        For Each all In {False, True}
+        Assert.Equal("0", Sql("Wine", "SELECT count(*) FROM WineStock WHERE WineName = 'Cru 101'"))
+        ' All, then the entry shown, each to the preview and to Word.
+        For Each all In {True, False}
             For Each toPrinter In {True, False}
                 Run(Sub()
                         s.btnPrint.PerformClick()
@@ -412,7 +415,10 @@ Public Class WineTests
                 End If
             Next
         Next
-        Assert.Equal("1,1,2,2", String.Join(",", Previews.Zip(Reprints, Function(a, b) a & "," & b)))
+        Assert.Equal("2,2,1,1", String.Join(",", Previews.Zip(Reprints, Function(a, b) a & "," & b)))
+        ' The next click saves the shown entry onto its own row.
+        Run(Sub() s.List1.SelectedItem = "Cru 102")
+        Assert.Equal("150|1", Sql("Wine", "SELECT count(DISTINCT WineName), (SELECT count(*) FROM WineStock WHERE WineName = 'Cru 102' AND StockNumber = 2) FROM WineStock"))
     End Sub
     <Fact>
     Public Sub WineRegionsAreAddedRenamedMappedDescribedAndDeleted()
@@ -512,7 +518,8 @@ Public Class WineTests
         Run(Sub() main.WineyardsToolStripMenuItem.PerformClick())
         Dim y = Shown(Of frmWineyards)()
         Dim docs As New List(Of String)
-        For Each all In {False, True}
+        ' All first: this is printed after it.
+        For Each all In {True, False}
             For Each toPrinter In {True, False}
                 Run(Sub()
                         y.cboCountry.SelectedItem = "France"
@@ -527,27 +534,26 @@ Public Class WineTests
             Next
         Next
         Assert.Equal("1,1,1,1", String.Join(",", Previews.Zip(Reprints, Function(a, b) a & "," & b)))
-        Assert.Contains("Paul Pontallier", docs(0))
-        Assert.DoesNotContain("Weingut Loosen", docs(0))
-        Assert.Contains("Margaux Estate" & vbTab & "France", docs(1))
-        Assert.Contains("Weingut Loosen" & vbTab & "Germany", docs(1))
+        Assert.Contains("Margaux Estate" & vbTab & "France", docs(0))
+        Assert.Contains("Weingut Loosen" & vbTab & "Germany", docs(0))
+        Assert.Contains("Paul Pontallier", docs(1))
+        Assert.DoesNotContain("Weingut Loosen", docs(1))
+        Assert.Empty(Messages)
     End Sub
     <Fact>
     Public Sub TheWineyardOfAWineIsShownWithItsRegionsAndItsOwnText()
         Dim main = Start(Sub()
                              Seed()
                              Sql("Wine", "INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName, WineryDescription) VALUES ('France', 'Bordeaux', 1, 'Margaux Estate', 'First growth since 1855');" &
-                                 "INSERT INTO WineRegionDescription (LineCounter, Descriptionlanguage, Description) VALUES (1, 'English', 'Gravel and Cabernet'), (1, 'Norwegian', 'Grus og Cabernet')")
+                                 "INSERT INTO WineRegionDescription (LineCounter, Descriptionlanguage, Description) VALUES (1, 'English', 'Gravel and Cabernet'), (1, 'Norwegian', 'Grus og Cabernet');" &
+                                 "UPDATE Wine SET WineryName = 'Margaux Estate' WHERE WineCounter = 1")
                          End Sub)
         Dim w = OpenWines(main)
-        Run(Sub()
-                w.cmdWinery.PerformClick()
-                Clicked(w.cboRegion_1)
-                Assert.Equal("Margaux Estate", w.cboWineyard.Text)
-                w.btnShow.PerformClick()
-            End Sub)
+        Run(Sub() w.btnShow.PerformClick())
         Dim show = Shown(Of frmWineyardShow)()
         Run(Sub()
+                Assert.EndsWith(": Margaux Estate", show.Text)
+                Assert.EndsWith(" Margaux Estate", show.Label2.Text)
                 Assert.Equal("Gravel and Cabernet", show.Text0.Text)
                 Assert.Equal("First growth since 1855", show.Text1.Text)
             End Sub)
