@@ -544,7 +544,7 @@ Public Class WineTests
     Public Sub TheWineyardOfAWineIsShownWithItsRegionsAndItsOwnText()
         Dim main = Start(Sub()
                              Seed()
-                             Sql("Wine", "INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName, WineryDescription) VALUES ('France', 'Bordeaux', 1, 'Margaux Estate', 'First growth since 1855');" &
+                             Sql("Wine", "INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName, WineryDescription) VALUES ('France', 'Bordeaux', 1, 'Margaux Estate', 'First growth since 1855'), ('France', 'Bordeaux', 1, 'Chateau Palmer', 'Third growth');" &
                                  "INSERT INTO WineRegionDescription (LineCounter, Descriptionlanguage, Description) VALUES (1, 'English', 'Gravel and Cabernet'), (1, 'Norwegian', 'Grus og Cabernet');" &
                                  "UPDATE Wine SET WineryName = 'Margaux Estate' WHERE WineCounter = 1")
                          End Sub)
@@ -556,6 +556,20 @@ Public Class WineTests
                 Assert.EndsWith(" Margaux Estate", show.Label2.Text)
                 Assert.Equal("Gravel and Cabernet", show.Text0.Text)
                 Assert.Equal("First growth since 1855", show.Text1.Text)
+                show.Close()
+                ' Another winery of the region, picked with the Winery button, is shown once the pick is left.
+                w.cmdWinery.PerformClick()
+                Clicked(w.cboRegion_1)
+                Assert.Equal("Margaux Estate,Chateau Palmer", Names(w.cboWineyard))
+                w.cboWineyard.SelectedItem = "Chateau Palmer"
+                w.cboWineyard.Focus()
+                w.btnShow.Focus()
+                w.btnShow.PerformClick()
+            End Sub)
+        show = Shown(Of frmWineyardShow)()
+        Run(Sub()
+                Assert.EndsWith(": Chateau Palmer", show.Text)
+                Assert.Equal("Third growth", show.Text1.Text)
             End Sub)
     End Sub
 End Class
