@@ -12,12 +12,22 @@ Public Class frmChangeRecipeType
     Dim rsLanguage As ADODB.Recordset
     Private Sub frmChangeRecipeType_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         On Error Resume Next
+        ' The types are read again, as frmRecipeTypes may have changed them meanwhile, and the
+        ' types the user chose stay chosen.
+        Dim strFrom As String = cboType0.Text
+        Dim strTo As String = cboType1.Text
+        Dim bChosen As Boolean = btnChange.Enabled
         ReadText()
         Call LoadRecipeType()
 
         ' Must follow LoadRecipeType: its index-0 selection fires cboType1_SelectedIndexChanged,
         ' which enables the button, and this undoes it so the user picks a target first.
         btnChange.Enabled = False
+        If strFrom <> "" Then cboType0.SelectedIndex = cboType0.Items.IndexOf(strFrom)
+        If bChosen Then
+            cboType1.SelectedIndex = cboType1.Items.IndexOf(strTo)
+            btnChange.Enabled = cboType1.SelectedIndex >= 0
+        End If
     End Sub
 
     Private Sub frmChangeRecipeType_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
@@ -76,6 +86,8 @@ Public Class frmChangeRecipeType
         On Error Resume Next
         cboType0.Items.Clear()
         cboType1.Items.Clear()
+        listType0.Items.Clear()
+        listType1.Items.Clear()
 
         If rsRecipeType.State <> 0 Then rsRecipeType.Close()
         strSql = "SELECT * FROM RecipeTypeLanguage ORDER BY TypeName"
@@ -135,6 +147,7 @@ Public Class frmChangeRecipeType
             Catch
                 MsgBox(Err.Description)
                 Err.Clear()
+                Exit Sub
             End Try
 
         Else
@@ -142,11 +155,12 @@ Public Class frmChangeRecipeType
             ' language.
             MsgBox(rsLanguage.Fields("Msg1").Value)
             cboType1.Focus()
+            Exit Sub
         End If
 
         btnChange.Enabled = False
 
-        ' Reached on every path, including after an error or the missing-target message.
+        ' Reached only after the update loop has completed.
         MsgBox("Update finished !")
         Me.Close()
     End Sub
