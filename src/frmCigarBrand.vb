@@ -92,6 +92,7 @@ Public Class frmCigarBrand
     Private Sub frmCigarBrand_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
         ' Errors are ignored so closing an unopened recordset cannot stop the form closing.
+        UpdateBrand()
         rsCigarBrand.Close()
         rsLanguage.Close()
     End Sub

@@ -91,6 +91,7 @@ Public Class frmCigarGroup
 
 	Private Sub frmCigarGroup_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     On Error Resume Next
+    Call UpdateGroup()
     rsLanguage.Close()
     rsCigarGroup.Close()
 	End Sub

@@ -105,6 +105,7 @@ Public Class frmCigarSupplier
     End Sub
     Private Sub frmCigarSupplier_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        UpdateSupplier()
         rsCigarSupplier.Close()
         rsMyRec.Close()
     End Sub

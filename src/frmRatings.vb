@@ -70,6 +70,7 @@ Public Class frmRatings
 
     Private Sub frmRatings_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        UpdateRatings()
         rsCigarRatings.Close()
         rsLanguage.Close()
     End Sub
