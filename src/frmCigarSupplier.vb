@@ -98,7 +98,7 @@ Public Class frmCigarSupplier
             Return False
         End Try
     End Function
-    Private Sub frmCigarSupplier_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmCigarSupplier_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         On Error Resume Next
         LoadList1()
         List1.SelectedIndex = 0
@@ -108,6 +108,7 @@ Public Class frmCigarSupplier
         UpdateSupplier()
         rsCigarSupplier.Close()
         rsMyRec.Close()
+        rsLanguage.Close()
     End Sub
     ''' <summary>
     ''' If any of the three recordsets fails to open, the message is shown and the form closes.
