@@ -164,6 +164,13 @@ Public Class frmCigarType
 
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         On Error Resume Next
+        If Len(TextBox1.Text) <> 0 Then
+            With rsCigarType
+                .Fields("CigarType").Value = TextBox1.Text
+                .Fields("CigarTypeNote").Value = TextBox2.Text
+                .Update()
+            End With
+        End If
         ' A State of 0 means SelectType left the recordset closed.
         If rsCigarType.State = 0 Then
             rsCigarType.Open("CigarType")
@@ -180,6 +187,7 @@ Public Class frmCigarType
         List1.Items.Add("???")
         List1_1.Items.Add(rsCigarType.Fields("RecordNo").Value)
         TextBox1.Text = "???"
+        TextBox2.Text = ""
         TextBox1.Focus()
     End Sub
 
