@@ -84,6 +84,7 @@ Class frmCookingTips
                 Loop
             End With
         End With
+        Return True
     End Function
     Private Sub ConnectFields()
         On Error Resume Next
@@ -125,7 +126,7 @@ Class frmCookingTips
                 If cboCategory.Text = "ALL" Then
                     strSql = "SELECT * FROM CookTips ORDER BY TipsName"
                     .Open(strSql, m_ConRecipe, 3, 2)
-                    .MoveFirst()
+                    If Not .EOF Then .MoveFirst()
                 Else
                     ' The number is put in double quotes, e.g. category 5 gives: WHERE
                     ' CLng(CategoryNo) ="5" ORDER BY TipsName.
@@ -133,7 +134,7 @@ Class frmCookingTips
                     strSql = strSql & Chr(34) & CLng(lstCategory.SelectedItem) & Chr(34)
                     strSql = strSql & " ORDER BY TipsName"
                     .Open(strSql, m_ConRecipe, 3, 2)
-                    .MoveFirst()
+                    If Not .EOF Then .MoveFirst()
                 End If
             End With
             Return True
@@ -262,7 +263,7 @@ Class frmCookingTips
         On Error Resume Next
         Msg = "Do you really want to delete this Cooking Tip ?"
         Response = MsgBox(Msg, Style, Title)
-        If Response = MsgBoxResult.Yes Then
+        If Response = MsgBoxResult.Yes AndAlso Me.lstTips.SelectedIndex >= 0 Then
             With rsCookTips
                 ' Deletes the tip SelectTip last opened, then the list is queried again for the
                 ' current category.
@@ -392,6 +393,7 @@ Class frmCookingTips
     Private Sub cboCategory_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboCategory.SelectedIndexChanged
         If boolFirst Then Exit Sub
         On Error Resume Next
+        UpdateFields()
         Me.lstCategory.SelectedIndex = cboCategory.SelectedIndex
         If SelectTipCategory() Then
             LoadlstTips()
@@ -444,6 +446,7 @@ Class frmCookingTips
         SelectTipCategory2()
     End Sub
     Private Sub btnNewCat_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnNewCat.Click
+        If Len(txtCategoryDes.Text) <> 0 Then UpdateCategory2()
         With rsCookTipsCategory2
             .AddNew()
             ' "??" is a placeholder that the user renames in the description box.
@@ -453,6 +456,7 @@ Class frmCookingTips
             Me.lstCategory2.Items.Add("??")
             ' CategoryNo is read from the record MoveLast lands on after Update.
             Me.lstCategory2_1.Items.Add(.Fields("CategoryNo").Value)
+            txtCategoryDes.Text = "??"
         End With
     End Sub
     Private Sub btnCatDelete_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnCatDelete.Click
