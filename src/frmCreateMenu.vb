@@ -282,9 +282,11 @@ ErrorHandler:
 	''' </summary>
 	Private Sub btnTransferRecipe_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnTransferRecipe.Click
 		On Error Resume Next
+		' Reloads rsRecipe with the recipe highlighted in lstRecipe, since printing moves it to
+		' other recipes through FindRecipe.
+		SelectlstRecipe()
 		If Me.chkBreakfast.Checked Then
-			' This reads rsRecipe's current row, which lstRecipe_Click sets to the clicked recipe.
-			' After printing, FindRecipe leaves rsRecipe on the last printed recipe instead.
+			' This reads rsRecipe's current row, which SelectlstRecipe has just set.
 			lstBreakfast.Items.Add((rsRecipe.Fields("Name").Value))
 			lstBreakfast_1.Items.Add((rsRecipe.Fields("RecipeCounter").Value))
 		Else
@@ -489,9 +491,9 @@ ErrorHandler:
 		'*
 		'*********************************************************************
 		Dim X As Integer
-		' With CheckBox4 clear, only the preview header is written, but each line still goes
+		' Word is used whenever CheckBox3 is clear, as in WriteCompMenu, since each line goes
 		' through WriteLineShopping and m_wdApp.
-		If Me.CheckBox4.Checked Then 'Write shopping list
+		If Me.CheckBox4.Checked Or Not Me.CheckBox3.Checked Then 'Write shopping list
 			m_wdApp = CreateObject("word.application")
 			With m_wdApp
 				' Word is made visible and left running. Setting m_wdApp to Nothing at the end
@@ -1049,6 +1051,7 @@ ErrorHandler:
 	End Sub
 
 	Private Sub lstBreakfast_DoubleClick1(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles lstBreakfast.DoubleClick
+		On Error Resume Next
 		Dim X As Integer = lstBreakfast.SelectedIndex
 		' The same index is removed from both lists to keep names and counters aligned.
 		lstBreakfast.Items.RemoveAt(X)
