@@ -19,7 +19,7 @@ Public Class frmDrinkGroup
                 If .Fields("Language").Value = m_FileExt Then
                     Me.Text = .Fields("Form").Value
                     Label1.Text = .Fields("Label1").Value
-                    Label2.Text = .Fields("Label1").Value
+                    Label2.Text = .Fields("Label2").Value
 
                     Frame1.Text = .Fields("Frame1").Value
 
