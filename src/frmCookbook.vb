@@ -494,7 +494,7 @@ Public Class frmCookbook
                 .Bold = False
             End With
             ' CRLF pairs become line breaks, so the ingredients stay one paragraph.
-            StrText = Replace(rs.Fields("Ingredients").Value, vbCrLf, Chr(11))
+            StrText = Replace(rs.Fields("Ingredients").Value & "", vbCrLf, Chr(11))
             m_wdApp.Selection.TypeText(Text:=StrText)
             m_wdApp.Selection.TypeParagraph()
             With m_wdApp.ActiveWindow.Selection.Font

@@ -199,7 +199,7 @@ Public Class frmExportRecipe
 
                 strData = strData & "<br><br>" & vbCrLf
                 strData = strData & "Ingredients:<br>" & vbCrLf
-                strIngredients = rsRecipe.Fields("Ingredients").Value
+                strIngredients = rsRecipe.Fields("Ingredients").Value & ""
                 ' Ingredients are split on CR. Each CR ends a line and adds a <br>. An LF after
                 ' the CR starts the next piece, and HTML ignores it. For example, "1 egg" CR LF "2
                 ' cups" gives "1 egg", <br>, then LF "2 cups".
@@ -362,9 +362,14 @@ Public Class frmExportRecipe
             Dim ms As New MemoryStream(JPEGData)
             ' Copying into a new Bitmap frees the image from the MemoryStream. GDI+ otherwise
             ' needs the source stream kept open for the image's lifetime.
-            Dim Bitmap1 As New Bitmap(Bitmap.FromStream(ms))
+            Dim decoded As System.Drawing.Image = Bitmap.FromStream(ms)
+            Dim Bitmap1 As New Bitmap(decoded)
+            decoded.Dispose()
+            Dim oldImage As System.Drawing.Image = Picture1.Image
             Picture1.Image = Bitmap1
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             StretchSourcePictureFromPicture(Bitmap1, Picture1)
+            Bitmap1.Dispose()
             ' WriteWordFile inserts this file by path. It is overwritten for each recipe that has
             ' a picture.
             Picture1.Image.Save(IO.Path.Combine(m_Path, "TempPicture.bmp"))
@@ -435,7 +440,7 @@ Public Class frmExportRecipe
 
                     ' CRLF pairs become manual line breaks, so the ingredient list stays one
                     ' paragraph rather than one paragraph per line.
-                    Dim mforword As String = Replace(rsRecipe.Fields("Ingredients").Value, vbCrLf, vbVerticalTab, 1)
+                    Dim mforword As String = Replace(rsRecipe.Fields("Ingredients").Value & "", vbCrLf, vbVerticalTab, 1)
                     .Selection.TypeText(Text:=Chr(11) & mforword)
                     .ActiveWindow.Selection.TypeParagraph()
 
