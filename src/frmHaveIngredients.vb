@@ -80,6 +80,9 @@ Public Class frmHaveIngredients
 
         'THIS IS A SPEED IMPROVEMENT
         'Because temp keeps accumulating count as load
+        If rsTemp.State Then rsTemp.Close()
+        strSql = "SELECT * FROM SearchRecipe"
+        rsTemp.Open(strSql, , CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
         With rsTemp
             .MoveFirst()
             Do While Not .EOF
@@ -160,6 +163,7 @@ Public Class frmHaveIngredients
                     Label1_9.Text = rsLanguage.Fields("Label1(9)").Value & " 0"
                     SearchForRecipe = False
                     btnShow.Visible = False
+                    ProgressBar1.Visible = False
                 End If
 
             Else 'Match any
@@ -202,6 +206,7 @@ Public Class frmHaveIngredients
 
                     SearchForRecipe = True
                     btnShow.Enabled = True
+                    btnShow.Visible = True
                 Else
                     Label1_9.Text = rsLanguage.Fields("Label1(9)").Value & " 0"
 
