@@ -3,11 +3,17 @@ Imports ADODB
 Public Class frmHelp
     Private rsLanguage As Recordset
     Private rsLanguage2 As Recordset
+    Private strTopic As String
     Private Sub frmHelp_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         On Error Resume Next
+        If rsLanguage IsNot Nothing AndAlso rsLanguage.State = ObjectStateEnum.adStateOpen Then
+            If strTopic = Label1.Text Then Exit Sub
+            rsLanguage.Close()
+        End If
+        strTopic = Label1.Text
         rsLanguage = New Recordset
-        ' Label1.Text names the topic's record source, so it must be set before activation; this
-        ' reruns on every activation and reloads the text box.
+        ' Label1.Text names the topic's record source, so it must be set before activation; the
+        ' text box is reloaded only when the topic has changed since it was loaded.
         rsLanguage.Open(Label1.Text, mRecipe.m_ConLanguage, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         With rsLanguage
             .MoveFirst()
