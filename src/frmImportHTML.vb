@@ -266,8 +266,8 @@ Public Class frmImportHTML
             .Fields("RecipeTypeCounter").Value = CLng(txtTypeID.Text)
             .Fields("Name").Value = Trim(txtName.Text)
 
-            ' Any non-empty author is stored trimmed, and an empty one becomes "N/A".
-            If Len(txtAuthor.Text) Then
+            ' Any non-empty author is stored trimmed, and an empty or blank one becomes "N/A".
+            If Len(Trim(txtAuthor.Text)) Then
                 .Fields("Author").Value = Trim(txtAuthor.Text)
             Else
                 .Fields("Author").Value = "N/A"
@@ -284,7 +284,13 @@ Public Class frmImportHTML
             ' An empty note leaves the Notes field unset rather than storing an empty string.
             If Len(txtNote.Text) Then .Fields("Notes").Value = Trim(txtNote.Text)
 
+            Err.Clear()
             .Update()
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Information, "")
+                .CancelUpdate()
+                Exit Sub
+            End If
         End With
 
         'Save picture
@@ -296,7 +302,7 @@ Public Class frmImportHTML
 
             'Select blob record from Recipe
             If rsRecipePictures.State = 0 Then _
-                rsRecipePictures.Open("RecipePictures", ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
+                rsRecipePictures.Open("RecipePictures", m_ConRecipePic, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             With rsRecipePictures
                 .AddNew()
                 ' The picture row is linked through the RecipeCounter of the row just added, so
