@@ -183,6 +183,7 @@ Public Class frmImportHTMLDrinks
             ' Stored as text with dots, two-digit day and month and a four-digit year, not as a
             ' date value.
             .Fields("DrinkDateInDatabase").Value = Format(Now(), "dd.MM.yyyy")
+            Err.Clear()
             If Len(txtPicturePath.Text) Then
                 m_myStm = New ADODB.Stream
                 m_myStm.Type = StreamTypeEnum.adTypeBinary
@@ -190,8 +191,14 @@ Public Class frmImportHTMLDrinks
                 m_myStm.LoadFromFile(txtPicturePath.Text)
                 ' The whole picture file is read as one byte array into the field.
                 .Fields("DrinkPicture").Value() = m_myStm.Read()
+                m_myStm.Close()
             End If
-            .Update()
+            If Err.Number = 0 Then .Update()
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Information, "")
+                .CancelUpdate()
+                Exit Sub
+            End If
         End With
         txtName.Text = ""
         txtAuthor.Text = ""

@@ -18,6 +18,7 @@ Namespace ADODB
         Private m_Pos As Integer
         Private m_Deleted As Boolean
         Private m_Adding As Boolean
+        Private m_BeforeAdd As Integer
         Private ReadOnly m_Dirty As New List(Of Integer)
         Private m_Fields As New Fields(Me, New List(Of String))
 
@@ -216,6 +217,7 @@ Namespace ADODB
             For i As Integer = 0 To row.Length - 1
                 row(i) = DBNull.Value
             Next
+            m_BeforeAdd = m_Pos
             m_Rows.Add(row)
             m_Ids.Add(Nothing)
             m_Pos = m_Rows.Count - 1
@@ -248,16 +250,7 @@ Namespace ADODB
                     cmd.Parameters.Clear()
                     cmd.CommandText = "SELECT last_insert_rowid()"
                     m_Ids(m_Pos) = cmd.ExecuteScalar()
-                    cmd.CommandText = "SELECT * FROM [" & m_Table & "] WHERE rowid = ?"
-                    cmd.Parameters.Add(AccessSql.Parameter(m_Ids(m_Pos)))
-                    Using r As SqliteDataReader = cmd.ExecuteReader()
-                        If r.Read() Then
-                            For i As Integer = 0 To r.FieldCount - 1
-                                Dim k As Integer = m_Fields.IndexOf(r.GetName(i))
-                                If k >= 0 Then row(k) = AccessSql.ReadValue(r, i)
-                            Next
-                        End If
-                    End Using
+                    ReadBack(cmd, row)
                 Else
                     cmd.CommandText = "UPDATE [" & m_Table & "] SET " & String.Join(", ", cols.ConvertAll(Function(c) c & " = ?")) & " WHERE rowid = ?"
                     cmd.Parameters.Add(AccessSql.Parameter(m_Ids(m_Pos)))
@@ -266,6 +259,40 @@ Namespace ADODB
             End Using
             m_Adding = False
             m_Dirty.Clear()
+        End Sub
+
+        ''' <summary>
+        ''' Drops a pending new row, back to the row that was current before AddNew, or reads the
+        ''' current row's changed fields back from its table.
+        ''' </summary>
+        Public Sub CancelUpdate()
+            CheckOpen()
+            If m_Adding Then
+                m_Rows.RemoveAt(m_Pos)
+                m_Ids.RemoveAt(m_Pos)
+                m_Pos = m_BeforeAdd
+                m_Adding = False
+            ElseIf m_Dirty.Count > 0 AndAlso m_Table IsNot Nothing Then
+                Using cmd As SqliteCommand = m_Con.Db.CreateCommand()
+                    ReadBack(cmd, m_Rows(m_Pos))
+                End Using
+            End If
+            m_Dirty.Clear()
+        End Sub
+
+        ''' <summary>Reads the row with the current rowid from the table into row.</summary>
+        Private Sub ReadBack(ByVal cmd As SqliteCommand, ByVal row() As Object)
+            cmd.Parameters.Clear()
+            cmd.CommandText = "SELECT * FROM [" & m_Table & "] WHERE rowid = ?"
+            cmd.Parameters.Add(AccessSql.Parameter(m_Ids(m_Pos)))
+            Using r As SqliteDataReader = cmd.ExecuteReader()
+                If r.Read() Then
+                    For i As Integer = 0 To r.FieldCount - 1
+                        Dim k As Integer = m_Fields.IndexOf(r.GetName(i))
+                        If k >= 0 Then row(k) = AccessSql.ReadValue(r, i)
+                    Next
+                End If
+            End Using
         End Sub
 
         ''' <summary>Deletes the current row. The cursor stays on the gap until the next move.</summary>
