@@ -165,9 +165,8 @@ Public Class frmImportHTMLDrinks
             .Fields("DrinkType").Value = Trim(cboType.Text)
             .Fields("DrinkGroup").Value = Trim(cboGroup.Text)
             .Fields("DrinkName").Value = Trim(txtName.Text)
-            ' Length is tested before trimming, so an author of only spaces is stored as an empty
-            ' string, not "N/A".
-            If Len(txtAuthor.Text) Then
+            ' Length is tested after trimming, so an author of only spaces is stored as "N/A".
+            If Len(Trim(txtAuthor.Text)) Then
                 .Fields("DrinkAuthor").Value = Trim(txtAuthor.Text)
             Else
                 .Fields("DrinkAuthor").Value = "N/A"

@@ -106,9 +106,8 @@ Public Class frmImportRecipe
             ' assignment, and the record is still saved.
             .Fields("RecipeTypeCounter").Value = CLng(txtTypeID.Text)
             .Fields("Name").Value = Trim(txtName.Text)
-            ' The length is checked before Trim, so an author of only spaces is stored as an empty
-            ' string instead of "N/A".
-            If Len(txtAuthor.Text) <> 0 Then
+            ' The length is checked after Trim, so an author of only spaces is stored as "N/A".
+            If Len(Trim(txtAuthor.Text)) <> 0 Then
                 .Fields("Author").Value = Trim(txtAuthor.Text)
             Else
                 .Fields("Author").Value = "N/A"
@@ -121,7 +120,14 @@ Public Class frmImportRecipe
             If Len(txtNote.Text) <> 0 Then
                 .Fields("Notes").Value = Trim(txtNote.Text)
             End If
+            Err.Clear()
             .Update()
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, vbExclamation, "")
+                .CancelUpdate()
+                Err.Clear()
+                Exit Sub
+            End If
         End With
         ' Author, country and type are not cleared, so they carry over to the next recipe.
         txtName.Text = ""

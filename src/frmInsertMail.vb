@@ -240,8 +240,8 @@ Public Class frmInsertMail
                 .Fields("RecipeType").Value = cboType.Text
                 .Fields("RecipeTypeCounter").Value = CLng(txtTypeID.Text)
                 .Fields("Name").Value = txtName.Text
-                ' A nonzero length counts as True; an empty author is stored as "N/A".
-                If Len(txtAuthor.Text) Then
+                ' A nonzero length counts as True; an empty or blank author is stored as "N/A".
+                If Len(Trim(txtAuthor.Text)) Then
                     .Fields("Author").Value = txtAuthor.Text
                 Else
                     .Fields("Author").Value = "N/A"

@@ -320,7 +320,7 @@ Public Class frmInsertMailDrinks
             .Fields("DrinkType").Value = cboType.Text
             .Fields("DrinkGroup").Value = cboGroup.Text
             .Fields("DrinkName").Value = txtName.Text
-            If Len(txtAuthor.Text) <> 0 Then
+            If Len(Trim(txtAuthor.Text)) <> 0 Then
                 .Fields("DrinkAuthor").Value = txtAuthor.Text
             Else
                 ' An empty author is stored as "N/A". Empty notes leave DrinkNotes unassigned.
