@@ -81,9 +81,10 @@ Public Class frmInsertMail
 
         iMax = oItems.Count
 
-        ' Outlook Items are 1-based. All four lists get one entry per item in the same order, so a
+        ' Outlook Items are 1-based. All four lists get one entry per mail item in the same order, so a
         ' row index means the same mail in each.
         For i = 1 To iMax
+            If Not TypeOf oItems(i) Is Outlook.MailItem Then Continue For
             oMsg = oItems(i)
             List1.Items.Add(oMsg.ReceivedTime)
             List1_0.Items.Add(i)
@@ -106,8 +107,8 @@ Public Class frmInsertMail
             rsRecipeTypeLanguage.Close()
         End If
         strSql = "SELECT * FROM RecipeTypeLanguage ORDER BY TypeName"
-        rsCountry.Open(strSql, , 3, 2)
-        rsCountry.MoveFirst()
+        rsRecipeTypeLanguage.Open(strSql, , 3, 2)
+        rsRecipeTypeLanguage.MoveFirst()
 
         With rsRecipeTypeLanguage
             Do While Not .EOF
@@ -256,7 +257,13 @@ Public Class frmInsertMail
                     .Fields("Notes").Value = txtNote.Text
                 End If
 
+                Err.Clear()
                 .Update()
+                If Err.Number <> 0 Then
+                    MsgBox(Err.Description, vbInformation, "")
+                    .CancelUpdate()
+                    Exit Sub
+                End If
             End With
 
         End If
