@@ -36,6 +36,9 @@ Public Class frmInsertMailDrinks
         ' Outlook Items is 1-based. The four lists are filled in step, so a row index means the
         ' same message in each list.
         For I = 1 To iCount
+            If Not TypeOf oItems.Item(I) Is Microsoft.Office.Interop.Outlook.MailItem Then
+                Continue For
+            End If
             oMsg = oItems.Item(I)
             List1.Items.Add(oMsg.ReceivedTime)
             ' The hidden List1_0 holds each row's Outlook item index, which is used to fetch the
@@ -337,7 +340,13 @@ Public Class frmInsertMailDrinks
             ' The date is stored as text in the m_strDateFormat layout.
             .Fields("DrinkDateInDatabase").Value = Format(Now, m_strDateFormat)
 
+            Err.Clear()
             .Update()
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description)
+                .CancelUpdate()
+                Exit Sub
+            End If
         End With
 
         ' Language, country, type and group are kept for the next entry.
