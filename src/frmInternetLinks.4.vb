@@ -46,7 +46,12 @@ Partial Public Class frmInternetLinks
         Else
             rs.Fields("LinkInWebBrowser").Value = False
         End If
+        Err.Clear()
         rs.Update()
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Information, "")
+            rs.CancelUpdate()
+        End If
         ' Only the local alias is released; rsInternetLinks stays open.
         rs = Nothing
     End Sub
@@ -185,7 +190,7 @@ Partial Public Class frmInternetLinks
                 .pNewPage()
             End If
             .pPrint(rsLanguage.Fields("Label15").Value, 30, False)
-            .pPrint(Trim(rsInternetLinks.Fields("LinkNote").Value) & "", 30)
+            .pPrint(Trim(rsInternetLinks.Fields("LinkNote").Value & ""), 30)
             ' The footer and end of document are written only when no further pages are pending.
             If Not .HasMorePages Then
                 cPrint.pFooter("")
