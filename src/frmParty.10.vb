@@ -206,6 +206,9 @@ Partial Public Class frmParty
                 ' Setting index 0 raises SelectedIndexChanged, which loads the first remaining
                 ' item.
                 ListDecorations.SelectedIndex = 0
+            Else
+                ClearDecorations()
+                If rsPartyDecorations.State <> 0 Then ShowListDecorations()
             End If
         End If
 

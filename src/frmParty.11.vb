@@ -144,6 +144,12 @@ ShowAudioVisualError:
 		Exit Sub
 		
 UpdateAudioVisualError: 
+		MsgBox("The audio-visual item could not be saved: " & Err.Description, MsgBoxStyle.Exclamation)
+		Resume UpdateAudioVisualCancel
+		
+UpdateAudioVisualCancel: 
+		On Error Resume Next
+		rsPartyAudioVisual.CancelUpdate()
 		
 		Err.Clear()
 		
@@ -298,9 +304,15 @@ txtAudioVisualNameError:
 			' party's list is then reloaded, and selecting index 0 raises SelectedIndexChanged to
 			' load the first remaining item.
 			rsPartyAudioVisual.Delete(AffectEnum.adAffectCurrent)
+			ClearAudioVisual()
 			If SelectAudioVisuals() Then
 				ShowListAudioVisual()
 				ListAudioVisual.SelectedIndex = 0
+			Else
+				ListAudioVisual.Items.Clear()
+				ListAudioVisual_1.Items.Clear()
+				txtAudioVisualSumCost.Text = Format(0, "###,##0.00")
+				txtTotAudio.Text = Format(0, "###,##0.00")
 			End If
 		End If
 		
@@ -484,6 +496,12 @@ ShowLodgingError:
 		Exit Sub
 		
 UpdateLodgingError: 
+		MsgBox("The lodging item could not be saved: " & Err.Description, MsgBoxStyle.Exclamation)
+		Resume UpdateLodgingCancel
+		
+UpdateLodgingCancel: 
+		On Error Resume Next
+		rsPartyLodging.CancelUpdate()
 		
 		Err.Clear()
 		
@@ -620,9 +638,15 @@ txtLodgingNameError:
 			' This deletes the row loaded by SelectLodging, then reloads the list and selects its
 			' first item.
 			rsPartyLodging.Delete(AffectEnum.adAffectCurrent)
+			ClearLodging()
 			If SelectLodgings() Then
 				ShowListLodging()
 				ListLodging.SelectedIndex = 0
+			Else
+				ListLodging.Items.Clear()
+				ListLodging_1.Items.Clear()
+				txtLodgingSumCost.Text = Format(0, "###,##0.00")
+				txtTotLodging.Text = Format(0, "###,##0.00")
 			End If
 		End If
 		

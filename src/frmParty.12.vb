@@ -514,6 +514,9 @@ Partial Public Class frmParty
             If SelectTransportations() = True Then
                 ShowListTransport()
                 ListTransport.SelectedIndex = 0
+            Else
+                ClearTransport()
+                If rsPartyTransport.State <> 0 Then ShowListTransport()
             End If
         End If
 

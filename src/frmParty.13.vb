@@ -139,6 +139,9 @@ Partial Public Class frmParty
             If SelectPhotos() Then
                 Call ShowListPhoto()
                 ListPhoto.SelectedIndex = 0
+            Else
+                ClearPhoto()
+                If rsPartyPhoto.State <> 0 Then ShowListPhoto()
             End If
         End If
     End Sub
@@ -379,6 +382,9 @@ Partial Public Class frmParty
             If SelectGifts() Then
                 Call ShowListGifts()
                 ListGifts.SelectedIndex = 0
+            Else
+                ClearGifts()
+                If rsPartyGifts.State <> 0 Then ShowListGifts()
             End If
         End If
     End Sub

@@ -230,6 +230,9 @@ Partial Public Class frmParty
 				' entry.
 				ListPromotional.SelectedIndex = 0
 				
+			Else
+				ClearPromotion()
+				If rsPartyPromotional.State <> 0 Then ShowListPromotion()
 			End If
 			
 		End If

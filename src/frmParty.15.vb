@@ -139,6 +139,9 @@ Partial Public Class frmParty
             If SelectExtras() = True Then
                 ShowListExtra()
                 ListExtra.SelectedIndex = 0
+            Else
+                ClearExtra()
+                If rsPartyExtra.State <> 0 Then ShowListExtra()
             End If
         End If
     End Sub

@@ -166,6 +166,9 @@ Partial Public Class frmParty
 				LoadListParticipants()
 				' After a delete the list is reloaded and the first entry is selected.
 				ListParticipants.SelectedIndex = 0
+			Else
+				ClearParticipants()
+				If rsPartyParticipants.State <> 0 Then LoadListParticipants()
 			End If
 		End If
 

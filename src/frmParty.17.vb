@@ -135,6 +135,9 @@ Partial Public Class frmParty
 			If SelectLocations() Then
 				LoadLocations()
 				lstLocation.SelectedIndex = 0
+			Else
+				ClearLocation()
+				If rsPartyLocation.State <> 0 Then LoadLocations()
 			End If
 		End If
 	End Sub
@@ -436,6 +439,9 @@ Partial Public Class frmParty
 			If SelectBeverages() Then
 				ShowListBeverage()
 				ListBeverage.SelectedIndex = 0
+			Else
+				ClearBeverage()
+				If rsPartyBeverage.State <> 0 Then ShowListBeverage()
 			End If
 		End If
 	End Sub

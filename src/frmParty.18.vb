@@ -254,6 +254,9 @@ Partial Public Class frmParty
                 ' Selecting the first row reloads its details through
                 ' ListDrinks_SelectedIndexChanged.
                 ListDrinks.SelectedIndex = 0
+            Else
+                ClearDrinks()
+                If rsPartyDrinks.State <> 0 Then ShowListDrinks()
             End If
         End If
     End Sub

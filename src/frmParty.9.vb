@@ -125,6 +125,9 @@ NoAttire:
 			If SelectAttires Then
 				ShowListAttire()
 				ListAttire.SelectedIndex = 0
+			Else
+				ClearAttire()
+				If rsPartyAttire.State <> 0 Then ShowListAttire()
 			End If
 		End If
 		
@@ -357,6 +360,9 @@ NoBakery:
 			If SelectBakeries Then
 				ShowlistBakery()
 				listBakery.SelectedIndex = 0
+			Else
+				ClearBakery()
+				If rsPartyBakery.State <> 0 Then ShowlistBakery()
 			End If
 		End If
 		
@@ -612,6 +618,9 @@ NoEntertainment:
 			If SelectEntertainments Then
 				ShowListEntertainment()
 				ListEntertainment.SelectedIndex = 0
+			Else
+				ClearEntertainment()
+				If rsPartyEntertainment.State <> 0 Then ShowListEntertainment()
 			End If
 		End If
 		
