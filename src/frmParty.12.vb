@@ -106,6 +106,7 @@ Partial Public Class frmParty
             ' hold the record whose fields are shown.
             .Update()
         End With
+        If Err.Number <> 0 Then MsgBox("The Security Item Record could not be saved completely: " & Err.Description, MsgBoxStyle.Exclamation, "SAVE RECORD")
 
     End Sub
 
@@ -229,11 +230,14 @@ Partial Public Class frmParty
             ' The recordset holds only the record chosen in the list, so that record is the one
             ' removed.
             rsPartySecurity.Delete(1)
+            ClearSecurity()
             'refresh form
             If SelectSecurities() = True Then
                 ShowListSecurity()
                 ' Selecting the first row reloads it into the form through SelectedIndexChanged.
                 ListSecurity.SelectedIndex = 0
+            Else
+                If rsPartySecurity.State <> 0 Then ShowListSecurity()
             End If
         End If
 
@@ -257,12 +261,10 @@ Partial Public Class frmParty
 
     Private Sub txtSecurityToDate_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtSecurityToDate.LostFocus
 
-        ' This does the same as dpSecurityToDate_LostFocus, whichever of the two controls loses
-        ' focus.
-        txtSecurityToDate.Text = dpSecurityToDate.Value
+        ' This only reformats a typed date. The picker's value is copied back by
+        ' dpSecurityToDate_LostFocus.
+        If Not IsDate(txtSecurityToDate.Text) Then Exit Sub
         txtSecurityToDate.Text = Format(CDate(txtSecurityToDate.Text), mRecipe.m_strDateFormat)
-        txtSecurityToDate.Visible = True
-        dpSecurityToDate.Visible = False
 
     End Sub
 
