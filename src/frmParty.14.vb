@@ -240,12 +240,10 @@ Partial Public Class frmParty
 	End Sub
 	Private Sub txtPromotionalFromDate_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPromotionalFromDate.LostFocus
 		
-		txtPromotionalFromDate.Text = dpPromotionalFromDate.Value
+		' This only reformats a typed date. The picker's value is copied back by
+		' dpPromotionalFromDate_LostFocus.
+		If Not IsDate(txtPromotionalFromDate.Text) Then Exit Sub
 		txtPromotionalFromDate.Text = Format(CDate(txtPromotionalFromDate.Text), mRecipe.m_strDateFormat)
-		
-		txtPromotionalFromDate.Visible = True
-		
-		dpPromotionalFromDate.Visible = False
 		
 	End Sub
 	Private Sub txtPromotionalFromDate_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles txtPromotionalFromDate.MouseDown
@@ -585,6 +583,11 @@ Partial Public Class frmParty
 				ShowListCleaning()
 				
 				ListCleaning.SelectedIndex = 0
+				
+			Else
+				
+				ClearCleaning()
+				If rsPartyCleaning.State <> 0 Then ShowListCleaning()
 				
 			End If
 			
