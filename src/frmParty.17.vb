@@ -8,7 +8,10 @@ Partial Public Class frmParty
 				'create an in-memory stream containing the bytes
 				memStream = New System.IO.MemoryStream(abBytes)
 				'create a bitmap from the stream
-				curPicture = New Bitmap(Image.FromStream(memStream))
+				Using srcImage As Image = Image.FromStream(memStream)
+					curPicture = New Bitmap(srcImage)
+				End Using
+				memStream.Dispose()
 				' Image.FromStream ties the image to its stream, and wrapping it in a new Bitmap
 				' gives a copy that can be stretched and shown independently of that stream.
 				.Picture1.Image = curPicture
@@ -92,7 +95,7 @@ Partial Public Class frmParty
 				' Open recordset
 				strSql = "SELECT * FROM PartyLocation"
 				rsPartyLocation.Open(strSql, , ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
-				rsPartyLocation.MoveFirst()
+				If Not (rsPartyLocation.BOF And rsPartyLocation.EOF) Then rsPartyLocation.MoveFirst()
 			End If
 			With rsPartyLocation
 				.AddNew()
@@ -243,6 +246,9 @@ Partial Public Class frmParty
 			If SelectFoods() Then
 				ShowListFood()
 				ListFood.SelectedIndex = 0
+			Else
+				ListFood.Items.Clear()
+				ListFood_1.Items.Clear()
 			End If
 		End If
 	End Sub
@@ -362,7 +368,7 @@ Partial Public Class frmParty
 		ListRecipes_1.SelectedIndex = ListRecipes.SelectedIndex
 		If SelectRecipe() Then
 			' Update ingredients
-			txtIngredients.Text = rsRecipe.Fields("Ingredients").Value
+			txtIngredients.Text = rsRecipe.Fields("Ingredients").Value & ""
 		End If
 	End Sub
 	Private Sub ListFood_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListFood.SelectedIndexChanged
@@ -473,9 +479,8 @@ Partial Public Class frmParty
 	End Sub
 	Private Sub cmdCalcWine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCalcWine.Click
 		On Error Resume Next
-		' Quantity goes through CInt but price through CDbl, so a beverage quantity of 2.5 rounds
-		' to 2 and 2.5 × 4.00 gives "8.00", while the food calculation keeps the fraction and
-		' gives "10.00".
-		txtBeverageSumPrice.Text = Format(CDbl(txtBeveragePrice.Text) * CInt(txtBeverageQuantity.Text), "###,##0.00")
+		' Quantity and price both go through CDbl, so a beverage quantity of 2.5 × 4.00 gives
+		' "10.00", just as the food calculation keeps the fraction.
+		txtBeverageSumPrice.Text = Format(CDbl(txtBeveragePrice.Text) * CDbl(txtBeverageQuantity.Text), "###,##0.00")
 	End Sub
 End Class

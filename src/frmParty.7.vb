@@ -367,7 +367,10 @@ ErrorHandler:
                 ' The stored bytes are decoded through a stream, and the result is copied into a
                 ' new Bitmap.
                 memStream = New MemoryStream(abBytes)
-                curPicture = New Bitmap(Image.FromStream(memStream))
+                Using srcImage As Image = Image.FromStream(memStream)
+                    curPicture = New Bitmap(srcImage)
+                End Using
+                memStream.Dispose()
                 Me.Picture1.Image = curPicture
 
                 Call StretchSourcePictureFromPicture(curPicture, Picture1)
