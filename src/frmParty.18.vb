@@ -175,7 +175,7 @@ Partial Public Class frmParty
         Me.txtDrinksIngredients.Text = ""
         Me.ListDrinks2_1.SelectedIndex = Me.ListDrinks2.SelectedIndex
         If SelectDrink2() Then
-            Me.txtDrinksIngredients.Text = rsDrinks.Fields("DrinkRecipe").Value
+            Me.txtDrinksIngredients.Text = rsDrinks.Fields("DrinkRecipe").Value & ""
         End If
     End Sub
 
