@@ -34,6 +34,9 @@ Partial Public Class frmParty
         UpdateDrinks()
         'clear drinks from form
         ClearDrinks()
+        ' Closed so that no save writes the new party into the party shown before; the date
+        ' picker opens it again to add the new party.
+        rsPartyHeading.Close()
         'set field focus
         m_NewRecord = True
         ' With m_NewRecord set, leaving the name box moves focus to the date, and closing or leaving
@@ -156,6 +159,7 @@ Partial Public Class frmParty
                 .Open(strSql, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
                 .MoveFirst()
             End If
+            Err.Clear()
             .AddNew()
             .Fields("PartyName").Value = Me.txtPartyName.Text
             .Fields("PartyDate").Value = Me.txtPartyDate.Text
@@ -164,6 +168,10 @@ Partial Public Class frmParty
             ' catering and text rows.
             .MoveLast()
         End With
+        If Err.Number <> 0 Then
+            rsPartyHeading.CancelUpdate()
+            Exit Sub
+        End If
         txtPartyOrganizer.Text = rsMyRec.Fields("FirstName").Value & " " & rsMyRec.Fields("LastName").Value & ""
         With rsPartyCatering
             If .State = ADODB.ObjectStateEnum.adStateClosed Then
