@@ -42,7 +42,6 @@ NoAttire:
 		ListAttire_1.SelectedIndex = ListAttire.SelectedIndex
 		If SelectAttire() Then
 			ShowAttire()
-			ListAttire_1.SelectedIndex = 0
 		End If
 	End Sub
 	
