@@ -62,7 +62,7 @@ Partial Public Class frmPrintParty
             WorkSheetExcel.Range("E" & intLine).Value = rsPartySecurity.Fields("SecurityContact").Value & ""
             ' Format returns text, such as 1234.5 giving "1,234.50" (separators follow the
             ' culture), so column F holds strings.
-            WorkSheetExcel.Range("F" & intLine).Value = Format(rsPartySecurity.Fields("SecurityCost").Value, "###,##0.00")
+            If Not IsDBNull(rsPartySecurity.Fields("SecurityCost").Value) Then WorkSheetExcel.Range("F" & intLine).Value = Format(rsPartySecurity.Fields("SecurityCost").Value, "###,##0.00")
 
             ' The range is written only when both ends are dates. Otherwise the cell stays empty.
             If IsDate(rsPartySecurity.Fields("SecurityFromDate").Value) And IsDate(rsPartySecurity.Fields("SecurityToDate").Value) Then
@@ -73,7 +73,9 @@ Partial Public Class frmPrintParty
             End If
             WorkSheetExcel.Range("I" & intLine).Value = rsPartySecurity.Fields("SecurityNote").Value & ""
             ' The raw field value is added here, not the formatted text.
-            dblTotalSecurity = dblTotalSecurity + rsPartySecurity.Fields("SecurityCost").Value
+            If Not IsDBNull(rsPartySecurity.Fields("SecurityCost").Value) Then
+                dblTotalSecurity = dblTotalSecurity + rsPartySecurity.Fields("SecurityCost").Value
+            End If
             rsPartySecurity.MoveNext()
         Loop
         ' Leaves one blank row between the last company and the total.

@@ -43,7 +43,7 @@ Partial Public Class frmPrintParty
                 .pPrint(rsPartySecurity.Fields("SecurityCompany").Value, 30, True)
                 ' "###,##0.00" groups thousands and keeps two decimals, so 1234.5 prints as
                 ' "1,234.50" and 0 as "0.00".
-                .pRightJust(Format(rsPartySecurity.Fields("SecurityCost").Value, "###,##0.00"), 350, True)
+                If Not IsDBNull(rsPartySecurity.Fields("SecurityCost").Value) Then .pRightJust(Format(rsPartySecurity.Fields("SecurityCost").Value, "###,##0.00"), 350, True)
                 ' The range prints only when both ends read as dates. If either end is Null or
                 ' cannot be parsed, this column stays blank for the row.
                 If IsDate(rsPartySecurity.Fields("SecurityFromDate").Value) = True And IsDate(rsPartySecurity.Fields("SecurityToDate").Value) = True Then
@@ -55,7 +55,7 @@ Partial Public Class frmPrintParty
                 ' Appending "" turns a Null note into an empty string before it reaches pPrintM.
                 .pPrintM(rsPartySecurity.Fields("SecurityNote").Value & "", 700, 900, False, False)
 
-                curSum = curSum + rsPartySecurity.Fields("SecurityCost").Value
+                If Not IsDBNull(rsPartySecurity.Fields("SecurityCost").Value) Then curSum = curSum + rsPartySecurity.Fields("SecurityCost").Value
 
                 ' MoveNext runs before the exit, so the next call starts at the following record
                 ' instead of printing this one again. The total and MoveFirst are skipped on this
@@ -121,7 +121,7 @@ Partial Public Class frmPrintParty
                 .pRightJust(rsPartyLodging.Fields("LodgingNights").Value, 180, True)
                 .pRightJust(rsPartyLodging.Fields("LodgingNumber").Value, 230, True)
                 .pRightJust(Format(rsPartyLodging.Fields("LodgingAPrice").Value, "###,##0.00"), 280, True)
-                .pRightJust(Format(rsPartyLodging.Fields("LodgingSumPrice").Value, "###,##0.00"), 320, True)
+                If Not IsDBNull(rsPartyLodging.Fields("LodgingSumPrice").Value) Then .pRightJust(Format(rsPartyLodging.Fields("LodgingSumPrice").Value, "###,##0.00"), 320, True)
                 .pPrintM(rsPartyLodging.Fields("LodgingWho").Value, 350, 500, False, True)
                 If IsDate(rsPartyLodging.Fields("LodgingFromDate").Value) = True And IsDate(rsPartyLodging.Fields("LodgingToDate").Value) = True Then
                     .pPrint(Format(rsPartyLodging.Fields("LodgingFromDate").Value, m_strDateFormat) & " - " & Format(rsPartyLodging.Fields("LodgingToDate").Value, m_strDateFormat), 550, True)
@@ -130,7 +130,7 @@ Partial Public Class frmPrintParty
 
                 ' The total adds the stored LodgingSumPrice of each row. Price times nights or
                 ' persons is not recomputed here.
-                curSum = curSum + rsPartyLodging.Fields("LodgingSumPrice").Value
+                If Not IsDBNull(rsPartyLodging.Fields("LodgingSumPrice").Value) Then curSum = curSum + rsPartyLodging.Fields("LodgingSumPrice").Value
 
                 If .pEndOfPage = True Then
                     .pFooter()

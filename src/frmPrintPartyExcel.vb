@@ -163,7 +163,7 @@ Partial Public Class frmPrintParty
                 ws.Range(Chr(65 + i) & intLine).Value = ExcelAllValue(rs, strField(i))
                 If Microsoft.VisualBasic.Right(strField(i), 2) = ":s" Then
                     strSumCol = Chr(65 + i)
-                    dblSum = dblSum + rs.Fields(Split(strField(i), ":")(0)).Value
+                    If Not IsDBNull(rs.Fields(Split(strField(i), ":")(0)).Value) Then dblSum = dblSum + rs.Fields(Split(strField(i), ":")(0)).Value
                 End If
             Next
             rs.MoveNext()
@@ -217,7 +217,7 @@ Partial Public Class frmPrintParty
 
         Select Case strPart(1)
             Case "n", "s"
-                ExcelAllValue = Format(rs.Fields(strName(0)).Value, "###,##0.00")
+                If Not IsDBNull(rs.Fields(strName(0)).Value) Then ExcelAllValue = Format(rs.Fields(strName(0)).Value, "###,##0.00")
             Case "d", "t"
                 ExcelAllValue = ""
                 For i = 0 To UBound(strName)
