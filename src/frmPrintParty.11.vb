@@ -61,7 +61,7 @@ Partial Public Class frmPrintParty
             ' This stores text, not a number. For example, 1234.5 becomes "1,234.50".
             xlSheet.Range("G" & intLine).Value = Format(rsPartyLodging.Fields("LodgingAPrice").Value, "###,##0.00")
             xlSheet.Range("H" & intLine).Value = rsPartyLodging.Fields("LodgingNights").Value
-            xlSheet.Range("I" & intLine).Value = Format(rsPartyLodging.Fields("LodgingSumPrice").Value, "###,##0.00")
+            If Not IsDBNull(rsPartyLodging.Fields("LodgingSumPrice").Value) Then xlSheet.Range("I" & intLine).Value = Format(rsPartyLodging.Fields("LodgingSumPrice").Value, "###,##0.00")
             xlSheet.Range("J" & intLine).Value = rsPartyLodging.Fields("LodgingWho").Value & ""
             ' The stay range is written only when both dates are valid.
             If IsDate(rsPartyLodging.Fields("LodgingFromDate").Value) And IsDate(rsPartyLodging.Fields("LodgingToDate").Value) Then
@@ -69,7 +69,9 @@ Partial Public Class frmPrintParty
             End If
             xlSheet.Range("L" & intLine).Value = rsPartyLodging.Fields("LodgingNote").Value & ""
             ' The total adds the raw field values, not the formatted text.
-            dblLodgingSum = dblLodgingSum + rsPartyLodging.Fields("LodgingSumPrice").Value
+            If Not IsDBNull(rsPartyLodging.Fields("LodgingSumPrice").Value) Then
+                dblLodgingSum = dblLodgingSum + rsPartyLodging.Fields("LodgingSumPrice").Value
+            End If
             rsPartyLodging.MoveNext()
         Loop
         ' This leaves one blank row. If the last hotel is in row 8, the total goes in row 10. With
