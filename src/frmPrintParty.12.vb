@@ -23,7 +23,7 @@ Partial Public Class frmPrintParty
         On Error Resume Next
         ' erstellen des neuen Dokumentes
         With mRecipe.m_wdApp
-            Dim wdDoc As New Microsoft.Office.Interop.Word.Document
+            Dim wdDoc As Microsoft.Office.Interop.Word.Document
             wdDoc = .Documents.Add
             .Application.Visible = True
             .ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView

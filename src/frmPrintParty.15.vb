@@ -13,7 +13,7 @@ Partial Public Class frmPrintParty
         m_wdApp = CreateObject("word.application")
         On Error Resume Next
         Dim m_wdApp1 As Object = m_wdApp
-        Dim m_wdDoc As Word.Document = New Word.Document()
+        Dim m_wdDoc As Word.Document
         m_wdDoc = m_wdApp1.Documents.Add
         m_wdApp1.Application.Visible = True
         m_wdApp1.ActiveWindow.ActivePane.View.Type = (WdViewType.wdPrintView)

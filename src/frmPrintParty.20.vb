@@ -16,7 +16,7 @@ Partial Public Class frmPrintParty
         ' From here on, any failing call is skipped and output continues, so the document can end
         ' up partly filled.
         On Error Resume Next
-        Dim oDoc As New Word.Document
+        Dim oDoc As Word.Document
         With m_wdApp
             oDoc = .Documents.Add
             .Application.Visible = True

@@ -102,7 +102,7 @@ Partial Public Class frmPrintParty
         On Error Resume Next
 
         With m_wdApp
-            Dim Document As New Word.Document
+            Dim Document As Word.Document
             Document = .Documents.Add
             .Application.Visible = True
             .ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView

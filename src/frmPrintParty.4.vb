@@ -33,8 +33,6 @@ Partial Public Class frmPrintParty
         ' runs, so a failure leaves text out instead of stopping the document.
         On Error Resume Next
         With m_wdApp
-            oWordDoc = New Word.Document
-
             oWordDoc = .Documents.Add
             .Application.Visible = True
 

@@ -892,7 +892,7 @@ Partial Public Class frmPrintRecipe
         ' btnPrint_Click; errors after this point are skipped.
         On Error Resume Next
         With mRecipe.m_wdApp
-            Dim wdDocument As New Word.Document
+            Dim wdDocument As Word.Document
             wdDocument = .Documents.Add()
             .Application.Visible = True
 
