@@ -21,7 +21,7 @@ Partial Public Class frmPrintParty
         On Error Resume Next
 
         Dim app As Object = m_wdApp
-        Dim doc As New Word.Document
+        Dim doc As Word.Document
         doc = app.Documents.Add
         app.Application.Visible = True
 
