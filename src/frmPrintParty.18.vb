@@ -16,7 +16,6 @@ Partial Public Class frmPrintParty
         ' the next statement.
         On Error Resume Next
 
-        oDoc = New Document
         oDoc = m_wdApp.Documents.Add()
         m_wdApp.Application.Visible = True
         m_wdApp.ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView
