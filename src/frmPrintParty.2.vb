@@ -90,7 +90,7 @@ Partial Public Class frmPrintParty
         ' From here on, a failing step is skipped silently. A missing field or an unreadable
         ' recordset leaves a partial document instead of raising an error.
         On Error Resume Next
-        Dim WordDoc As New Word.Document
+        Dim WordDoc As Word.Document
         With m_wdApp
             WordDoc = .Documents.Add
             .Application.Visible = True
