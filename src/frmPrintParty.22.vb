@@ -15,7 +15,6 @@ Partial Public Class frmPrintParty
 
 
         Dim oDoc As Word.Document
-        oDoc = New Word.Document
         oDoc = m_wdApp.Documents.Add
 
         m_wdApp.Application.Visible = True
