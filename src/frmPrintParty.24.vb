@@ -16,7 +16,7 @@ Partial Public Class frmPrintParty
         On Error Resume Next
 
         With m_wdApp
-            Dim wdDoc As New Word.Document
+            Dim wdDoc As Word.Document
 
             wdDoc = .Documents.Add
             .Application.Visible = True
