@@ -12,7 +12,6 @@ Partial Public Class frmPrintParty
         ' From here on, a failing line is skipped silently and the rest still runs.
         On Error Resume Next
         With m_wdApp
-            doc1 = New Microsoft.Office.Interop.Word.Document
             doc1 = .Documents.Add()
             .Application.Visible = True
             .ActiveWindow.ActivePane.View.Type = Microsoft.Office.Interop.Word.WdViewType.wdPrintView
