@@ -17,7 +17,7 @@ Partial Public Class frmPrintParty
         On Error Resume Next
 
         With m_wdApp
-            Dim wdDoc As New Word.Document
+            Dim wdDoc As Word.Document
 
             'Start Word and open the document template.
             wdDoc = .Documents.Add
@@ -109,7 +109,7 @@ Partial Public Class frmPrintParty
         On Error Resume Next
 
         With m_wdApp
-            Dim wdDoc As New Word.Document
+            Dim wdDoc As Word.Document
 
             'Start Word and open the document template.
             wdDoc = .Documents.Add
