@@ -14,35 +14,39 @@ Partial Public Class frmPrintParty
         Dim xlsSheet As Object
 
         xlsApp = CreateObject("Excel.Application")
-        xlsDoc = xlsApp.Workbooks.Add
-        xlsSheet = xlsDoc.Worksheets(1)
+        xlsApp.DisplayAlerts = False
+        Try
+            xlsDoc = xlsApp.Workbooks.Add
+            xlsSheet = xlsDoc.Worksheets(1)
 
 
-        'Create the field names in the first row (this will create the header row in the address list)
-        xlsSheet.Range("A1").Value = "FirstName"
-        xlsSheet.Range("B1").Value = "LastName"
-        xlsSheet.Range("C1").Value = "Address"
-        xlsSheet.Range("D1").Value = "CityStateZip"
+            'Create the field names in the first row (this will create the header row in the address list)
+            xlsSheet.Range("A1").Value = "FirstName"
+            xlsSheet.Range("B1").Value = "LastName"
+            xlsSheet.Range("C1").Value = "Address"
+            xlsSheet.Range("D1").Value = "CityStateZip"
 
-        ' Row 1 holds the field names, so the first guest is written to row 2.
-        intLine = 1
+            ' Row 1 holds the field names, so the first guest is written to row 2.
+            intLine = 1
 
-        rsPartyParticipants.MoveFirst()
-        Do While Not rsPartyParticipants.EOF
-            intLine = intLine + 1
-            xlsSheet.Range("A" & intLine).Value = rsPartyParticipants.Fields("ParticipantFirstName").Value
-            xlsSheet.Range("B" & intLine).Value = rsPartyParticipants.Fields("ParticipantLastName").Value
-            xlsSheet.Range("C" & intLine).Value = rsPartyParticipants.Fields("ParticipantAddress1").Value
-            ' Postcode and town share one column, separated by a space, to fill the single
-            ' CityStateZip field.
-            xlsSheet.Range("D" & intLine).Value = rsPartyParticipants.Fields("ParticipantZip").Value & " " & _
-                                                    rsPartyParticipants.Fields("ParticipantTown").Value
-            rsPartyParticipants.MoveNext()
-        Loop
+            rsPartyParticipants.MoveFirst()
+            Do While Not rsPartyParticipants.EOF
+                intLine = intLine + 1
+                xlsSheet.Range("A" & intLine).Value = rsPartyParticipants.Fields("ParticipantFirstName").Value
+                xlsSheet.Range("B" & intLine).Value = rsPartyParticipants.Fields("ParticipantLastName").Value
+                xlsSheet.Range("C" & intLine).Value = rsPartyParticipants.Fields("ParticipantAddress1").Value
+                ' Postcode and town share one column, separated by a space, to fill the single
+                ' CityStateZip field.
+                xlsSheet.Range("D" & intLine).Value = rsPartyParticipants.Fields("ParticipantZip").Value & " " & _
+                                                        rsPartyParticipants.Fields("ParticipantTown").Value
+                rsPartyParticipants.MoveNext()
+            Loop
 
-        xlsApp.ActiveWorkbook.SaveAs(FileName:=mRecipe.m_Path & "\DataDoc.xls")
-        xlsApp.ActiveWorkbook.Close(True)
-        xlsApp.Quit()
+            xlsApp.ActiveWorkbook.SaveAs(FileName:=mRecipe.m_Path & "\DataDoc.xls")
+            xlsApp.ActiveWorkbook.Close(True)
+        Finally
+            xlsApp.Quit()
+        End Try
 
         ' The letter is linked only after the workbook is saved and closed, so the merge reads the
         ' written rows.
@@ -73,8 +77,9 @@ Partial Public Class frmPrintParty
         ' so filling starts with the first guest.
         rsPartyParticipants.MoveFirst()
 
-        ' One row is added per guest, giving cells for rows 2 onward.
-        For intCount = 1 To rsPartyParticipants.RecordCount
+        ' The new data source already has one empty row, so one row is added per further guest,
+        ' giving cells for rows 2 onward.
+        For intCount = 1 To rsPartyParticipants.RecordCount - 1
             wrdDocData.Tables(1).Rows.Add()
         Next
 

@@ -14,6 +14,7 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Application
         Public Workbooks As New Workbooks(Me)
         Public UserControl As Boolean
+        Public DisplayAlerts As Boolean = True
         Friend Active As Workbook
         Private m_Visible As Boolean
 
