@@ -10,7 +10,7 @@ Partial Public Class frmPrintParty
         On Error Resume Next
 
         ' create doc
-        Dim doc As New Document
+        Dim doc As Document
         With m_wdApp
             doc = .Documents.Add
             .Application.Visible = True
@@ -87,14 +87,14 @@ Partial Public Class frmPrintParty
         ' intLine goes from 3 to 5.
         intLine = intLine + 2
         oTable2.Cell(intLine, 1).Range.Text = CStr(rsLanguage.Fields("PrintHeadSum").Value)
-        oTable2.Cell(intLine, 4).Range.Text = Format(Total, "###,##0.00")
+        oTable2.Cell(intLine, 3).Range.Text = Format(Total, "###,##0.00")
 
         m_wdApp = Nothing
 
     End Sub
 
     Private Sub PrintFoodShoppingList()
-        Dim Total As Double = 0
+        Static Total As Double = 0
 
         If Not chkSelectFoods.Checked Then
             Exit Sub
@@ -113,8 +113,8 @@ Partial Public Class frmPrintParty
                 Total = Total + rsPartyFood.Fields("FoodItemSumPrice").Value
 
                 ' The record pointer moves past the row just printed before returning, so the next
-                ' call starts at the first unprinted row. Total starts at zero on each call, so it
-                ' covers only rows printed in that call.
+                ' call starts at the first unprinted row. Total keeps its value between calls, so it
+                ' covers every row printed so far.
                 If .pEndOfPage Then
                     .pFooter("")
                     rsPartyFood.MoveNext()
@@ -127,6 +127,7 @@ Partial Public Class frmPrintParty
             .pPrint("", -1, False)
             .pPrint(CStr(rsLanguage.Fields("PrintHeadSum").Value), 30, True)
             .pRightJust(Format(Total, "###,##0.00"), 450, False)
+            Total = 0
 
             ' The document is closed only when the printer reports no further pages.
             If Not .HasMorePages Then
@@ -142,7 +143,7 @@ Partial Public Class frmPrintParty
     End Sub
 
     Private Sub PrintBeverageShoppingList()
-        Dim Total As Double = 0
+        Static Total As Double = 0
 
         ' Beverages are gated by the same checkbox as foods.
         If Not chkSelectFoods.Checked Then
@@ -173,6 +174,7 @@ Partial Public Class frmPrintParty
             .pPrint("", -1, False)
             .pPrint(CStr(rsLanguage.Fields("PrintHeadSum").Value), 30, True)
             .pRightJust(Format(Total, "###,##0.00"), 450, False)
+            Total = 0
             If Not .HasMorePages Then
                 .pFooter("")
                 .pEndDoc()

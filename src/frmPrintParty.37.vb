@@ -10,10 +10,9 @@ Partial Public Class frmPrintParty
     ''' </summary>
     Private Sub PrintDrinksShoppingList()
 
-        Dim curSum As Double
+        Static curSum As Double
         Dim x As cPrintClass
 
-        curSum = 0
         If chkSelectFoods.Checked = False Then Exit Sub
 
         Try
@@ -45,6 +44,7 @@ Partial Public Class frmPrintParty
                 x.pPrint("", -1, False)
                 x.pPrint(rsLanguage.Fields("PrintHeadSum").Value, 30, True)
                 x.pRightJust(Format(curSum, "###,##0.00"), 450, False)
+                curSum = 0
                 ' The footer and EndDoc are written only when no pages remain. Otherwise the
                 ' document is left unfinished for the next page.
                 If Not x.HasMorePages Then
