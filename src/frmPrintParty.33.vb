@@ -77,7 +77,7 @@ Partial Public Class frmPrintParty
 
         'show word
         Dim appWord As Object = mRecipe.m_wdApp
-        Dim oDoc As New Microsoft.Office.Interop.Word.Document
+        Dim oDoc As Microsoft.Office.Interop.Word.Document
         'objects
         oDoc = appWord.Documents.Add
         appWord.Application.Visible = True
