@@ -153,8 +153,7 @@ Partial Public Class frmPrintParty
 
     Private Sub PrintEntertainment()
 
-        Dim lngSum As Double
-        lngSum = 0
+        Static lngSum As Double
 
         With cPrint
             .FontSize = 10
@@ -186,8 +185,8 @@ Partial Public Class frmPrintParty
                 If IsDate(rsPartyEntertainment.Fields("EntertainmentDate").Value) Then .pPrint(Format(rsPartyEntertainment.Fields("EntertainmentDate").Value, m_strDateFormat), 350, True)
                 If IsDate(rsPartyEntertainment.Fields("EntertainmentFrom").Value) Then .pPrint(Format(rsPartyEntertainment.Fields("EntertainmentFrom").Value, m_strTimeFormat), 450, True)
                 .pPrintM(rsPartyEntertainment.Fields("EntertainmentNote").Value & "", 500, 900)
-                ' lngSum starts at zero each time this method is entered, so it only counts rows
-                ' printed since that entry.
+                ' lngSum keeps its value across page breaks and is cleared once the total is
+                ' printed.
                 lngSum = lngSum + rsPartyEntertainment.Fields("EntertainmentCost").Value
 
                 ' When the page is full, the footer is printed and the pointer moves past the row
@@ -206,6 +205,7 @@ Partial Public Class frmPrintParty
             .pPrint(" ")
             .pPrint(rsLanguage.Fields("PrintHeadSum").Value, 30, True)
             .pRightJust(Format(lngSum, "###,##0.00"), 230)
+            lngSum = 0
 
             If .HasMorePages = False Then
                 .pFooter()
@@ -220,8 +220,7 @@ Partial Public Class frmPrintParty
     End Sub
 
     Private Sub PrintTransport()
-        Dim lngSum As Double
-        lngSum = 0
+        Static lngSum As Double
 
         With cPrint
             .FontSize = 10
@@ -262,6 +261,7 @@ Partial Public Class frmPrintParty
             .pPrint(" ")
             .pPrint(rsLanguage.Fields("PrintHeadSum").Value, 30, True)
             .pRightJust(Format(lngSum, "###,##0.00"), 650)
+            lngSum = 0
 
             If .HasMorePages = False Then
                 .pFooter()
