@@ -11,11 +11,9 @@ Partial Public Class frmPrintParty
     ''' again at the top of each page.
     ''' </summary>
     Private Sub PrintSecurity()
-        ' Starts at zero on each call, so the total printed after the loop covers only the rows
-        ' printed during this call.
-        Dim curSum As Double
-
-        curSum = 0
+        ' Keeps its value across calls, so the total printed after the loop covers every row of
+        ' the section. It is cleared once the total has been printed.
+        Static curSum As Double
 
         With cPrint
             .FontSize = 10
@@ -80,6 +78,7 @@ Partial Public Class frmPrintParty
                 .pEndDoc()
             End If
         End With
+        curSum = 0
         rsPartySecurity.MoveFirst()
     End Sub
 
@@ -88,9 +87,7 @@ Partial Public Class frmPrintParty
     ''' next record, and the total and rewind happen only after EOF.
     ''' </summary>
     Private Sub PrintLodging()
-        Dim curSum As Double
-
-        curSum = 0
+        Static curSum As Double
 
         With cPrint
             .FontSize = 10
@@ -151,6 +148,7 @@ Partial Public Class frmPrintParty
                 .pEndDoc()
             End If
         End With
+        curSum = 0
         rsPartyLodging.MoveFirst()
     End Sub
 
@@ -159,9 +157,7 @@ Partial Public Class frmPrintParty
     ''' instead.
     ''' </summary>
     Private Sub PrintAV()
-        Dim curSum As Double
-
-        curSum = 0
+        Static curSum As Double
 
         With cPrint
             .FontSize = 10
@@ -223,6 +219,7 @@ Partial Public Class frmPrintParty
                 .pEndDoc()
             End If
         End With
+        curSum = 0
         rsPartyAudioVisual.MoveFirst()
     End Sub
 
@@ -231,9 +228,7 @@ Partial Public Class frmPrintParty
     ''' only after EOF.
     ''' </summary>
     Private Sub PrintDecorations()
-        Dim curSum As Double
-
-        curSum = 0
+        Static curSum As Double
 
         With cPrint
             .FontSize = 10
@@ -292,6 +287,7 @@ Partial Public Class frmPrintParty
                 .pEndDoc()
             End If
         End With
+        curSum = 0
         rsPartyDecorations.MoveFirst()
     End Sub
 
@@ -300,9 +296,7 @@ Partial Public Class frmPrintParty
     ''' and a note (520 to 700).
     ''' </summary>
     Private Sub PrintPhoto()
-        Dim curSum As Double
-
-        curSum = 0
+        Static curSum As Double
 
         With cPrint
             .FontSize = 10
@@ -352,6 +346,7 @@ Partial Public Class frmPrintParty
                 .pEndDoc()
             End If
         End With
+        curSum = 0
         rsPartyPhoto.MoveFirst()
     End Sub
 
