@@ -17,11 +17,10 @@ Partial Public Class frmPrintParty
         ' Prints the promotional sheet from the current row of rsPartyPromotional. A call ends
         ' either at a page break, leaving the cursor on the next unprinted row for the following
         ' call, or after the last row with the total, footer and document end.
-        Dim dblPriceTotal As Double
+        Static dblPriceTotal As Double
 
-        ' The total restarts at zero on every call, so it sums only the rows printed since this
-        ' call began.
-        dblPriceTotal = 0
+        ' The total is kept between calls and cleared once it has been printed, so it sums
+        ' every row of the sheet.
 
         ' Title and column headings are printed at the start of every call, so each page carries
         ' them.
@@ -81,6 +80,7 @@ Partial Public Class frmPrintParty
             ' A right edge of 650 matches the price column, so the total lines up under the
             ' prices.
             .pRightJust(Format(dblPriceTotal, "###,##0.00"), 650)
+            dblPriceTotal = 0
             ' Footer and pEndDoc run only when HasMorePages is false.
             If Not .HasMorePages Then
                 .pFooter()
@@ -104,10 +104,9 @@ Partial Public Class frmPrintParty
 
 
         ' Same paging scheme as PrintPromotional: one page per call, resumed from the current row
-        ' of rsPartyExtra, with the total restarting at zero on each call.
-        Dim dblPriceTotal As Double
+        ' of rsPartyExtra, with the total kept across calls until it is printed.
+        Static dblPriceTotal As Double
 
-        dblPriceTotal = 0
 
         With cPrint
 
@@ -150,7 +149,8 @@ Partial Public Class frmPrintParty
 
             .pPrint()
             .pPrint(rsLanguage.Fields("PrintHeadSum").Value, 30, True)
-            .pRightJust(Format(dblPriceTotal, "###,##0.00"), 550)
+            .pRightJust(Format(dblPriceTotal, "###,##0.00"), 600)
+            dblPriceTotal = 0
             If Not .HasMorePages Then
                 .pFooter()
                 .pEndDoc()
@@ -170,9 +170,8 @@ Partial Public Class frmPrintParty
     Private Sub PrintCleaning()
 
         ' Same paging scheme as PrintPromotional, applied to rsPartyCleaning.
-        Dim dblPriceTotal As Double
+        Static dblPriceTotal As Double
 
-        dblPriceTotal = 0
 
         With cPrint
 
@@ -220,6 +219,7 @@ Partial Public Class frmPrintParty
             .pPrint(rsLanguage.Fields("PrintHeadSum").Value, 30, True)
             ' 550 matches the CleaningPrice column above.
             .pRightJust(Format(dblPriceTotal, "###,##0.00"), 550)
+            dblPriceTotal = 0
             If Not .HasMorePages Then
                 .pFooter()
                 .pEndDoc()
@@ -239,9 +239,8 @@ Partial Public Class frmPrintParty
     Private Sub PrintGifts()
 
         ' Same paging scheme as PrintPromotional, applied to rsPartyGifts.
-        Dim dblPriceTotal As Double
+        Static dblPriceTotal As Double
 
-        dblPriceTotal = 0
 
         With cPrint
 
@@ -285,6 +284,7 @@ Partial Public Class frmPrintParty
             .pPrint(rsLanguage.Fields("PrintHeadSum").Value, 30, True)
             ' 550 matches the GiftPrice column above.
             .pRightJust(Format(dblPriceTotal, "###,##0.00"), 550)
+            dblPriceTotal = 0
             If Not .HasMorePages Then
                 .pFooter()
                 .pEndDoc()
@@ -305,9 +305,8 @@ Partial Public Class frmPrintParty
 
         ' Same paging scheme as PrintPromotional, applied to rsPartyBakery. This sheet has unit
         ' cost, quantity and line total columns instead of a description.
-        Dim dblPriceTotal As Double
+        Static dblPriceTotal As Double
 
-        dblPriceTotal = 0
 
         With cPrint
 
@@ -366,6 +365,7 @@ Partial Public Class frmPrintParty
             .pPrint(rsLanguage.Fields("PrintHeadSum").Value, 30, True)
             ' 320 matches the BakeryCostTot column, so the total aligns with the line totals.
             .pRightJust(Format(dblPriceTotal, "###,##0.00"), 320)
+            dblPriceTotal = 0
             If Not .HasMorePages Then
                 .pFooter()
                 .pEndDoc()
@@ -384,9 +384,8 @@ Partial Public Class frmPrintParty
     Private Sub PrintAttire()
 
         ' Same paging scheme as PrintPromotional, applied to rsPartyAttire.
-        Dim dblPriceTotal As Double
+        Static dblPriceTotal As Double
 
-        dblPriceTotal = 0
 
         With cPrint
 
@@ -433,6 +432,7 @@ Partial Public Class frmPrintParty
             .pPrint(rsLanguage.Fields("PrintHeadSum").Value, 30, True)
             ' 300 matches the ClotheCost column above.
             .pRightJust(Format(dblPriceTotal, "###,##0.00"), 300)
+            dblPriceTotal = 0
             If Not .HasMorePages Then
                 .pFooter()
                 .pEndDoc()
