@@ -543,6 +543,7 @@ Partial Public Class frmPrintParty
             RadioButton3.Checked = False
             RadioButton4.Checked = False
             RadioButton2.Checked = False
+            RadioButton5.Checked = False
             RadioButton6.Checked = False
             RadioButton7.Checked = False
             RadioButton8.Checked = False
@@ -585,6 +586,7 @@ Partial Public Class frmPrintParty
             RadioButton6.Checked = False
             RadioButton7.Checked = False
             RadioButton2.Checked = False
+            RadioButton8.Checked = False
             RadioButton9.Checked = False
             RadioButton10.Checked = False
             RadioButton11.Checked = False
