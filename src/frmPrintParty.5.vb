@@ -91,7 +91,6 @@ Partial Public Class frmPrintParty
         ' From here on, any failing statement is skipped silently.
         On Error Resume Next
 
-        doc = New Word.Document
         doc = m_wdApp.Documents.Add
         m_wdApp.Application.Visible = True
         m_wdApp.ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView
