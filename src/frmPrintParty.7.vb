@@ -20,7 +20,6 @@ Partial Public Class frmPrintParty
         On Error Resume Next
         Dim oDoc As Microsoft.Office.Interop.Word.Document
         With mRecipe.m_wdApp
-            oDoc = New Microsoft.Office.Interop.Word.Document
             oDoc = .Documents.Add
             .Application.Visible = True
             .ActiveWindow.ActivePane.View.Type = Microsoft.Office.Interop.Word.WdViewType.wdPrintView
