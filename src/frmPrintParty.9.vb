@@ -16,7 +16,7 @@ Partial Public Class frmPrintParty
         m_wdApp = CreateObject("word.application")
         ' From here on, a failing step is skipped and execution goes on with the next line.
         On Error Resume Next
-        Dim doc As New Word.Document
+        Dim doc As Word.Document
 
         doc = m_wdApp.Documents.Add
         m_wdApp.Application.Visible = True
