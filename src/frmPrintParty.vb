@@ -109,6 +109,7 @@ Partial Public Class frmPrintParty
         rsPartyParticipants.Close()
         rsPartyText.Close()
         rsPartyFood.Close()
+        rsPartyBeverage.Close()
         rsPartyDrinks.Close()
         rsLanguage.Close()
         rsLanguage2.Close()
