@@ -14,7 +14,6 @@ Partial Public Class frmPrintParty
         ' From here on, any failing step is skipped and the next one runs.
         On Error Resume Next
         With m_wdApp
-            wd = New Microsoft.Office.Interop.Word.Document
             wd = .Documents.Add()
 
             .Application.Visible = True
