@@ -180,6 +180,7 @@ Public Class frmRatings
         List1.Items.Add("???")
         List1_1.Items.Add(CLng(rsCigarRatings.Fields.Item("RatingID").Value))
         TextBox1.Text = "???"
+        TextBox2.Text = ""
         TextBox1.Focus()
 
     End Sub
