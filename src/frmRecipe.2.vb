@@ -171,7 +171,7 @@ Partial Public Class frmRecipe
 
     End Sub
 
-    Private Sub DirFileInformation(ByVal File() As FileInformation, ByVal Path As String, _
+    Private Sub DirFileInformation(ByRef File() As FileInformation, ByVal Path As String, _
                                             Optional ByVal UseRecursion As Boolean = False, _
                                             Optional ByVal Mask As String = "*.*")
 
