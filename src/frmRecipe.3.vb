@@ -124,6 +124,7 @@ Partial Public Class frmRecipe
 
         On Error GoTo PicturePasteErr
         Picture1.Image = Clipboard.GetImage()
+        Picture1.Image.Save(IO.Path.Combine(m_Path, "Text_Picture.bmp"), System.Drawing.Imaging.ImageFormat.Bmp)
 
         m_myStm = New ADODB.Stream
         m_myStm.Type = 1
@@ -223,8 +224,8 @@ PicturePasteErr:
         ClearRecipeFields()
         Try
             ' A fresh recordset is opened explicitly on m_ConRecipe.
+            If rsRecipe IsNot Nothing AndAlso rsRecipe.State Then rsRecipe.Close()
             rsRecipe = New ADODB.Recordset
-            If rsRecipe.State Then rsRecipe.Close()
             Select Case No
                 Case 0
                     strSql = "SELECT * FROM Recipe WHERE InStr(Ingredients, "
