@@ -91,7 +91,13 @@ Public Class frmRecipeControl
                 .Fields("Instructions").Value = txtNewInstructions.Text
                 .Fields("Serves").Value = txtNewServes.Text
                 .Fields("Notes").Value = txtNewNotes.Text
+                Err.Clear()
                 .Update()
+                If Err.Number <> 0 Then
+                    MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+                    .CancelUpdate()
+                    Exit Sub
+                End If
                 ' The picture row below takes RecipeCounter from the record that MoveLast lands
                 ' on.
                 .MoveLast()
@@ -154,7 +160,13 @@ Public Class frmRecipeControl
                     If Len(frmInsertMail.txtNote.Text) Then
                         .Fields("Notes").Value = frmInsertMail.txtNote.Text
                     End If
+                    Err.Clear()
                     .Update()
+                    If Err.Number <> 0 Then
+                        MsgBox(Err.Description, MsgBoxStyle.Exclamation)
+                        .CancelUpdate()
+                        Exit Sub
+                    End If
                 End With
 
                 With frmInsertMail
