@@ -106,7 +106,7 @@ Public Class frmRecipeDatabases
                     System.IO.File.Copy(sFromPics, sToPics)
                     Text1.Text = Text1.Text & vbCrLf & "Recipe Pictures Database Copied !"
                 Else
-                    Text1.Text = Text1.Text & vbCrLf & "Can not find Database: " & sFrom
+                    Text1.Text = Text1.Text & vbCrLf & "Can not find Database: " & sFromPics
                 End If
             Else
                 Text1.Text = Text1.Text & vbCrLf & "Can not find Database: " & sFrom
