@@ -198,6 +198,10 @@ Public Class frmRecipeTypes
 
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
 
+        ' Saves a pending rename of the shown type before the boxes are overwritten.
+        UpdateType()
+        If Len(txtLastNumber.Text) = 0 Then txtLastNumber.Text = CStr(Val(txtLastNumber.Text))
+
         With rsRecipeTypeLanguage
             .AddNew()
             ' The next number is the last one plus one, e.g. last 12 gives 13.
