@@ -386,21 +386,22 @@ Public Class MDIRecipe
     ''' one. The file opens through its shell association.
     ''' </summary>
     Private Sub HelpToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripButton.Click
-        Dim objShell As New Process
-        Try
-            If m_FileExt = "Norwegian" Or m_FileExt = "Danish" Or m_FileExt = "Swedish" Then
-                objShell.StartInfo.FileName = m_Path & "\TheGoodLife_Net_n.pdf"
-            Else
-                objShell.StartInfo.FileName = m_Path & "\TheGoodLife_Net_e.pdf"
-            End If
+        Using objShell As New Process
+            Try
+                If m_FileExt = "Norwegian" Or m_FileExt = "Danish" Or m_FileExt = "Swedish" Then
+                    objShell.StartInfo.FileName = m_Path & "\TheGoodLife_Net_n.pdf"
+                Else
+                    objShell.StartInfo.FileName = m_Path & "\TheGoodLife_Net_e.pdf"
+                End If
 
-            objShell.Start()
+                objShell.Start()
 
-        Catch
-            Beep()
-            MsgBox(Err.Description, vbInformation, "Show Help File")
-            Err.Clear()
-        End Try
+            Catch
+                Beep()
+                MsgBox(Err.Description, vbInformation, "Show Help File")
+                Err.Clear()
+            End Try
+        End Using
     End Sub
 
     Private Sub CalcToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalcToolStripButton.Click
@@ -531,13 +532,14 @@ Public Class MDIRecipe
     ''' instead of throwing.
     ''' </summary>
     Private Sub WinegrapeGlossaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WinegrapeGlossaryToolStripMenuItem.Click
-        Dim objShell As New Process
-        Try
-            objShell.StartInfo.FileName = m_Path & "\GrapeGlossary.htm"
-            objShell.Start()
-        Catch
-            MsgBox(Err.Description, , Nothing)
-        End Try
+        Using objShell As New Process
+            Try
+                objShell.StartInfo.FileName = m_Path & "\GrapeGlossary.htm"
+                objShell.Start()
+            Catch
+                MsgBox(Err.Description, , Nothing)
+            End Try
+        End Using
 
     End Sub
 

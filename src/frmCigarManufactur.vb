@@ -432,30 +432,32 @@ Public Class frmCigarManufactur
 #Region "Button Connect Mail and URL"
     Private Sub btnConnectMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectMail.Click
         With Me
-            Dim myProcess As New Process()
-            Try
-                ' With an empty field nothing starts. Otherwise the text is handed to the shell,
-                ' which opens it with its associated program.
-                If Len(.TextBox5.Text) = 0 Then Exit Sub
-                myProcess.StartInfo.FileName = .TextBox5.Text
-                myProcess.Start()
-            Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Information, "")
-                Err.Clear()
-            End Try
+            Using myProcess As New Process()
+                Try
+                    ' With an empty field nothing starts. Otherwise the text is handed to the shell,
+                    ' which opens it with its associated program.
+                    If Len(.TextBox5.Text) = 0 Then Exit Sub
+                    myProcess.StartInfo.FileName = .TextBox5.Text
+                    myProcess.Start()
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Information, "")
+                    Err.Clear()
+                End Try
+            End Using
         End With
     End Sub
     Private Sub btnConnectURL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectURL.Click
         With Me
-            Dim myProcess As New Process()
-            Try
-                If Len(.TextBox6.Text) = 0 Then Exit Sub
-                myProcess.StartInfo.FileName = .TextBox6.Text
-                myProcess.Start()
-            Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Information, "")
-                Err.Clear()
-            End Try
+            Using myProcess As New Process()
+                Try
+                    If Len(.TextBox6.Text) = 0 Then Exit Sub
+                    myProcess.StartInfo.FileName = .TextBox6.Text
+                    myProcess.Start()
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Information, "")
+                    Err.Clear()
+                End Try
+            End Using
         End With
     End Sub
 #End Region

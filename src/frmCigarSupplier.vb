@@ -208,32 +208,34 @@ Public Class frmCigarSupplier
         TextBox1.Focus()
     End Sub
     Private Sub btnConnectMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectMail.Click
-        Dim myProcess As New System.Diagnostics.Process
-        Try
-            If Len(TextBox5.Text) = 0 Then Exit Sub
+        Using myProcess As New System.Diagnostics.Process
+            Try
+                If Len(TextBox5.Text) = 0 Then Exit Sub
 
-            ' "mailto:" is added only when it is not already there, in any letter case.
-            If TextBox5.Text.StartsWith("mailto:", StringComparison.OrdinalIgnoreCase) Then
-                myProcess.StartInfo.FileName = TextBox5.Text
-            Else
-                myProcess.StartInfo.FileName = "mailto:" & TextBox5.Text
-            End If
-            myProcess.Start()
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Information)
-            Err.Clear()
-        End Try
+                ' "mailto:" is added only when it is not already there, in any letter case.
+                If TextBox5.Text.StartsWith("mailto:", StringComparison.OrdinalIgnoreCase) Then
+                    myProcess.StartInfo.FileName = TextBox5.Text
+                Else
+                    myProcess.StartInfo.FileName = "mailto:" & TextBox5.Text
+                End If
+                myProcess.Start()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information)
+                Err.Clear()
+            End Try
+        End Using
     End Sub
     Private Sub btnConnectURL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectURL.Click
-        Dim myProcess As New System.Diagnostics.Process
-        Try
-            If Len(TextBox6.Text) = 0 Then Exit Sub
+        Using myProcess As New System.Diagnostics.Process
+            Try
+                If Len(TextBox6.Text) = 0 Then Exit Sub
 
-            myProcess.StartInfo.FileName = TextBox6.Text
-            myProcess.Start()
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Information)
-            Err.Clear()
-        End Try
+                myProcess.StartInfo.FileName = TextBox6.Text
+                myProcess.Start()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information)
+                Err.Clear()
+            End Try
+        End Using
     End Sub
 End Class

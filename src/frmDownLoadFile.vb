@@ -45,16 +45,17 @@ Public Class frmDownLoadFile
     Dim strHtml As String
 
     Try
-      Dim proc As New Process
+      Using proc As New Process
 
-      ' Drops the last four characters (the ".zip") and adds ".html", so "Recipe_Danish.zip" opens
-      ' "Recipe_Danish.html" in the program folder. With no selection this fails, and the Catch
-      ' shows the error.
-      strHtml = Microsoft.VisualBasic.Left(lstRecipe.SelectedItem(), _
-                                           Microsoft.VisualBasic.Len(lstRecipe.SelectedItem()) - 4)
-      strHtml = strHtml & ".html"
-      proc.StartInfo.FileName = My.Application.Info.DirectoryPath & "\" & strHtml
-      proc.Start()
+        ' Drops the last four characters (the ".zip") and adds ".html", so "Recipe_Danish.zip" opens
+        ' "Recipe_Danish.html" in the program folder. With no selection this fails, and the Catch
+        ' shows the error.
+        strHtml = Microsoft.VisualBasic.Left(lstRecipe.SelectedItem(), _
+                                             Microsoft.VisualBasic.Len(lstRecipe.SelectedItem()) - 4)
+        strHtml = strHtml & ".html"
+        proc.StartInfo.FileName = My.Application.Info.DirectoryPath & "\" & strHtml
+        proc.Start()
+      End Using
 
     Catch ex As Exception
       MsgBox(Err.Description)
@@ -118,13 +119,14 @@ Public Class frmDownLoadFile
   Private Sub cmdPurchasePictures_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPurchasePictures.Click
     Dim strHtml As String
     Try
-      Dim proc As New Process
+      Using proc As New Process
 
-      strHtml = Microsoft.VisualBasic.Left(lstPictures.SelectedItem(), _
-                                           Microsoft.VisualBasic.Len(lstPictures.SelectedItem()) - 4)
-      strHtml = strHtml & ".html"
-      proc.StartInfo.FileName = My.Application.Info.DirectoryPath & "\" & strHtml
-      proc.Start()
+        strHtml = Microsoft.VisualBasic.Left(lstPictures.SelectedItem(), _
+                                             Microsoft.VisualBasic.Len(lstPictures.SelectedItem()) - 4)
+        strHtml = strHtml & ".html"
+        proc.StartInfo.FileName = My.Application.Info.DirectoryPath & "\" & strHtml
+        proc.Start()
+      End Using
 
     Catch ex As Exception
       MsgBox(Err.Description)

@@ -83,11 +83,12 @@ Partial Public Class frmRecipe
             End If
 
             m_myStm = Nothing
-            Dim myProcess As New Process
-            ' Starting a process with a file name opens it in whatever program Windows associates
-            ' with .bmp.
-            myProcess.StartInfo.FileName = m_File
-            myProcess.Start()
+            Using myProcess As New Process
+                ' Starting a process with a file name opens it in whatever program Windows associates
+                ' with .bmp.
+                myProcess.StartInfo.FileName = m_File
+                myProcess.Start()
+            End Using
 
         Catch
             Err.Clear()

@@ -336,9 +336,10 @@ Public Class frmRegister
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         Try
-            Dim p As New System.Diagnostics.Process
-            p.StartInfo.FileName = My.Application.Info.DirectoryPath & "\TheGoodLife_Program.html"
-            p.Start()
+            Using p As New System.Diagnostics.Process
+                p.StartInfo.FileName = My.Application.Info.DirectoryPath & "\TheGoodLife_Program.html"
+                p.Start()
+            End Using
             Me.Close()
         Catch
             MsgBox(Err.Description)

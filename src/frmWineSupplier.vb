@@ -69,12 +69,13 @@ Public Class frmWineSupplier
     End Sub
 
     Private Sub btnConnectInternet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectInternet.Click
-        Dim objProcess As New System.Diagnostics.Process()
-        ' An empty address does nothing. Otherwise the text is passed to the shell, which opens it
-        ' with its default handler.
-        If Len(TextBox7.Text) = 0 Then Exit Sub
-        objProcess.StartInfo.FileName = TextBox7.Text
-        objProcess.Start()
+        Using objProcess As New System.Diagnostics.Process()
+            ' An empty address does nothing. Otherwise the text is passed to the shell, which opens it
+            ' with its default handler.
+            If Len(TextBox7.Text) = 0 Then Exit Sub
+            objProcess.StartInfo.FileName = TextBox7.Text
+            objProcess.Start()
+        End Using
     End Sub
 
     Private Sub btnConnectMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectMail.Click

@@ -126,11 +126,12 @@ Partial Public Class frmWines
             End If
             m_myStm = Nothing
 
-            Dim MyProcess As System.Diagnostics.Process = New System.Diagnostics.Process()
-            ' Starting a file name, not a program, opens it in whatever viewer Windows has
-            ' registered for .bmp.
-            MyProcess.StartInfo.FileName = FileName
-            MyProcess.Start()
+            Using MyProcess As System.Diagnostics.Process = New System.Diagnostics.Process()
+                ' Starting a file name, not a program, opens it in whatever viewer Windows has
+                ' registered for .bmp.
+                MyProcess.StartInfo.FileName = FileName
+                MyProcess.Start()
+            End Using
         Catch
             Err.Clear()
         End Try

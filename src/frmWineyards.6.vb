@@ -104,14 +104,15 @@ Private Sub btnPasteMap_Click(ByVal sender As System.Object, ByVal e As System.E
 End Sub
 
 Private Sub btnConnectInternet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectInternet.Click
-    Dim proc As New Process
-    ' Len is nonzero for any text, which VB treats as True.
-    If Len(txtYard7.Text) Then
-        ' With the framework's default shell execution, a web address opens in the default
-        ' browser.
-        proc.StartInfo.FileName = txtYard7.Text
-        proc.Start()
-    End If
+    Using proc As New Process
+        ' Len is nonzero for any text, which VB treats as True.
+        If Len(txtYard7.Text) Then
+            ' With the framework's default shell execution, a web address opens in the default
+            ' browser.
+            proc.StartInfo.FileName = txtYard7.Text
+            proc.Start()
+        End If
+    End Using
 End Sub
 ''' <summary>
 ''' frmEmail is the default form instance, so each click reuses the same form and replaces its
