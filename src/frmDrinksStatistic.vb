@@ -352,4 +352,10 @@ Public Class frmDrinksStatistic
             Me.Close()
         End Try
     End Sub
+
+    Private Sub frmDrinksStatistic_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        On Error Resume Next
+        rsDrinks.Close()
+        rsLanguage.Close()
+    End Sub
 End Class

@@ -82,6 +82,7 @@ Public Class frmSearchRecipe
         rsLanguage.Open("frmSearchRecipe", m_ConLanguage, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
         ReadText()
+        rsLanguage.Close()
 
         ' Neither radio button starts checked, so an untouched choice searches ingredients.
         intNo = 0
