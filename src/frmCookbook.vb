@@ -5,6 +5,7 @@ Public Class frmCookbook
     Dim strSql As String
 
     Dim boolFirst As Boolean
+    Dim boolConnected As Boolean
     ''' <summary>
     ''' cPrint lives as long as the form, so state such as PageNumber carries over between PrintPage
     ''' events.
@@ -777,6 +778,7 @@ Public Class frmCookbook
                 .ReloadFonts()
             End With
             ConnectFields()
+            boolConnected = True
             boolFirst = False
         End If
     End Sub
@@ -855,7 +857,7 @@ Public Class frmCookbook
         ' Saves the choices first. Errors are ignored so that a recordset that never opened cannot
         ' stop the form from closing.
         On Error Resume Next
-        UpdateFields()
+        If boolConnected Then UpdateFields()
         rsRecipe.Close()
         rsRecipePictures.Close()
         rsCookbook.Close()

@@ -1,7 +1,7 @@
 Imports System.IO
 ''' <summary>
 ''' Settings form for the main user record. The MyRec row is copied into the controls once, on first
-''' activation, and written back every time the form closes.
+''' activation, and written back when the form closes after that.
 ''' </summary>
 Public Class frmUser
 
@@ -10,6 +10,7 @@ Public Class frmUser
   Dim sLanguage As String
 
   Dim boolFirst As Boolean
+  Dim boolConnected As Boolean
 
   Dim rsMyRec As ADODB.Recordset
   Dim rsCountry As ADODB.Recordset
@@ -120,10 +121,12 @@ Public Class frmUser
       .Fields("UserName").Value = Text16.Text
       .Fields("Password").Value = Text17.Text
       .Fields("Port").Value = Text18.Text
+      Err.Clear()
 
       ' Writes to the current row of rsMyRec, which is the first row of MyRec because the
       ' recordset is never moved.
       .Update()
+      If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Information, "")
     End With
   End Sub
   ''' <summary>
@@ -378,7 +381,7 @@ Public Class frmUser
       .Title = "Find Database Path"
       .Filter = "*.accdb|*.accdb"
       .FilterIndex = 1
-      .ShowDialog()
+      If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
       If Len(.FileName) = 0 Then
       Else
@@ -391,7 +394,7 @@ Public Class frmUser
       .Title = "Find Database Path"
       .Filter = "*.accdb|*.accdb"
       .FilterIndex = 1
-      .ShowDialog()
+      If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
       If Len(.FileName) = 0 Then
       Else
@@ -404,7 +407,7 @@ Public Class frmUser
       .Title = "Find Database Path"
       .Filter = "*.accdb|*.accdb"
       .FilterIndex = 1
-      .ShowDialog()
+      If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
       If Len(.FileName) = 0 Then
       Else
@@ -417,7 +420,7 @@ Public Class frmUser
       .Title = "Find Database Path"
       .Filter = "*.accdb|*.accdb"
       .FilterIndex = 1
-      .ShowDialog()
+      If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
       If Len(.FileName) = 0 Then
       Else
@@ -430,7 +433,7 @@ Public Class frmUser
       .Title = "Find Database Path"
       .Filter = "*.accdb|*.accdb"
       .FilterIndex = 1
-      .ShowDialog()
+      If .ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 
       If Len(.FileName) = 0 Then
       Else
@@ -477,6 +480,7 @@ Public Class frmUser
       LoadCurrency()
       LoadCountry()
       ConnectFields()
+      boolConnected = True
       boolFirst = False
     Else
       Exit Sub
@@ -496,8 +500,8 @@ Public Class frmUser
 
   End Sub
   Private Sub frmUser_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-    ' Every close saves the form contents, with no cancel path.
-    UpdateFields()
+    ' A close saves the form contents once ConnectFields has filled them, with no cancel path.
+    If boolConnected Then UpdateFields()
   End Sub
   Private Sub frmUser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     Try
