@@ -62,9 +62,11 @@ Public Class frmCigarBrand
 
         On Error Resume Next
 
+        Dim intIndex As Integer = List1.SelectedIndex
         Dim response = MsgBox("Do you really want to delete this Cigar Brand ?", style, title)
 
         If response = vbYes Then
+            List1.SelectedIndex = intIndex
             ' This deletes the recordset's current row, the brand SelectBrand opened.
             rsCigarBrand.Delete()
             LoadList1()

@@ -61,9 +61,11 @@ Public Class frmCigarGroup
     MyMessage = "Do you really want to delete this Cigar Group ?"
     MyTitle = "DELETE RECORD"
 
+    Dim intIndex As Integer = List1.SelectedIndex
     Response = MsgBox(MyMessage, MyStyle, MyTitle)
 
     If Response = MsgBoxResult.Yes Then
+      List1.SelectedIndex = intIndex
       ' After SelectGroup the recordset holds only the selected row, so the current record is that
       ' group.
       rsCigarGroup.Delete(ADODB.AffectEnum.adAffectCurrent)

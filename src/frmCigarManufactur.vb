@@ -139,8 +139,10 @@ Public Class frmCigarManufactur
         Dim YourChoice As Integer
         With Me
             On Error Resume Next
+            Dim intIndex As Integer = .List1.SelectedIndex
             YourChoice = MsgBox("Do you really want to delete this Manufactur ?", YesNo, "DELETE RECORD")
             If YourChoice = vbYes Then
+                .List1.SelectedIndex = intIndex
                 rsCigarManufactur.Delete()
                 LoadList1()
                 ' The rebuilt list comes from whatever rsCigarManufactur holds after the delete.

@@ -59,8 +59,10 @@ Public Class frmCigarType
         Title = "DELETE RECORD"   ' Define title.
         ' Display message.
         Message = "Do you really want to delete this Cigar Type ?"
+        Dim intIndex As Integer = List1.SelectedIndex
         Response = MsgBox(Message, Style, Title)
         If Response = vbYes Then    ' User wants to proceed.
+            List1.SelectedIndex = intIndex
             rsCigarType.Delete()
             LoadList1()
             List1.SelectedIndex = 0

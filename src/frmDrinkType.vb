@@ -71,9 +71,11 @@ Public Class frmDrinkType
         TitD = "DELETE RECORD"
         MsgD = "Do you really want to delete this Drink Type ?"
 
+        Dim intIndex As Integer = List1.SelectedIndex
         ResB = MsgBox(MsgD, CInt(style), TitD)
         'Catch Yes button (6)
         If ResB = MsgBoxResult.Yes Then
+            List1.SelectedIndex = intIndex
 
             rsDrinkType.Delete()
 

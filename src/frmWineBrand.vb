@@ -129,10 +129,14 @@ Public Class frmWineBrand
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         On Error Resume Next
         Dim intChoice, strMsg, strTitle
+        Dim intIndex As Integer = List1.SelectedIndex
         strTitle = "DELETE RECORD"
         strMsg = "Do you really want to delete this Wine Brand ?"
         intChoice = MsgBox(strMsg, vbQuestion + vbYesNo + vbDefaultButton2, strTitle)
         If intChoice = vbYes Then
+            ' Closing the message box reactivates the form and reselects the first brand, so the
+            ' brand chosen before the question is selected again.
+            List1.SelectedIndex = intIndex
             ' Deletes the current row of rsWineBrand, which is the brand last opened by
             ' SelectBrand.
             rsWineBrand.Delete()

@@ -107,8 +107,10 @@ Public Class frmWineSupplier
         Msg = "DELETE RECORD"
 
         iMsg = "Do you really want to delete this Record ?"
+        Dim intIndex As Integer = List1.SelectedIndex
         iMsg1 = MsgBox(iMsg, Style, Msg)
         If iMsg1 = 6 Then  'Yes
+            List1.SelectedIndex = intIndex
 
             ' Delete the Record
             rsWineSupplier.Delete(ADODB.AffectEnum.adAffectCurrent)
