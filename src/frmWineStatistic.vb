@@ -27,7 +27,7 @@ Public Class frmWineStatistic
             .MoveFirst()
             Do While Not .EOF
                 If blnFirst = True Then
-                    strCountry = .Fields("WineCountry").Value
+                    strCountry = .Fields("WineCountry").Value & ""
                     lngQuantity = 1
                     lngSum = lngSum + 1
                     blnFirst = False
@@ -35,14 +35,14 @@ Public Class frmWineStatistic
                     ' Both sides are trimmed, so values that differ only by surrounding spaces
                     ' count as one country. Example: France, France, Italy gives France 2, Italy
                     ' 1, Sum: 3.
-                    If Not Trim(.Fields("WineCountry").Value) = Trim(strCountry) Then
+                    If Not Trim(.Fields("WineCountry").Value & "") = Trim(strCountry) Then
                         i = i + 1
                         i = Grid2.Rows.Add
                         Grid2.Rows(i).Cells(0).Value = strCountry
                         Grid2.Rows(i).Cells(1).Value = lngQuantity
                         lngSum = lngSum + 1
                         lngQuantity = 1
-                        strCountry = Trim(.Fields("WineCountry").Value)
+                        strCountry = Trim(.Fields("WineCountry").Value & "")
                     Else
                         lngSum = lngSum + 1
                         lngQuantity = lngQuantity + 1
@@ -83,19 +83,19 @@ Public Class frmWineStatistic
             .MoveFirst()
             Do While Not .EOF
                 If blnFirst = True Then
-                    strLanguage = .Fields("WineLanguage").Value
+                    strLanguage = .Fields("WineLanguage").Value & ""
                     lngQuantity = lngQuantity + 1
                     lngSum = lngSum + 1
                     blnFirst = False
                 Else
-                    If Not Trim(.Fields("WineLanguage").Value) = Trim(strLanguage) Then
+                    If Not Trim(.Fields("WineLanguage").Value & "") = Trim(strLanguage) Then
                         i = i + 1
                         i = Grid3.Rows.Add
                         Grid3.Rows(i).Cells(0).Value = strLanguage
                         Grid3.Rows(i).Cells(1).Value = lngQuantity
                         lngQuantity = 1
                         lngSum = lngSum + 1
-                        strLanguage = Trim(.Fields("WineLanguage").Value)
+                        strLanguage = Trim(.Fields("WineLanguage").Value & "")
                     Else
                         lngQuantity = lngQuantity + 1
                         i = i + 1
@@ -163,13 +163,13 @@ Public Class frmWineStatistic
             .MoveFirst()
             Do While Not .EOF
                 If blnFirst = True Then
-                    strType = Trim(.Fields("WineType").Value)
+                    strType = Trim(.Fields("WineType").Value & "")
                     intCount = 1
                     ' Every record adds one to lngSum, so Sum equals the number of records read.
                     lngSum = lngSum + 1
                     blnFirst = False
                 Else
-                    If CStr(.Fields("WineType").Value) = strType Then
+                    If Trim(.Fields("WineType").Value & "") = strType Then
                         intCount = intCount + 1
                         lngSum = lngSum + 1
                     Else
@@ -179,7 +179,7 @@ Public Class frmWineStatistic
                         Grid1.Rows(i).Cells(1).Value = intCount
                         intCount = 1
                         lngSum = lngSum + 1
-                        strType = Trim(.Fields("WineType").Value)
+                        strType = Trim(.Fields("WineType").Value & "")
                     End If
                 End If
                 .MoveNext()
