@@ -433,6 +433,7 @@ Public Class frmDrinksTips
         End Try
     End Function
     Private Sub cmdNewCategory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNewCategory.Click
+        UpdateCategory()
         m_NewRecord = True
         Me.txtCategory.Text = ""
         Me.txtCategory.Focus()

@@ -377,6 +377,7 @@ Public Class frmWineTips
     End Sub
     Private Sub btnNewCategory_Click(sender As System.Object, e As System.EventArgs) Handles btnNewCategory.Click
         On Error Resume Next
+        UpdateCategory()
         If rsWineTipsCategory.State = ObjectStateEnum.adStateClosed Then rsWineTipsCategory.Open("WineTipsCategory", m_ConWine, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         With rsWineTipsCategory
             .AddNew()
