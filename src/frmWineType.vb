@@ -13,12 +13,11 @@ Public Class frmWineType
         ' No connection is passed; the one set in Load stays attached after Close.
         rsWineType.Open(strSql, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
 
-        ' MoveFirst raises an error on an empty table, which the Load handler catches by closing
-        ' the form.
-        rsWineType.MoveFirst()
+        ' MoveFirst raises an error on an empty table, so it is only called when a row exists.
+        If Not rsWineType.EOF Then rsWineType.MoveFirst()
 
         With rsWineType
-            .MoveFirst()
+            If Not .EOF Then .MoveFirst()
             Do While Not .EOF
                 List1.Items.Add(.Fields("WineType").Value)
                 .MoveNext()
@@ -61,7 +60,7 @@ Public Class frmWineType
         If response = MsgBoxResult.Yes Then
             ' Deletes the record SelectType opened for the selected item.
             Me.rsWineType.Delete(ADODB.AffectEnum.adAffectCurrent)
-            List1.Items.RemoveAt(List1.SelectedIndex)
+            If Err.Number = 0 Then List1.Items.RemoveAt(List1.SelectedIndex)
         End If
 
     End Sub
@@ -69,7 +68,7 @@ Public Class frmWineType
     Private Sub Me_Activate()
         LoadList1()
         ' This raises SelectedIndexChanged, which fills TextBox1 with the first type.
-        List1.SelectedIndex = 0
+        If List1.Items.Count > 0 Then List1.SelectedIndex = 0
     End Sub
 
 
@@ -116,6 +115,7 @@ Public Class frmWineType
         End Try
     End Function
     Private Sub UpdateType()
+        If Len(TextBox1.Text) = 0 Then Exit Sub
         With rsWineType
             .Fields("WineType").Value = TextBox1.Text
             .Update()
@@ -136,7 +136,7 @@ Public Class frmWineType
 
     End Sub
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
-        Call UpdateType()
+        If rsWineType.State <> 0 AndAlso Not rsWineType.EOF Then Call UpdateType()
         TextBox1.Text = ""
         m_NewRecord = True
         TextBox1.Focus()
