@@ -222,6 +222,7 @@ Partial Public Class frmWines
         On Error Resume Next
 
         cboSupplier.Items.Clear()
+        lstSupplier.Items.Clear()
 
         With rsWineSupplier
             .MoveFirst()
