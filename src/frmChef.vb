@@ -306,7 +306,7 @@ Public Class frmChef
     End Sub
 
     Private Sub btnCopy_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnCopy.Click
-        My.Computer.Clipboard.SetImage(Me.Picture1.Image)
+        If Me.Picture1.Image IsNot Nothing Then My.Computer.Clipboard.SetImage(Me.Picture1.Image)
     End Sub
 
     Private Sub cboLanguage1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboLanguage1.SelectedIndexChanged

@@ -308,7 +308,7 @@ Public Class frmCigarManufactur
 #End Region
 #Region "Button Copy picture"
     Private Sub btnCopyPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyPic.Click
-        My.Computer.Clipboard.SetImage(Me.Picture1.Image)
+        If Me.Picture1.Image IsNot Nothing Then My.Computer.Clipboard.SetImage(Me.Picture1.Image)
     End Sub
 #End Region
 #Region "Button Past picture"

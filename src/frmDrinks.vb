@@ -498,7 +498,7 @@ Public Class frmDrinks
     ByVal sender As Object, _
     ByVal e As System.EventArgs) _
     Handles cmdCopyPic.Click
-        My.Computer.Clipboard.SetImage(Picture1.Image)
+        If Picture1.Image IsNot Nothing Then My.Computer.Clipboard.SetImage(Picture1.Image)
     End Sub
 
     Private Sub btnPaste_Click( _

@@ -624,7 +624,7 @@ ErrorHandler:
     Private Sub cmdCopyPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCopyPic.Click
         'This copies the image from the Image control to the clipboard
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetImage(Picture1.Image)
+        If Picture1.Image IsNot Nothing Then My.Computer.Clipboard.SetImage(Picture1.Image)
     End Sub
 
     Private Sub btnPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPaste.Click

@@ -234,7 +234,7 @@ L0:
 
     Private Sub btnCopyPic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnCopyPic.Click
         My.Computer.Clipboard.Clear()
-        My.Computer.Clipboard.SetImage(Picture1.Image)
+        If Picture1.Image IsNot Nothing Then My.Computer.Clipboard.SetImage(Picture1.Image)
     End Sub
 
     Private Sub btnPastePic_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnPastePic.Click

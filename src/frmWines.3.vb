@@ -187,7 +187,7 @@ Partial Public Class frmWines
         List1.Items.Clear()
         List1_1.Items.Clear()
         With rsWines
-            If .BOF Or .EOF Then Exit Sub
+            If .BOF And .EOF Then Exit Sub
             .MoveFirst()
             Do Until rsWines.EOF
                 ' List1 and List1_1 are filled in step. Item i of List1_1 is the WineCounter of
@@ -356,7 +356,7 @@ Partial Public Class frmWines
     End Function
     Private Sub btnCopyPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyPic.Click
         ' save the image in the Picturebox to the system clipboard
-        My.Computer.Clipboard.SetImage(Me.Picture1.Image)
+        If Me.Picture1.Image IsNot Nothing Then My.Computer.Clipboard.SetImage(Me.Picture1.Image)
     End Sub
     Private Sub cmdCountry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCountry.Click
         On Error Resume Next
