@@ -37,6 +37,7 @@ Partial Public Class frmInternetLinks
                 If .pEndOfPage = True Then
                     .pFooter("")
                     .pNewPage()
+                    rsInternetLinks.MoveNext()
                     Exit Do
                 End If
 

@@ -469,11 +469,12 @@ Public Class frmPrintDrinks
                     .pPrint("", 950, False)
                 End If
 
-                ' When the page is full the loop leaves without MoveNext, so the row just printed
-                ' is still current when the next PrintPage call starts.
+                ' When the page is full the loop moves past the row just printed and leaves, so the
+                ' next PrintPage call starts at the following row.
                 If .pEndOfPage Then
                     .pFooter("")
                     .pNewPage()
+                    rsDrinks.MoveNext()
                     Exit Do
                 Else
                     rsDrinks.MoveNext()

@@ -91,10 +91,11 @@ Public Class frmPrintWines
 
                 'Check for end of page
                 If .pEndOfPage() Then
-                    ' Page is full. Exit without ending the document so the next PrintPage call
-                    ' goes on with the remaining rows.
+                    ' Page is full. Move past the printed row and exit without ending the document, so
+                    ' the next PrintPage call goes on with the remaining rows.
                     .pFooter("")
                     .pNewPage()
+                    rsWines.MoveNext()
                     Exit Do
                 Else
                     rsWines.MoveNext()

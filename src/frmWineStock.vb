@@ -682,6 +682,7 @@ err_:
                 If .pEndOfPage = True Then
                     .pFooter("")
                     .pNewPage()
+                    rsWineStock.MoveNext()
                     Exit Do
                 End If
 

@@ -19,11 +19,12 @@ Partial Public Class frmWineyards
                 .pPrint(rsWineyards.Fields("WineRegion").Value & "", 500, True)
                 .pPrint(rsWineyards.Fields("WineryPhone").Value & "", 700, True)
                 .pPrint(rsWineyards.Fields("WineryInternet").Value & "", 850, False)
-                ' At a page break the loop exits without moving the recordset, so the next call
-                ' picks up from the current record.
+                ' At a page break the loop moves past the printed record and exits, so the next call
+                ' picks up from the following record.
                 If .pEndOfPage() Then
                     .pFooter("")
                     .pNewPage()
+                    rsWineyards.MoveNext()
                     Exit Do
                 Else
                     rsWineyards.MoveNext()
@@ -97,7 +98,7 @@ Partial Public Class frmWineyards
             recCount = 1
 
             Do While Not rsWineyards.EOF
-                objTable2.Cell(recCount, 1).Range.Text = rsWineyards.Fields("WineryName").Value
+                objTable2.Cell(recCount, 1).Range.Text = rsWineyards.Fields("WineryName").Value & ""
                 objTable2.Cell(recCount, 2).Range.Text = rsWineyards.Fields("WineryCountry").Value & ""
                 objTable2.Cell(recCount, 3).Range.Text = rsWineyards.Fields("WineRegion").Value & ""
                 objTable2.Cell(recCount, 4).Range.Text = rsWineyards.Fields("WineryPhone").Value & ""
