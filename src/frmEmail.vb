@@ -68,6 +68,7 @@ Public Class frmEmail
                     client.Credentials = New System.Net.NetworkCredential(CStr(rsMyRec.Fields("UserName").Value & ""), CStr(rsMyRec.Fields("Password").Value & ""))
                 End If
                 client.Send(Msg)
+                client.Dispose()
                 ' Releases the attachment file, which the callers overwrite for the next mail.
                 Msg.Dispose()
             End If

@@ -199,6 +199,8 @@ Partial Public Class frmParty
                         mail.Body = mySource
                         smtp = New SmtpClient(strMailServer)
                         smtp.Send(mail)
+                        smtp.Dispose()
+                        mail.Dispose()
                     End If
                 End If
                 ' This runs on every pass, including guests without an address, so the party is

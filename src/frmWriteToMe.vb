@@ -53,32 +53,35 @@ Public Class frmWriteToMe
         Try
             Dim client As SmtpClient
             Dim id As String
-            Dim Msg As MailMessage = New MailMessage()
+            Using Msg As MailMessage = New MailMessage()
 
-            ' Only a database null falls back to the supplier's server; any other stored value,
-            ' even blank, is used as the host.
-            If IsDBNull(rsMyRec.Fields("SMTPserver").Value) Then
-                id = rsSupplier.Fields("SupplierSMTPServer").Value
-            Else
-                id = rsMyRec.Fields("SMTPserver").Value
-            End If
+                ' Only a database null falls back to the supplier's server; any other stored value,
+                ' even blank, is used as the host.
+                If IsDBNull(rsMyRec.Fields("SMTPserver").Value) Then
+                    id = rsSupplier.Fields("SupplierSMTPServer").Value
+                Else
+                    id = rsMyRec.Fields("SMTPserver").Value
+                End If
 
-            ' Sender and recipient are the same supplier address, so the mail goes from that
-            ' address to itself.
-            Msg.From = New MailAddress(rsSupplier.Fields("SupplierEmailSysResponse").Value)
-            Msg.To.Add(New MailAddress(rsSupplier.Fields("SupplierEmailSysResponse").Value))
-            Msg.Subject = "Mail from a TheGoodLife_Net user"
-            Msg.Body = Tex1.Text
-            Msg.IsBodyHtml = False
-            Msg.Priority = MailPriority.Normal
+                ' Sender and recipient are the same supplier address, so the mail goes from that
+                ' address to itself.
+                Msg.From = New MailAddress(rsSupplier.Fields("SupplierEmailSysResponse").Value)
+                Msg.To.Add(New MailAddress(rsSupplier.Fields("SupplierEmailSysResponse").Value))
+                Msg.Subject = "Mail from a TheGoodLife_Net user"
+                Msg.Body = Tex1.Text
+                Msg.IsBodyHtml = False
+                Msg.Priority = MailPriority.Normal
 
-            client = New SmtpClient(id)
-            client.Send(Msg)
-            MsgBox("Mail Send !", MsgBoxStyle.Information)
+                client = New SmtpClient(id)
+                Using client
+                    client.Send(Msg)
+                End Using
+                MsgBox("Mail Send !", MsgBoxStyle.Information)
 
-            ' Closed only after a successful send; on failure the typed text is kept for another
-            ' try.
-            Me.Close()
+                ' Closed only after a successful send; on failure the typed text is kept for another
+                ' try.
+                Me.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
         End Try
