@@ -97,6 +97,15 @@ Public Class CigarTests
                 Assert.Equal(count, list.Items.Count)
             End Sub)
         Assert.Equal("0", Sql("Cigars", "SELECT count(*) FROM " & table & " WHERE " & table & " = '" & second & "'"))
+        ' A note edited just before Close is kept.
+        Dim last As String = Nothing
+        Run(Sub()
+                list.SelectedIndex = list.Items.Count - 1
+                last = name.Text
+                note.Text = "Kept on close"
+                frm.Close()
+            End Sub)
+        Assert.Equal("Kept on close", Sql("Cigars", "SELECT " & table & "Note FROM " & table & " WHERE " & table & " = '" & last & "'"))
     End Sub
 
     <Fact>
@@ -173,9 +182,12 @@ Public Class CigarTests
         Dim frm = OpenFromMenu(Of frmRatings)(Function(m) m.CigarRatiToolStripMenuItem, prepare:=Sub() Sql("Cigars", "INSERT INTO CigarRatings (RatingNo, RatingText) VALUES ('80', 'Good')"))
         Run(Sub()
                 Assert.Equal({"80"}, frm.List1.Items.Cast(Of String)())
+                Assert.Equal("Good", frm.TextBox2.Text)
                 frm.btnNew.PerformClick()
                 frm.TextBox1.Text = "95"
                 frm.List1.SelectedIndex = 1
+                ' The new rating was stored without the description shown before New.
+                Assert.Equal("", frm.TextBox2.Text)
                 frm.TextBox2.Text = "Outstanding"
                 frm.List1.SelectedIndex = 0
             End Sub)

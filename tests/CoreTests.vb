@@ -127,17 +127,23 @@ Public Class CoreTests
     <Fact>
     Public Sub InternetLinksArePrintedToThePreviewAndToWord()
         Dim office = OfficeDir()
-        Dim main = Start(AddressOf AddLinks)
+        ' BBC Food has no note (NULL).
+        Dim main = Start(Sub()
+                             AddLinks()
+                             Sql("Main", "UPDATE InternetLinks SET LinkNote = NULL WHERE LinkName = 'BBC Food'")
+                         End Sub)
         Run(Sub() main.InternetToolStripButton.PerformClick())
         Dim links = Shown(Of frmInternetLinks)()
+        Assert.Contains("BBC Food", PrintedFromPreview(Sub()
+                                                           links.cboGroup_0.SelectedIndex = 0
+                                                           links.cboType_0.SelectedIndex = links.cboType_0.Items.IndexOf("Recipes")
+                                                           links.List1.SelectedIndex = 0
+                                                           links.btnPrint.PerformClick()
+                                                           links.radPrintShown.Checked = True
+                                                           links.chckDefault.Checked = True
+                                                           links.btnStartPrint.PerformClick()
+                                                       End Sub))
         Run(Sub()
-                links.cboGroup_0.SelectedIndex = 0
-                links.cboType_0.SelectedIndex = links.cboType_0.Items.IndexOf("Recipes")
-                links.List1.SelectedIndex = 0
-                links.btnPrint.PerformClick()
-                links.radPrintShown.Checked = True
-                links.chckDefault.Checked = True
-                links.btnStartPrint.PerformClick()
                 links.btnPrint.PerformClick()
                 links.chckWord.Checked = True
                 links.btnStartPrint.PerformClick()

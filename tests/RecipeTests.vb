@@ -324,6 +324,10 @@ Public Class RecipeTests
             End Sub)
         Assert.Equal("0|Leek Soup,1|Fried Cod,2|Fish Pie,3|Leek Soup", Sql("Recipe_English", "SELECT group_concat(MenuType || '|' || MenuRecipe) FROM (SELECT * FROM Menus JOIN MenuHead USING (MenuCounter) WHERE MenuHead.MenuDate LIKE '2026-04-01%' ORDER BY MenuType)"))
         Run(Sub()
+                m.lstCatagory.SelectedItem = "Fish"
+                ClickOn(m.lstCatagory)
+                m.lstRecipe.SelectedItem = "Fish Pie"
+                ClickOn(m.lstRecipe)
                 m.cmdPrint.PerformClick()
                 m.CheckBox1.Checked = True
                 m.CheckBox3.Checked = True
@@ -336,6 +340,12 @@ Public Class RecipeTests
                 shopping.btnPrint.PerformClick()
             End Sub)
         Assert.Equal(1, PreviewPages)
+        ' The recipe clicked before the print is the one transferred, not the last one printed (Leek Soup).
+        Run(Sub()
+                m.chkLunch.Checked = True
+                m.btnTransferRecipe.PerformClick()
+                Assert.Equal({"Fried Cod", "Fish Pie"}, m.lstLunch.Items.Cast(Of Object)().Select(Function(i) CStr(i)))
+            End Sub)
         Run(Sub()
                 m.cmdPrint.PerformClick()
                 m.CheckBox2.Checked = True

@@ -26,11 +26,14 @@ Public Class RecipeToolsTests
         Run(Sub() main.TypeToolStripMenuItem1.PerformClick())
         Dim types = Shown(Of frmRecipeTypes)()
         Run(Sub()
+                ' The type shown first (Bread) is renamed, then a new one made.
+                types.txtTypeText.Text = "Breads"
                 types.btnNew.PerformClick()
                 types.txtTypeText.Text = "Pies"
                 types.Close()
             End Sub)
         Assert.Equal("11|Pies", Sql("Recipe_English", "SELECT TypeCounter, TypeName FROM RecipeTypeLanguage WHERE TypeCounter = 11"))
+        Assert.Equal("Breads", Sql("Recipe_English", "SELECT TypeName FROM RecipeTypeLanguage WHERE TypeCounter = 8"))
 
         Run(Sub() main.ChangeToolStripMenuItem1.PerformClick())
         Dim change = Shown(Of frmChangeRecipeType)()
@@ -56,6 +59,19 @@ Public Class RecipeToolsTests
         Assert.Equal("1", Sql("RecipeLang", "SELECT COUNT(*) FROM frmDimension WHERE Language = 'English'"))
     End Sub
 
+    <Fact>
+    Public Sub TheFirstRecipeTypeIsAddedToAnEmptyTypeTable()
+        Dim main = OpenRecipes(Sub() Sql("Recipe_English", "DELETE FROM RecipeTypeLanguage"))
+        Run(Sub() main.TypeToolStripMenuItem1.PerformClick())
+        Dim types = Shown(Of frmRecipeTypes)()
+        Run(Sub()
+                types.btnNew.PerformClick()
+                types.txtTypeText.Text = "Pies"
+                types.Close()
+            End Sub)
+        Assert.Equal("1|Pies", Sql("Recipe_English", "SELECT TypeCounter, TypeName FROM RecipeTypeLanguage"))
+    End Sub
+
     ' Find Ingredients both ways, match all (the list) and match any (the box); the recipe chosen is shown in the recipe window.
     <Fact>
     Public Sub RecipesWithAllOrAnyOfTheIngredientsOneHasAreFoundAndShownInTheRecipeWindow()
@@ -72,6 +88,11 @@ Public Class RecipeToolsTests
                 Assert.Equal({"Fish Pie"}, find.List1_0.Items.Cast(Of String)())
                 find.Option1_1.Checked = True
                 find.Text1.Text = "milk"
+                find.btnCalculate.PerformClick()
+                Assert.Equal({"Fish Pie", "Lasagne"}, find.List1_0.Items.Cast(Of String)())
+                find.List1_0.SelectedIndex = 1
+                Raise(find.List1_0, "OnClick")
+                ' Calculated again after a click, the last results are not kept beside the new ones.
                 find.btnCalculate.PerformClick()
                 Assert.Equal({"Fish Pie", "Lasagne"}, find.List1_0.Items.Cast(Of String)())
                 find.List1_0.SelectedIndex = 1
@@ -216,10 +237,15 @@ Public Class RecipeToolsTests
 
     <Fact>
     Public Sub CookingTipsAndCategoriesAreKeptPrintedToThePreviewAndMailed()
-        Dim main = OpenRecipes(Sub() Sql("Main", "UPDATE MyRec SET UseWord = 0, UseOutlook = 0"))
+        Dim main = OpenRecipes(Sub()
+                                   Sql("Main", "UPDATE MyRec SET UseWord = 0, UseOutlook = 0")
+                                   Sql("Recipe_English", "INSERT INTO CookTips (TipsName, CategoryNo, CategoryText) VALUES ('Sift the flour', 4, 'Baking')")
+                               End Sub)
         Run(Sub() main.TipsToolStripMenuItem1.PerformClick())
         Dim tips = Shown(Of frmCookingTips)()
         Run(Sub()
+                ' Delete before any tip is chosen deletes nothing.
+                tips.btnDelete.PerformClick()
                 tips.TabControl1.SelectedTab = tips.TabPage2
                 tips.btnNewCat.PerformClick()
                 tips.lstCategory2.SelectedIndex = tips.lstCategory2.Items.Count - 1
@@ -245,7 +271,7 @@ Public Class RecipeToolsTests
             End Sub)
         Assert.Equal(1, PreviewPages)
         Assert.Contains("A pinch of salt makes the beans green.", Mails("Subject: Salt the water").First())
-        Assert.Equal("Salt the water|Grandma|3|Vegetables|A pinch of salt makes the beans green.", Sql("Recipe_English", "SELECT TipsName, TipSource, CategoryNo, CategoryText, TipsText FROM CookTips"))
+        Assert.Equal("Sift the flour||4|Baking|" & vbLf & "Salt the water|Grandma|3|Vegetables|A pinch of salt makes the beans green.", Sql("Recipe_English", "SELECT TipsName, TipSource, CategoryNo, CategoryText, TipsText FROM CookTips ORDER BY CookNo"))
         Assert.Equal("Baking,General,Herbs,Meat and Fish,Vegetables", Sql("Recipe_English", "SELECT group_concat(CategoryText) FROM (SELECT CategoryText FROM CookTipsCategory ORDER BY CategoryText)"))
     End Sub
 

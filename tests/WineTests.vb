@@ -34,6 +34,9 @@ Public Class WineTests
         Dim w = OpenWines(main)
         Run(Sub()
                 Assert.True(main.WineMenu.Visible)
+                ' A wine without a picture: Copy has nothing to copy.
+                Assert.Null(w.Picture1.Image)
+                w.btnCopyPic.PerformClick()
                 Assert.Equal("Chateau Margaux,Riesling Kabinett", Names(w.List1))
                 Assert.Equal("Dark and deep", w.txtWineText2.Text)
                 w.cboCountry_0.Text = "Germany"
@@ -259,6 +262,10 @@ Public Class WineTests
                 t.List1.Focus()
                 t.List1.SelectedItem = "Fortified"
                 t.btnDelete.PerformClick()
+                ' New right after a delete, and New then Close on a shown type, change no type.
+                t.btnNew.PerformClick()
+                t.List1.SelectedItem = "Red"
+                t.btnNew.PerformClick()
                 t.Close()
             End Sub)
         Assert.Equal("Dessert,Orange,Red,Rosé,Sparkling,White", Sql("Wine", "SELECT group_concat(WineType) FROM (SELECT WineType FROM WineType ORDER BY WineType)"))
@@ -332,11 +339,12 @@ Public Class WineTests
         Run(Sub()
                 t.TabControl1.SelectedTab = t.TabPage2
                 t.cboLanguage2.SelectedItem = "English"
+                ' A second new category at once keeps the first one's name.
                 For Each c In {"Storage", "Servng"}
                     t.btnNewCategory.PerformClick()
                     t.txtCategory.Text = c
-                    t.List2.SelectedIndex = t.List2.Items.Count - 1
                 Next
+                t.List2.SelectedIndex = t.List2.Items.Count - 1
                 t.txtCategory.Text = "Serving"
                 t.List2.SelectedIndex = 0
                 Assert.Equal("Storage", t.txtCategory.Text)
