@@ -419,8 +419,8 @@ Namespace ADODB
             Value = Data
         End Sub
 
-        ' Some callers use rs!X without .Value (frmInternetLinks.5.vb, frmPrintParty.21.vb); these
-        ' give them the value.
+        ' Some callers use rs!X without .Value (frmInternetLinks.PrintingGroupsAndTypes.vb,
+        ' frmPrintParty.ExtraExcelExport.vb); these give them the value.
         Public Shared Widening Operator CType(ByVal f As Field) As String
             Return f.Value & ""
         End Operator
