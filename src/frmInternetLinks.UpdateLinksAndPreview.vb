@@ -56,7 +56,7 @@ Partial Public Class frmInternetLinks
         rs = Nothing
     End Sub
 
-    Private Sub lstType_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstType.Click
+    Private Sub lstType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstType.Click
         Dim rs As ADODB.Recordset
         ' Pending edits are saved to the type row that is still current, before SelectType moves
         ' to the newly clicked one.

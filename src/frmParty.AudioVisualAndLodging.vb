@@ -9,7 +9,7 @@ Imports Microsoft.Office.Interop
 Partial Public Class frmParty
 	Inherits System.Windows.Forms.Form
 	
-	Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLocationMail.Click
+	Private Sub cmdLocationMail_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLocationMail.Click
 		
 		Dim mail As frmEmail
 		

@@ -10,7 +10,7 @@ Partial Public Class frmParty
     ''' functions later close and reopen some of these without naming a connection, so this must run
     ''' before any of them.
     ''' </summary>
-    Private Sub frmMyParty_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmParty_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         rsLanguage = New ADODB.Recordset
         ' The language tables frmParty and frmParty2 come from the language connection. The other
         ' tables come from the party, main, recipe, wine and drinks connections.

@@ -446,7 +446,7 @@ Partial Public Class frmParty
 
 	End Sub
 
-	Private Sub dpTimeToDo_LostFocus1(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpTimeToDo.LostFocus
+	Private Sub dpTimeToDo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles dpTimeToDo.LostFocus
 
 		txtTimeToDo.Text = dpTimeToDo.Value
 		txtTimeToDo.Text = Format(CDate(txtTimeToDo.Text), m_strTimeFormat)

@@ -259,7 +259,7 @@ Partial Public Class frmParty
     ''' open recordset. On Error Resume Next keeps one failing save or close from stopping the rest
     ''' or cancelling the close.
     ''' </summary>
-    Private Sub frmMyParty_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmParty_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         'update data sources
         On Error Resume Next
         'update party heading

@@ -338,7 +338,7 @@ PicturePasteErr:
     End Sub
 #End Region
 #Region "Button Me Filter"
-    Private Sub btnSearch_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         Me.FrameSearch.Visible = True
         Me.txtSearch.Focus()
     End Sub
