@@ -162,7 +162,7 @@ Public Class frmCigarSupplier
         If Len(TextBox1.Text) = 0 Then Exit Sub
 
         With rsCigarSupplier
-            .Fields("SupplierName").Value = CStr(TextBox1.Text)
+            .Fields("SupplierName").Value = TextBox1.Text
             .Fields("SupplierAddress").Value = TextBox2.Text
             .Fields("SupplierPhone").Value = TextBox3.Text
             .Fields("SupplierFax").Value = TextBox4.Text
@@ -193,7 +193,7 @@ Public Class frmCigarSupplier
         End If
         With rsCigarSupplier
             .AddNew()
-            .Fields("SupplierName").Value = CStr("???")
+            .Fields("SupplierName").Value = "???"
             .Update()
             .MoveLast()
         End With

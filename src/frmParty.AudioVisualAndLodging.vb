@@ -11,14 +11,11 @@ Partial Public Class frmParty
 	
 	Private Sub cmdLocationMail_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLocationMail.Click
 		
-		Dim mail As frmEmail
-		
 		' When no address has been entered, the e-mail form is not opened.
 		If Len(txtLocationLessorMail.Text) = 0 Then Exit Sub
 		
-		mail = frmEmail
-		mail.txtSendTo.Text = VB.Trim(txtLocationLessorMail.Text)
-		mail.Show()
+		frmEmail.txtSendTo.Text = VB.Trim(txtLocationLessorMail.Text)
+		frmEmail.Show()
 		
 	End Sub
 	
@@ -182,7 +179,7 @@ UpdateAudioVisualCancel:
 		
 		On Error GoTo ShowListAudioVisualError
 		
-		LSumCost = CDbl(0)
+		LSumCost = 0
 		ListAudioVisual.Items.Clear()
 		ListAudioVisual_1.Items.Clear()
 		
@@ -377,13 +374,10 @@ cmdCalcAudioVisualError:
 	
 	Private Sub cmdAudioVisualMail_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAudioVisualMail.Click
 		
-		Dim mail As frmEmail
-		
 		If Len(txtAudioVisualSupplierMail.Text) = 0 Then Exit Sub
 		
-		mail = frmEmail
-		mail.txtSendTo.Text = VB.Trim(txtAudioVisualSupplierMail.Text)
-		mail.Show()
+		frmEmail.txtSendTo.Text = VB.Trim(txtAudioVisualSupplierMail.Text)
+		frmEmail.Show()
 		
 	End Sub
 	
@@ -659,13 +653,10 @@ cmdLodgingDeleteError:
 	
 	Private Sub cmdLodgingMail_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdLodgingMail.Click
 		
-		Dim mail As frmEmail
-		
 		If Len(txtLodgingMail.Text) = 0 Then Exit Sub
 		
-		mail = frmEmail
-		mail.txtSendTo.Text = VB.Trim(txtLodgingMail.Text)
-		mail.Show()
+		frmEmail.txtSendTo.Text = VB.Trim(txtLodgingMail.Text)
+		frmEmail.Show()
 		
 	End Sub
 End Class

@@ -10,11 +10,7 @@ Partial Public Class frmParty
     ''' current captions and MakeNewRecordset is called instead.
     ''' </summary>
     Public Sub ReadText2()
-        Dim myRecordset As ADODB.Recordset
-        ' The recordset is a reference type, so this does not copy it. MoveFirst and MoveNext move
-        ' the cursor of rsLanguage2 itself.
-        myRecordset = rsLanguage2
-        With myRecordset
+        With rsLanguage2
             .MoveFirst()
             Do While Not .EOF
                 If .Fields("Language").Value = m_FileExt Then
@@ -176,9 +172,6 @@ Partial Public Class frmParty
                 .MoveNext()
             Loop
         End With
-        ' This line runs only after the whole table was scanned without a match. It clears the
-        ' local reference and does not close rsLanguage2.
-        myRecordset = Nothing
 
         ' Control reaches this call only when no row matched m_FileExt. The call is passed
         ' rsLanguage, "English" and m_FileExt.

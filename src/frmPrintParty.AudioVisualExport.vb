@@ -121,22 +121,21 @@ Partial Public Class frmPrintParty
         ' From here on, a failing statement is skipped and the sub continues with the next one.
         On Error Resume Next
 
-        Dim app As Object = m_wdApp
         Dim doc As Word.Document
-        doc = app.Documents.Add
-        app.Application.Visible = True
+        doc = m_wdApp.Documents.Add
+        m_wdApp.Application.Visible = True
 
-        app.ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView
-        app.ActiveDocument.PageSetup.Orientation = Word.WdOrientation.wdOrientLandscape
-        app.ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekCurrentPageHeader
+        m_wdApp.ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView
+        m_wdApp.ActiveDocument.PageSetup.Orientation = Word.WdOrientation.wdOrientLandscape
+        m_wdApp.ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekCurrentPageHeader
 
-        app.Selection.TypeText(GroupBox4.Text)
-        app.ActiveWindow.Selection.TypeParagraph()
-        app.Selection.TypeText(strHeading)
-        app.ActiveWindow.Selection.TypeParagraph()
+        m_wdApp.Selection.TypeText(GroupBox4.Text)
+        m_wdApp.ActiveWindow.Selection.TypeParagraph()
+        m_wdApp.Selection.TypeText(strHeading)
+        m_wdApp.ActiveWindow.Selection.TypeParagraph()
 
         Range = doc.Paragraphs.Add().Range
-        oTable1 = Range.Tables.Add(app.Selection.Range, 1, 8)
+        oTable1 = Range.Tables.Add(m_wdApp.Selection.Range, 1, 8)
         oTable1.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
         oTable1.Borders.InsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
 
@@ -149,14 +148,14 @@ Partial Public Class frmPrintParty
         oTable1.Cell(1, 7).Range.Text = rsLanguage.Fields("PrintSupTime").Value
         oTable1.Cell(1, 8).Range.Text = rsLanguage.Fields("PrintHead5").Value
 
-        app.ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekMainDocument
+        m_wdApp.ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekMainDocument
 
         rsPartyAudioVisual.MoveLast()
         rsPartyAudioVisual.MoveFirst()
 
         Range = doc.Paragraphs.Add().Range
         ' The two extra rows hold a blank spacer and the total.
-        oTable2 = Range.Tables.Add(app.Selection.Range, rsPartyAudioVisual.RecordCount + 2, 8)
+        oTable2 = Range.Tables.Add(m_wdApp.Selection.Range, rsPartyAudioVisual.RecordCount + 2, 8)
         oTable2.Borders.OutsideLineStyle = False
         oTable2.Borders.InsideLineStyle = False
         intLine = 0
@@ -176,7 +175,6 @@ Partial Public Class frmPrintParty
             sum = sum + rsPartyAudioVisual.Fields("AudioVisualSumPrice").Value
             rsPartyAudioVisual.MoveNext()
         End While
-        app = Nothing
         intLine = intLine + 2
         oTable2.Cell(intLine, 1).Range.Text = rsLanguage.Fields("PrintHeadSum").Value
         oTable2.Cell(intLine, 5).Range.Text = Format(sum, "###,##0.00")

@@ -20,27 +20,26 @@ Partial Public Class frmPrintParty
         ' From here on, a failing statement is skipped and the sub continues with the next one.
         On Error Resume Next
 
-        Dim app As Object = m_wdApp
         Dim doc As Word.Document
-        doc = app.Documents.Add
-        app.Application.Visible = True
+        doc = m_wdApp.Documents.Add
+        m_wdApp.Application.Visible = True
 
-        app.ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView
-        app.ActiveDocument.PageSetup.Orientation = Word.WdOrientation.wdOrientLandscape
+        m_wdApp.ActiveWindow.ActivePane.View.Type = Word.WdViewType.wdPrintView
+        m_wdApp.ActiveDocument.PageSetup.Orientation = Word.WdOrientation.wdOrientLandscape
 
         ' Text typed while the header is open repeats on every printed page, so the column titles
         ' stay above the items.
-        app.ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekCurrentPageHeader
+        m_wdApp.ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekCurrentPageHeader
 
-        app.Selection.TypeText(GroupBox4.Text)
-        app.ActiveWindow.Selection.TypeParagraph()
+        m_wdApp.Selection.TypeText(GroupBox4.Text)
+        m_wdApp.ActiveWindow.Selection.TypeParagraph()
 
-        app.Selection.TypeText(strHeading)
-        app.ActiveWindow.Selection.TypeParagraph()
+        m_wdApp.Selection.TypeText(strHeading)
+        m_wdApp.ActiveWindow.Selection.TypeParagraph()
 
 
         Range = doc.Paragraphs.Add().Range
-        oTable1 = Range.Tables.Add(app.Selection.Range, 1, 8)
+        oTable1 = Range.Tables.Add(m_wdApp.Selection.Range, 1, 8)
         oTable1.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
         oTable1.Borders.InsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
 
@@ -54,7 +53,7 @@ Partial Public Class frmPrintParty
         oTable1.Cell(1, 8).Range.Text = rsLanguage.Fields("PrintHead5").Value
 
 
-        app.ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekMainDocument
+        m_wdApp.ActiveWindow.ActivePane.View.SeekView = Word.WdSeekView.wdSeekMainDocument
 
         ' Moving to the last record and back leaves the cursor on the first record before
         ' RecordCount sizes the table.
@@ -63,7 +62,7 @@ Partial Public Class frmPrintParty
 
         Range = doc.Paragraphs.Add().Range
         ' The two extra rows hold a blank spacer and the total, so 5 items give a 7-row table.
-        oTable2 = Range.Tables.Add(app.Selection.Range, rsPartyDecorations.RecordCount + 2, 8)
+        oTable2 = Range.Tables.Add(m_wdApp.Selection.Range, rsPartyDecorations.RecordCount + 2, 8)
         oTable2.Borders.OutsideLineStyle = False
         oTable2.Borders.InsideLineStyle = False
         intLine = 0
@@ -92,7 +91,6 @@ Partial Public Class frmPrintParty
             sum = sum + rsPartyDecorations.Fields("DecorationSumPrice").Value
             rsPartyDecorations.MoveNext()
         End While
-        app = Nothing
         ' This skips the spacer row, so with 5 items the total lands in row 7, the table's last
         ' row.
         intLine = intLine + 2

@@ -76,27 +76,26 @@ Partial Public Class frmPrintParty
         On Error Resume Next
 
         'show word
-        Dim appWord As Object = mRecipe.m_wdApp
         Dim oDoc As Microsoft.Office.Interop.Word.Document
         'objects
-        oDoc = appWord.Documents.Add
-        appWord.Application.Visible = True
+        oDoc = mRecipe.m_wdApp.Documents.Add
+        mRecipe.m_wdApp.Application.Visible = True
 
-        appWord.ActiveWindow.ActivePane.View.Type = Microsoft.Office.Interop.Word.WdViewType.wdPrintView
-        appWord.ActiveDocument.PageSetup.Orientation = Microsoft.Office.Interop.Word.WdOrientation.wdOrientPortrait
+        mRecipe.m_wdApp.ActiveWindow.ActivePane.View.Type = Microsoft.Office.Interop.Word.WdViewType.wdPrintView
+        mRecipe.m_wdApp.ActiveDocument.PageSetup.Orientation = Microsoft.Office.Interop.Word.WdOrientation.wdOrientPortrait
         ' changes must be in print page layout view
-        appWord.ActiveWindow.ActivePane.View.SeekView = Microsoft.Office.Interop.Word.WdSeekView.wdSeekCurrentPageHeader
+        mRecipe.m_wdApp.ActiveWindow.ActivePane.View.SeekView = Microsoft.Office.Interop.Word.WdSeekView.wdSeekCurrentPageHeader
         ' Type text in window. 
-        appWord.Selection.TypeText(Text:=GroupBox4.Text)
+        mRecipe.m_wdApp.Selection.TypeText(Text:=GroupBox4.Text)
         ' Start a new paragraph in the active document window. 
-        appWord.ActiveWindow.Selection.TypeParagraph()
-        appWord.Selection.TypeText(Text:=strHeading)
-        appWord.ActiveWindow.Selection.TypeParagraph()
+        mRecipe.m_wdApp.ActiveWindow.Selection.TypeParagraph()
+        mRecipe.m_wdApp.Selection.TypeText(Text:=strHeading)
+        mRecipe.m_wdApp.ActiveWindow.Selection.TypeParagraph()
         'ova kako string
 
         ' write heading for the grid
         Range = oDoc.Paragraphs.Add.Range
-        oTable1 = Range.Tables.Add(Range:=appWord.Selection.Range, _
+        oTable1 = Range.Tables.Add(Range:=mRecipe.m_wdApp.Selection.Range, _
                                     NumRows:=1, _
                                     NumColumns:=5)
         oTable1.Borders.OutsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleSingle
@@ -108,7 +107,7 @@ Partial Public Class frmPrintParty
         oTable1.Cell(1, 5).Range.Text = rsLanguage.Fields("PrintHead5").Value
 
         'step back
-        appWord.ActiveWindow.ActivePane.View.SeekView = Microsoft.Office.Interop.Word.WdSeekView.wdSeekMainDocument
+        mRecipe.m_wdApp.ActiveWindow.ActivePane.View.SeekView = Microsoft.Office.Interop.Word.WdSeekView.wdSeekMainDocument
         ' Moving to the last record and back lets RecordCount hold the real count before it sizes
         ' the second table.
         rsPartyDrinks.MoveLast()
@@ -119,7 +118,7 @@ Partial Public Class frmPrintParty
 
         ' One row per drink, then a blank row, then the total row. For example, 3 drinks give 5
         ' rows and the total goes in row 5.
-        oTable2 = Range.Tables.Add(Range:=appWord.Selection.Range, _
+        oTable2 = Range.Tables.Add(Range:=mRecipe.m_wdApp.Selection.Range, _
                                     NumRows:=rsPartyDrinks.RecordCount + 2, _
                                     NumColumns:=5)
         oTable2.Borders.OutsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleNone
@@ -139,7 +138,6 @@ Partial Public Class frmPrintParty
 
         Loop
         ' The sum is still written after this, through oTable2, which keeps its own reference.
-        appWord = Nothing
 
         ' set the sum 
         intLine = intLine + 2

@@ -12,24 +12,23 @@ Partial Public Class frmPrintParty
         Dim dCost As Double = 0.0
         m_wdApp = CreateObject("word.application")
         On Error Resume Next
-        Dim m_wdApp1 As Object = m_wdApp
-        Dim m_wdDoc As Word.Document
-        m_wdDoc = m_wdApp1.Documents.Add
-        m_wdApp1.Application.Visible = True
-        m_wdApp1.ActiveWindow.ActivePane.View.Type = (WdViewType.wdPrintView)
-        m_wdApp1.ActiveDocument.PageSetup.Orientation =
+        Dim doc As Word.Document
+        doc = m_wdApp.Documents.Add
+        m_wdApp.Application.Visible = True
+        m_wdApp.ActiveWindow.ActivePane.View.Type = (WdViewType.wdPrintView)
+        m_wdApp.ActiveDocument.PageSetup.Orientation =
            (WdOrientation.wdOrientLandscape)
         ' Heading and column titles go into the page header so they repeat on every page; the
         ' title table is added at the selection, which is still in the header.
-        m_wdApp1.ActiveWindow.ActivePane.View.SeekView = WdSeekView.wdSeekCurrentPageHeader
-        m_wdApp1.Selection.TypeText(Text:=Me.GroupBox4.Text)
-        m_wdApp1.ActiveWindow.Selection.TypeParagraph()
-        m_wdApp1.Selection.TypeText(Text:=strHeading)
-        m_wdApp1.ActiveWindow.Selection.TypeParagraph()
+        m_wdApp.ActiveWindow.ActivePane.View.SeekView = WdSeekView.wdSeekCurrentPageHeader
+        m_wdApp.Selection.TypeText(Text:=Me.GroupBox4.Text)
+        m_wdApp.ActiveWindow.Selection.TypeParagraph()
+        m_wdApp.Selection.TypeText(Text:=strHeading)
+        m_wdApp.ActiveWindow.Selection.TypeParagraph()
 
 
-        Range = m_wdDoc.Paragraphs.Add.Range
-        oTable1 = Range.Tables.Add(m_wdApp1.Selection.Range, 1, 6)
+        Range = doc.Paragraphs.Add.Range
+        oTable1 = Range.Tables.Add(m_wdApp.Selection.Range, 1, 6)
         oTable1.Borders.OutsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleSingle
         oTable1.Borders.InsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleSingle
         oTable1.Cell(1, 1).Range.Text = rsLanguage.Fields("PrintArtist").Value
@@ -40,16 +39,16 @@ Partial Public Class frmPrintParty
         oTable1.Cell(1, 6).Range.Text = rsLanguage.Fields("PrintHead5").Value
 
         ' Must switch back before adding the bookings table, or it would also land in the header.
-        m_wdApp1.ActiveWindow.ActivePane.View.SeekView = WdSeekView.wdSeekMainDocument
+        m_wdApp.ActiveWindow.ActivePane.View.SeekView = WdSeekView.wdSeekMainDocument
         ' MoveLast then MoveFirst makes RecordCount cover every row before it sizes the table;
         ' with no rows this errors and On Error Resume Next carries on.
         rsPartyEntertainment.MoveLast()
         rsPartyEntertainment.MoveFirst()
         'insert lines
-        Range = m_wdDoc.Paragraphs.Add.Range
+        Range = doc.Paragraphs.Add.Range
         ' One row per booking, one blank row, then the total row: 3 bookings give 5 rows, total on
         ' row 5.
-        oTable2 = Range.Tables.Add(m_wdApp1.Selection.Range, rsPartyEntertainment.RecordCount + 2, 6)
+        oTable2 = Range.Tables.Add(m_wdApp.Selection.Range, rsPartyEntertainment.RecordCount + 2, 6)
         oTable2.Borders.OutsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleNone
         oTable2.Borders.InsideLineStyle = Microsoft.Office.Interop.Word.WdLineStyle.wdLineStyleNone
         intLine = 0
@@ -67,7 +66,6 @@ Partial Public Class frmPrintParty
             dCost = dCost + rsPartyEntertainment.Fields("EntertainmentCost").Value
             rsPartyEntertainment.MoveNext()
         Loop
-        m_wdApp1 = Nothing
         'total
         intLine = intLine + 2
         oTable2.Cell(intLine, 1).Range.Text = rsLanguage.Fields("PrintHeadSum").Value

@@ -67,7 +67,7 @@ Partial Public Class frmRecipe
 
                 m_myStm = New ADODB.Stream
                 ' Binary mode is needed because the field value is written as raw bytes, not text.
-                m_myStm.Type = CType(ADODB.StreamTypeEnum.adTypeBinary, StreamTypeEnum)
+                m_myStm.Type = ADODB.StreamTypeEnum.adTypeBinary
                 m_myStm.Open(, ADODB.ConnectModeEnum.adModeUnknown, Options:=ADODB.StreamOpenOptionsEnum.adOpenStreamUnspecified, UserName:="", Password:="")
 
                 m_myStm.Write(rsRecipePictures.Fields("Picture").Value)
