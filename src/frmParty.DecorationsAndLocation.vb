@@ -189,17 +189,16 @@ Partial Public Class frmParty
     Private Sub cmdDecorationDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDecorationDelete.Click
         On Error Resume Next
 
-        Dim mg1 As Object
-        Dim mg2 As Object
-        Dim mg3 As Object
+        Dim Response As Object
+        Dim Title As Object
+        Dim Msg As Object
         ' vbDefaultButton2 makes No the default, so pressing Enter does not delete.
-        mg1 = vbYesNo + vbQuestion + vbDefaultButton2
-        mg2 = "DELETE RECORD"
-        mg3 = "Do you really want to delete this Decoration Item Record ?"
+        Response = vbYesNo + vbQuestion + vbDefaultButton2
+        Title = "DELETE RECORD"
+        Msg = "Do you really want to delete this Decoration Item Record ?"
 
-        mg1 = MsgBox(mg3, mg1, mg2)
-        ' 6 is the vbYes result of MsgBox.
-        If mg1 = 6 Then
+        Response = MsgBox(Msg, Response, Title)
+        If Response = vbYes Then
             rsPartyDecorations.Delete(AffectEnum.adAffectCurrent)
             If SelectDecorations() Then
                 ShowListDecorations()

@@ -9,30 +9,30 @@ Partial Public Class frmPrintParty
         Dim singlesum As Double
         singlesum = 0.0
 
-        Dim m_objExcel As Object
-        Dim m_objWB As Object
-        Dim m_objSheet As Object
+        Dim objExcel As Object
+        Dim objWB As Object
+        Dim objSheet As Object
         Dim r As Microsoft.Office.Interop.Excel.Range
 
-        m_objExcel = CreateObject("Excel.Application")
-        m_objWB = m_objExcel.Workbooks.Add
-        m_objSheet = m_objWB.Worksheets(1)
+        objExcel = CreateObject("Excel.Application")
+        objWB = objExcel.Workbooks.Add
+        objSheet = objWB.Worksheets(1)
 
-        r = m_objExcel.Range("C:D")
+        r = objExcel.Range("C:D")
         r.HorizontalAlignment = Microsoft.Office.Interop.Excel.Constants.xlRight
-        m_objSheet.Range("A2").Value = strHeading
+        objSheet.Range("A2").Value = strHeading
 
-        r = m_objExcel.Range("A1:A2")
+        r = objExcel.Range("A1:A2")
         r.Font.ColorIndex = 3
 
         intLine = 4
-        m_objSheet.Range("A" & intLine).Value = rsLanguage.Fields("PrintHead1").Value
-        m_objSheet.Range("B" & intLine).Value = rsLanguage.Fields("PrintHead2").Value
-        m_objSheet.Range("C" & intLine).Value = rsLanguage.Fields("PrintHead3").Value
-        m_objSheet.Range("D" & intLine).Value = rsLanguage.Fields("PrintHead4").Value
-        m_objSheet.Range("E" & intLine).Value = rsLanguage.Fields("PrintHead5").Value
+        objSheet.Range("A" & intLine).Value = rsLanguage.Fields("PrintHead1").Value
+        objSheet.Range("B" & intLine).Value = rsLanguage.Fields("PrintHead2").Value
+        objSheet.Range("C" & intLine).Value = rsLanguage.Fields("PrintHead3").Value
+        objSheet.Range("D" & intLine).Value = rsLanguage.Fields("PrintHead4").Value
+        objSheet.Range("E" & intLine).Value = rsLanguage.Fields("PrintHead5").Value
 
-        r = m_objExcel.Range("A" & intLine & ":" & "E" & intLine)
+        r = objExcel.Range("A" & intLine & ":" & "E" & intLine)
         r.Borders.Weight = Microsoft.Office.Interop.Excel.XlBorderWeight.xlThin
 
         r.Font.Bold = True
@@ -48,12 +48,12 @@ Partial Public Class frmPrintParty
         ' It is left at EOF.
         While rsPartyBeverage.EOF = False
 
-            m_objSheet.Range("A" & intLine).Value = rsPartyBeverage.Fields("BeverageItem").Value
-            m_objSheet.Range("B" & intLine).Value = rsPartyBeverage.Fields("BeverageQuantity").Value
-            m_objSheet.Range("C" & intLine).Value = Format(rsPartyBeverage.Fields("BeverageItemAPrice").Value, "###,##0.00")
-            m_objSheet.Range("D" & intLine).Value = Format(rsPartyBeverage.Fields("BeverageItemSumPrice").Value, "###,##0.00")
+            objSheet.Range("A" & intLine).Value = rsPartyBeverage.Fields("BeverageItem").Value
+            objSheet.Range("B" & intLine).Value = rsPartyBeverage.Fields("BeverageQuantity").Value
+            objSheet.Range("C" & intLine).Value = Format(rsPartyBeverage.Fields("BeverageItemAPrice").Value, "###,##0.00")
+            objSheet.Range("D" & intLine).Value = Format(rsPartyBeverage.Fields("BeverageItemSumPrice").Value, "###,##0.00")
             ' Appending "" writes a null notes field as empty text.
-            m_objSheet.Range("E" & intLine).Value = rsPartyBeverage.Fields("BeverageNotes").Value & ""
+            objSheet.Range("E" & intLine).Value = rsPartyBeverage.Fields("BeverageNotes").Value & ""
 
             ' The total adds the raw field values, not the formatted strings.
             singlesum = singlesum + rsPartyBeverage.Fields("BeverageItemSumPrice").Value
@@ -68,21 +68,21 @@ Partial Public Class frmPrintParty
         ' total goes in row 10.
         intLine = intLine + 2
 
-        m_objSheet.Range("A" & intLine).Value = rsLanguage.Fields("PrintHeadSum").Value
-        m_objSheet.Range("D" & intLine).Value = Format(singlesum, "###,##0.00")
-        r = m_objExcel.Range("D" & intLine)
+        objSheet.Range("A" & intLine).Value = rsLanguage.Fields("PrintHeadSum").Value
+        objSheet.Range("D" & intLine).Value = Format(singlesum, "###,##0.00")
+        r = objExcel.Range("D" & intLine)
         r.Font.Bold = True
 
-        r = m_objSheet.Range("A4", "E" & intLine)
+        r = objSheet.Range("A4", "E" & intLine)
         r.EntireColumn.AutoFit()
 
-        m_objSheet.Range("A1").Value = GroupBox4.Text
+        objSheet.Range("A1").Value = GroupBox4.Text
 
         ' Excel stays open and visible for the user, and the workbook is not saved here.
-        m_objExcel.Application.Visible = True
-        m_objExcel = Nothing
-        m_objWB = Nothing
-        m_objSheet = Nothing
+        objExcel.Application.Visible = True
+        objExcel = Nothing
+        objWB = Nothing
+        objSheet = Nothing
 
     End Sub
 

@@ -15,7 +15,7 @@ Partial Public Class frmPrintParty
         Dim objExcelFile As Object
         Dim objExcelSheet As Object
         Dim objExcel As Object
-        Dim ExcelWorksheets As Excel.Range
+        Dim objRange As Excel.Range
 
         ' Late binding starts a new Excel instance, and the new workbook is the active one.
         objExcel = CreateObject("Excel.Application")
@@ -27,15 +27,15 @@ Partial Public Class frmPrintParty
 
         ' Application.Range acts on the active sheet, which is the sheet just added: labels align
         ' right and values align left.
-        ExcelWorksheets = objExcel.Range("A:A")
-        ExcelWorksheets.HorizontalAlignment = Excel.Constants.xlRight
-        ExcelWorksheets = objExcel.Range("B:B")
-        ExcelWorksheets.HorizontalAlignment = Excel.Constants.xlLeft
+        objRange = objExcel.Range("A:A")
+        objRange.HorizontalAlignment = Excel.Constants.xlRight
+        objRange = objExcel.Range("B:B")
+        objRange.HorizontalAlignment = Excel.Constants.xlLeft
 
         objExcelSheet.Range("A2").Value = strHeading
-        ExcelWorksheets = objExcel.Range("A1:A2")
+        objRange = objExcel.Range("A1:A2")
         ' Colour index 3 is red in Excel's default palette.
-        ExcelWorksheets.Font.ColorIndex = 3
+        objRange.Font.ColorIndex = 3
 
         ' Row 3 stays blank between the heading and the details. Each location's twelve label and
         ' value pairs then follow from row 4.
@@ -97,8 +97,8 @@ Partial Public Class frmPrintParty
         rsPartyLocation.MoveNext()
         Loop
 
-        ExcelWorksheets = objExcel.Range("A4", "B" & intLine)
-        ExcelWorksheets.EntireColumn.AutoFit()
+        objRange = objExcel.Range("A4", "B" & intLine)
+        objRange.EntireColumn.AutoFit()
 
         ' Excel stays open for the user. The references below are only released, and the workbook
         ' is not closed.
