@@ -178,7 +178,7 @@ Public Class frmDrinksTips
         Me.cboLanguage1.Items.Clear()
         Me.cboLanguage2.Items.Clear()
         Dim strCountry As String
-        If Not rsCountry.State = 0 Then rsCountry.Close()
+        If Not rsCountry.State = ADODB.ObjectStateEnum.adStateClosed Then rsCountry.Close()
         strSql = "SELECT * FROM Country ORDER BY CountryLanguage;"
         ' No connection is passed here, so the connection still set from the open in
         ' frmDrinksTips_Load is used.

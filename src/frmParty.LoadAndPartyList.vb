@@ -70,7 +70,7 @@ Partial Public Class frmParty
 
         ' The recipe connection is opened by the recipe window; when that has not run yet, the
         ' recipe file of the screen language is opened here.
-        If m_ConRecipe Is Nothing OrElse m_ConRecipe.State = 0 Then
+        If m_ConRecipe Is Nothing OrElse m_ConRecipe.State = ADODB.ObjectStateEnum.adStateClosed Then
             m_ConRecipe = New ADODB.Connection
             m_ConRecipe.ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & m_Path & "\" & "Recipe_" & rsMyRec.Fields("LanguageScreen").Value & ".accdb" & ";Jet OLEDB:Database Password=" & rsMyRec.Fields("PaswordDatabase").Value & ";"
             m_ConRecipe.Open()
@@ -101,9 +101,8 @@ Partial Public Class frmParty
     ''' </summary>
     Private Function SelectPartyToDo() As Boolean
         Try
-            ' 0 is adStateClosed. Opening a recordset that is already open raises an error, so it
-            ' is closed first.
-            If rsPartyToDo.State <> 0 Then rsPartyToDo.Close()
+            ' Opening a recordset that is already open raises an error, so it is closed first.
+            If rsPartyToDo.State <> ADODB.ObjectStateEnum.adStateClosed Then rsPartyToDo.Close()
             strSql = "SELECT * FROM PartyToDo WHERE CLng(RecordID) ="
             ' The number is placed between double quotes, so the SQL compares against a quoted
             ' literal. CLng throws if SelectedItem is Nothing or not numeric, and the Catch turns
@@ -127,7 +126,7 @@ Partial Public Class frmParty
     ''' </summary>
     Private Function SelectPartyToDos() As Boolean
         Try
-            If rsPartyToDo.State <> 0 Then rsPartyToDo.Close()
+            If rsPartyToDo.State <> ADODB.ObjectStateEnum.adStateClosed Then rsPartyToDo.Close()
             strSql = "SELECT * FROM PartyToDo WHERE CLng(PartyCounter) ="
             strSql = strSql & Chr(34) & CLng(List1_1.SelectedItem) & Chr(34)
             strSql = strSql & " ORDER BY DateToDo"
@@ -145,7 +144,7 @@ Partial Public Class frmParty
     ''' </summary>
     Private Function SelectAllParties() As Boolean
         Try
-            If rsPartyHeading.State <> 0 Then rsPartyHeading.Close()
+            If rsPartyHeading.State <> ADODB.ObjectStateEnum.adStateClosed Then rsPartyHeading.Close()
             strSql = "SELECT * FROM PartyHeading"
             rsPartyHeading.Open(strSql, , ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             rsPartyHeading.MoveFirst()

@@ -156,8 +156,8 @@ Partial Public Class frmPrintParty
         Range = doc.Paragraphs.Add().Range
         ' The two extra rows hold a blank spacer and the total.
         oTable2 = Range.Tables.Add(m_wdApp.Selection.Range, rsPartyAudioVisual.RecordCount + 2, 8)
-        oTable2.Borders.OutsideLineStyle = False
-        oTable2.Borders.InsideLineStyle = False
+        oTable2.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleNone
+        oTable2.Borders.InsideLineStyle = Word.WdLineStyle.wdLineStyleNone
         intLine = 0
 
         While Not rsPartyAudioVisual.EOF

@@ -35,8 +35,8 @@ Partial Public Class frmPrintParty
             'create table
             Range = oDoc.Paragraphs.Add.Range
             oTable1 = Range.Tables.Add(.Selection.Range, 1, 6)
-            oTable1.Borders.OutsideLineStyle = 1
-            oTable1.Borders.InsideLineStyle = 1
+            oTable1.Borders.OutsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
+            oTable1.Borders.InsideLineStyle = Word.WdLineStyle.wdLineStyleSingle
             'Select heading
             oTable1.Cell(1, 1).Range.Text = rsLanguage.Fields("PrintHead1").Value
             oTable1.Cell(1, 2).Range.Text = rsLanguage.Fields("PrintSupplied").Value

@@ -25,7 +25,7 @@ Partial Public Class frmRecipe
 
             ' State 0 means closed. The recordset is reopened over all recipes so AddNew has a
             ' table to write to.
-            If rsRecipe.State = 0 Then
+            If rsRecipe.State = ObjectStateEnum.adStateClosed Then
                 strSql = "SELECT * FROM Recipe ORDER BY Name"
 
                 rsRecipe.Open(strSql, , _
@@ -172,13 +172,11 @@ Partial Public Class frmRecipe
 
         rsRecipe = Nothing
         rsRecipe = New ADODB.Recordset
-        ' Opens use 3 and 2, the numeric values of adOpenStatic and adLockPessimistic, the same
-        ' modes the SQL queries elsewhere name explicitly.
-        rsRecipe.Open("Recipe", m_ConRecipe, 3, 2)
+        rsRecipe.Open("Recipe", m_ConRecipe, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
 
         rsRecipeTypeLanguage = Nothing
         rsRecipeTypeLanguage = New ADODB.Recordset
-        rsRecipeTypeLanguage.Open("RecipeTypeLanguage", m_ConRecipe, 3, 2)
+        rsRecipeTypeLanguage.Open("RecipeTypeLanguage", m_ConRecipe, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
 
         ' Moving to the last row and back makes RecordCount report the full count. On an empty
         ' table MoveLast raises, and On Error Resume Next ignores it.
@@ -209,7 +207,7 @@ Partial Public Class frmRecipe
         m_ConRecipePic.Open()
 
         rsRecipePictures = New ADODB.Recordset
-        rsRecipePictures.Open("RecipePictures", m_ConRecipePic, 3, 2)
+        rsRecipePictures.Open("RecipePictures", m_ConRecipePic, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
         m_PicturesDatabase = True
         btnNewPic.Enabled = True
         btnDeletePic.Enabled = True
@@ -413,8 +411,8 @@ L0:
 
                 ' Reopens the pictures recordset if it was closed, using the same modes as the
                 ' language switch.
-                If rsRecipePictures.State = 0 Then
-                    rsRecipePictures.Open("RecipePictures", m_ConRecipePic, 3, 2)
+                If rsRecipePictures.State = ObjectStateEnum.adStateClosed Then
+                    rsRecipePictures.Open("RecipePictures", m_ConRecipePic, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockPessimistic)
                 End If
 
                 With rsRecipePictures
@@ -451,7 +449,7 @@ L0:
 
     Private Function ShowIngredients(ByVal lngID As Long) As Boolean
         Try
-            If rsRecipe.State <> 0 Then rsRecipe.Close()
+            If rsRecipe.State <> ObjectStateEnum.adStateClosed Then rsRecipe.Close()
 
             strSql = "SELECT * FROM Recipe WHERE CLng(RecipeCounter) ="
             ' The ID is quoted, e.g. 42 gives WHERE CLng(RecipeCounter) ="42".
@@ -476,9 +474,8 @@ L0:
         Dim strMessage As String
         Dim strTitle As String
         Dim intResponse As Object
-        ' 256 + 32 + 4 is vbDefaultButton2 + vbQuestion + vbYesNo, so a question box appears with
-        ' No as the default button.
-        i = 256 + 32 + 4
+        ' A question box appears with No as the default button.
+        i = vbDefaultButton2 + vbQuestion + vbYesNo
         strTitle = "DELETE RECORD"
         strMessage = "Do you really want to delete this Recipe ?"
         intResponse = MsgBox(strMessage, i, strTitle)
@@ -499,7 +496,7 @@ L0:
         If Len(txtAuthor.Text) = 0 Then Exit Sub
 
         Try
-            If rsRecipe.State <> 0 Then rsRecipe.Close()
+            If rsRecipe.State <> ObjectStateEnum.adStateClosed Then rsRecipe.Close()
 
             strSql = "SELECT * FROM Recipe WHERE Trim(Author) ="
             ' Embedded double quotes are doubled for the Access string literal, e.g. O"Neil
@@ -572,7 +569,7 @@ L0:
 
     Private Function SelectAllFavourites() As Boolean
         Try
-            If rsRecipe.State <> 0 Then
+            If rsRecipe.State <> ObjectStateEnum.adStateClosed Then
                 rsRecipe.Close()
             End If
 
@@ -596,7 +593,7 @@ L0:
 
     Private Function SelectTypeFavourites() As Boolean
         Try
-            If rsRecipe.State <> 0 Then rsRecipe.Close()
+            If rsRecipe.State <> ObjectStateEnum.adStateClosed Then rsRecipe.Close()
 
             strSql = "SELECT * FROM Recipe WHERE CBool(FavoriteDish) = True"
 
@@ -619,7 +616,7 @@ L0:
 
     Private Function SelectCountryFavourites() As Boolean
         Try
-            If rsRecipe.State <> 0 Then rsRecipe.Close()
+            If rsRecipe.State <> ObjectStateEnum.adStateClosed Then rsRecipe.Close()
 
             strSql = "SELECT * FROM Recipe WHERE CBool(FavoriteDish) = True"
 

@@ -92,8 +92,8 @@ Partial Public Class frmRecipe
             If Len(.FileName) = 0 Then Exit Sub
             Picture1.Image = Image.FromFile(.FileName)
             m_myStm = New ADODB.Stream
-            ' 1 is adTypeBinary, so Read returns the raw file bytes for the Picture field.
-            m_myStm.Type = 1
+            ' Binary, so Read returns the raw file bytes for the Picture field.
+            m_myStm.Type = ADODB.StreamTypeEnum.adTypeBinary
             m_myStm.Open()
             m_myStm.LoadFromFile(.FileName)
             If m_SearchForPicture = False Then
@@ -127,7 +127,7 @@ Partial Public Class frmRecipe
         Picture1.Image.Save(IO.Path.Combine(m_Path, "Text_Picture.bmp"), System.Drawing.Imaging.ImageFormat.Bmp)
 
         m_myStm = New ADODB.Stream
-        m_myStm.Type = 1
+        m_myStm.Type = ADODB.StreamTypeEnum.adTypeBinary
         m_myStm.Open()
         m_myStm.LoadFromFile(m_Path & "\Text_Picture.bmp")
 

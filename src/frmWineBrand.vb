@@ -114,9 +114,9 @@ Public Class frmWineBrand
     Private Sub frmWineBrand_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             rsWineBrand = New ADODB.Recordset
-            rsWineBrand.Open("WineBrand", mRecipe.m_ConWine, 3, 2)
+            rsWineBrand.Open("WineBrand", mRecipe.m_ConWine, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             rsLanguage = New ADODB.Recordset
-            rsLanguage.Open("frmWineBrand", mRecipe.m_ConLanguage, 3, 2)
+            rsLanguage.Open("frmWineBrand", mRecipe.m_ConLanguage, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
             Call ReadText()
 
         Catch ex As Exception

@@ -501,7 +501,7 @@ Public Class frmWineTips
                 TextBox1.Focus()
                 Exit Sub
             End If
-            If rsWineTips.State = 0 Then rsWineTips.Open("WineTips", Type.Missing, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            If rsWineTips.State = ObjectStateEnum.adStateClosed Then rsWineTips.Open("WineTips", Type.Missing, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             With rsWineTips
                 .AddNew()
                 .Fields("Language").Value = cboLanguage0.Text
