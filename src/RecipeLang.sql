@@ -189,8 +189,7 @@ INSERT INTO "frmWriteToMe" ("Language", "Form", "Help", "Label1", "btnSend") VAL
 CREATE TABLE "RecipeDatabases" ("Language" TEXT, "Form" TEXT, "Help" TEXT);
 INSERT INTO "RecipeDatabases" ("Language", "Form", "Help") VALUES ('English', 'New Recipe Database', '{\rtf1\ansi Select a language and make a new recipe database and picture database for it. The screen texts of the new language start as a copy of the English texts.\par}');
 
--- Tables of the forms added to complete the program
--- Caption tables for frmConversionTable, frmCountry and frmScreenText (helper Forms, part B).
+-- Caption tables for frmConversionTable, frmCountry and frmScreenText.
 CREATE TABLE "frmConversionTable" ("Language" TEXT, "Form" TEXT, "Label1" TEXT, "Label2" TEXT);
 INSERT INTO "frmConversionTable" ("Language", "Form", "Label1", "Label2") VALUES ('English', 'Conversion Table', 'Amount:', 'Unit:');
 
@@ -199,6 +198,6 @@ INSERT INTO "frmCountry" ("Language", "Form", "Label1", "btnOK") VALUES ('Englis
 
 CREATE TABLE "frmScreenText" ("Language" TEXT, "Form" TEXT, "Label1" TEXT, "btnSave" TEXT);
 INSERT INTO "frmScreenText" ("Language", "Form", "Label1", "btnSave") VALUES ('English', 'Edit Screen Text', 'Screen text table:', 'Save');
--- Caption table for frmCigars (helper Cigars).
+-- Caption table for frmCigars.
 CREATE TABLE "frmCigars" ("Language" TEXT, "Form" TEXT, "Help" TEXT, "Label1" TEXT, "Label2" TEXT, "Label3" TEXT, "Label4" TEXT, "Label5" TEXT, "Label6" TEXT, "Label7" TEXT, "Label8" TEXT, "Label9" TEXT, "Label10" TEXT, "Label11" TEXT, "Label12" TEXT, "Label13" TEXT, "Label14" TEXT, "Label15" TEXT, "Label16" TEXT, "Label17" TEXT, "Label18" TEXT, "Label19" TEXT, "Label20" TEXT, "Label21" TEXT, "Label22" TEXT, "Label23" TEXT, "Label24" TEXT, "Label25" TEXT, "Label26" TEXT, "Frame1" TEXT, "Frame2" TEXT, "Frame3" TEXT, "Frame4" TEXT, "cmdNew" TEXT, "cmdDelete" TEXT, "cmdTransfer" TEXT, "cmdHelp" TEXT, "cmdNewPic" TEXT, "btnPaste" TEXT, "cmdCopyPic" TEXT, "cmdDeletePic" TEXT);
 INSERT INTO "frmCigars" ("Language", "Form", "Help", "Label1", "Label2", "Label3", "Label4", "Label5", "Label6", "Label7", "Label8", "Label9", "Label10", "Label11", "Label12", "Label13", "Label14", "Label15", "Label16", "Label17", "Label18", "Label19", "Label20", "Label21", "Label22", "Label23", "Label24", "Label25", "Label26", "Frame1", "Frame2", "Frame3", "Frame4", "cmdNew", "cmdDelete", "cmdTransfer", "cmdHelp", "cmdNewPic", "btnPaste", "cmdCopyPic", "cmdDeletePic") VALUES ('English', 'Cigars', '{\rtf1\ansi Browse the cigars by language, country, brand, group and type (press the button beside a box). Pick a cigar to see and edit it; changes are saved when you pick another cigar or close the window. New adds a cigar, Delete removes it. The label picture can be loaded from a file, pasted, copied or deleted. Transfer copies cigars to another cigar database.\par}', 'Cigar Language:', 'Cigar Country:', 'Cigar Brand:', 'Cigar Group:', 'Cigar Type:', 'Language:', 'Country:', 'Brand:', 'Group:', 'Type:', 'Cigar Name:', 'Rating:', 'Ring Size:', 'Size:', 'Color:', 'Flavor:', 'Crafted:', 'Store:', 'Purchase Price:', 'Cigars in Stock:', 'Last Smoked:', 'Date in Database:', 'Store Comments:', 'Comments:', 'History:', 'History Author:', 'Cigar Options:', 'Cigars in the Database:', 'Cigar:', 'Cigar Label:', 'New', 'Delete', 'Transfer', 'Help', 'File...', 'Paste', 'Copy', 'Delete');
