@@ -62,9 +62,11 @@ Public Class frmCigarBrand
 
         On Error Resume Next
 
+        Dim intIndex As Integer = List1.SelectedIndex
         Dim response = MsgBox("Do you really want to delete this Cigar Brand ?", style, title)
 
         If response = vbYes Then
+            List1.SelectedIndex = intIndex
             ' This deletes the recordset's current row, the brand SelectBrand opened.
             rsCigarBrand.Delete()
             LoadList1()
@@ -92,6 +94,7 @@ Public Class frmCigarBrand
     Private Sub frmCigarBrand_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
         ' Errors are ignored so closing an unopened recordset cannot stop the form closing.
+        UpdateBrand()
         rsCigarBrand.Close()
         rsLanguage.Close()
     End Sub

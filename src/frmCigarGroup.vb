@@ -61,9 +61,11 @@ Public Class frmCigarGroup
     MyMessage = "Do you really want to delete this Cigar Group ?"
     MyTitle = "DELETE RECORD"
 
+    Dim intIndex As Integer = List1.SelectedIndex
     Response = MsgBox(MyMessage, MyStyle, MyTitle)
 
     If Response = MsgBoxResult.Yes Then
+      List1.SelectedIndex = intIndex
       ' After SelectGroup the recordset holds only the selected row, so the current record is that
       ' group.
       rsCigarGroup.Delete(ADODB.AffectEnum.adAffectCurrent)
@@ -91,6 +93,7 @@ Public Class frmCigarGroup
 
 	Private Sub frmCigarGroup_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
     On Error Resume Next
+    Call UpdateGroup()
     rsLanguage.Close()
     rsCigarGroup.Close()
 	End Sub

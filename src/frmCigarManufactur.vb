@@ -139,8 +139,10 @@ Public Class frmCigarManufactur
         Dim YourChoice As Integer
         With Me
             On Error Resume Next
+            Dim intIndex As Integer = .List1.SelectedIndex
             YourChoice = MsgBox("Do you really want to delete this Manufactur ?", YesNo, "DELETE RECORD")
             If YourChoice = vbYes Then
+                .List1.SelectedIndex = intIndex
                 rsCigarManufactur.Delete()
                 LoadList1()
                 ' The rebuilt list comes from whatever rsCigarManufactur holds after the delete.
@@ -306,7 +308,7 @@ Public Class frmCigarManufactur
 #End Region
 #Region "Button Copy picture"
     Private Sub btnCopyPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyPic.Click
-        My.Computer.Clipboard.SetImage(Me.Picture1.Image)
+        If Me.Picture1.Image IsNot Nothing Then My.Computer.Clipboard.SetImage(Me.Picture1.Image)
     End Sub
 #End Region
 #Region "Button Past picture"
@@ -432,30 +434,32 @@ Public Class frmCigarManufactur
 #Region "Button Connect Mail and URL"
     Private Sub btnConnectMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectMail.Click
         With Me
-            Dim myProcess As New Process()
-            Try
-                ' With an empty field nothing starts. Otherwise the text is handed to the shell,
-                ' which opens it with its associated program.
-                If Len(.TextBox5.Text) = 0 Then Exit Sub
-                myProcess.StartInfo.FileName = .TextBox5.Text
-                myProcess.Start()
-            Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Information, "")
-                Err.Clear()
-            End Try
+            Using myProcess As New Process()
+                Try
+                    ' With an empty field nothing starts. Otherwise the text is handed to the shell,
+                    ' which opens it with its associated program.
+                    If Len(.TextBox5.Text) = 0 Then Exit Sub
+                    myProcess.StartInfo.FileName = .TextBox5.Text
+                    myProcess.Start()
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Information, "")
+                    Err.Clear()
+                End Try
+            End Using
         End With
     End Sub
     Private Sub btnConnectURL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectURL.Click
         With Me
-            Dim myProcess As New Process()
-            Try
-                If Len(.TextBox6.Text) = 0 Then Exit Sub
-                myProcess.StartInfo.FileName = .TextBox6.Text
-                myProcess.Start()
-            Catch ex As Exception
-                MsgBox(ex.Message, MsgBoxStyle.Information, "")
-                Err.Clear()
-            End Try
+            Using myProcess As New Process()
+                Try
+                    If Len(.TextBox6.Text) = 0 Then Exit Sub
+                    myProcess.StartInfo.FileName = .TextBox6.Text
+                    myProcess.Start()
+                Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Information, "")
+                    Err.Clear()
+                End Try
+            End Using
         End With
     End Sub
 #End Region

@@ -98,15 +98,17 @@ Public Class frmCigarSupplier
             Return False
         End Try
     End Function
-    Private Sub frmCigarSupplier_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmCigarSupplier_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         On Error Resume Next
         LoadList1()
         List1.SelectedIndex = 0
     End Sub
     Private Sub frmCigarSupplier_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        UpdateSupplier()
         rsCigarSupplier.Close()
         rsMyRec.Close()
+        rsLanguage.Close()
     End Sub
     ''' <summary>
     ''' If any of the three recordsets fails to open, the message is shown and the form closes.
@@ -160,7 +162,7 @@ Public Class frmCigarSupplier
         If Len(TextBox1.Text) = 0 Then Exit Sub
 
         With rsCigarSupplier
-            .Fields("SupplierName").Value = CStr(TextBox1.Text)
+            .Fields("SupplierName").Value = TextBox1.Text
             .Fields("SupplierAddress").Value = TextBox2.Text
             .Fields("SupplierPhone").Value = TextBox3.Text
             .Fields("SupplierFax").Value = TextBox4.Text
@@ -191,7 +193,7 @@ Public Class frmCigarSupplier
         End If
         With rsCigarSupplier
             .AddNew()
-            .Fields("SupplierName").Value = CStr("???")
+            .Fields("SupplierName").Value = "???"
             .Update()
             .MoveLast()
         End With
@@ -206,32 +208,34 @@ Public Class frmCigarSupplier
         TextBox1.Focus()
     End Sub
     Private Sub btnConnectMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectMail.Click
-        Dim myProcess As New System.Diagnostics.Process
-        Try
-            If Len(TextBox5.Text) = 0 Then Exit Sub
+        Using myProcess As New System.Diagnostics.Process
+            Try
+                If Len(TextBox5.Text) = 0 Then Exit Sub
 
-            ' "mailto:" is added only when it is not already there, in any letter case.
-            If TextBox5.Text.StartsWith("mailto:", StringComparison.OrdinalIgnoreCase) Then
-                myProcess.StartInfo.FileName = TextBox5.Text
-            Else
-                myProcess.StartInfo.FileName = "mailto:" & TextBox5.Text
-            End If
-            myProcess.Start()
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Information)
-            Err.Clear()
-        End Try
+                ' "mailto:" is added only when it is not already there, in any letter case.
+                If TextBox5.Text.StartsWith("mailto:", StringComparison.OrdinalIgnoreCase) Then
+                    myProcess.StartInfo.FileName = TextBox5.Text
+                Else
+                    myProcess.StartInfo.FileName = "mailto:" & TextBox5.Text
+                End If
+                myProcess.Start()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information)
+                Err.Clear()
+            End Try
+        End Using
     End Sub
     Private Sub btnConnectURL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnectURL.Click
-        Dim myProcess As New System.Diagnostics.Process
-        Try
-            If Len(TextBox6.Text) = 0 Then Exit Sub
+        Using myProcess As New System.Diagnostics.Process
+            Try
+                If Len(TextBox6.Text) = 0 Then Exit Sub
 
-            myProcess.StartInfo.FileName = TextBox6.Text
-            myProcess.Start()
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Information)
-            Err.Clear()
-        End Try
+                myProcess.StartInfo.FileName = TextBox6.Text
+                myProcess.Start()
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Information)
+                Err.Clear()
+            End Try
+        End Using
     End Sub
 End Class

@@ -59,8 +59,10 @@ Public Class frmCigarType
         Title = "DELETE RECORD"   ' Define title.
         ' Display message.
         Message = "Do you really want to delete this Cigar Type ?"
+        Dim intIndex As Integer = List1.SelectedIndex
         Response = MsgBox(Message, Style, Title)
         If Response = vbYes Then    ' User wants to proceed.
+            List1.SelectedIndex = intIndex
             rsCigarType.Delete()
             LoadList1()
             List1.SelectedIndex = 0
@@ -164,6 +166,13 @@ Public Class frmCigarType
 
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         On Error Resume Next
+        If Len(TextBox1.Text) <> 0 Then
+            With rsCigarType
+                .Fields("CigarType").Value = TextBox1.Text
+                .Fields("CigarTypeNote").Value = TextBox2.Text
+                .Update()
+            End With
+        End If
         ' A State of 0 means SelectType left the recordset closed.
         If rsCigarType.State = 0 Then
             rsCigarType.Open("CigarType")
@@ -180,6 +189,7 @@ Public Class frmCigarType
         List1.Items.Add("???")
         List1_1.Items.Add(rsCigarType.Fields("RecordNo").Value)
         TextBox1.Text = "???"
+        TextBox2.Text = ""
         TextBox1.Focus()
     End Sub
 

@@ -165,9 +165,8 @@ Public Class frmImportHTMLDrinks
             .Fields("DrinkType").Value = Trim(cboType.Text)
             .Fields("DrinkGroup").Value = Trim(cboGroup.Text)
             .Fields("DrinkName").Value = Trim(txtName.Text)
-            ' Length is tested before trimming, so an author of only spaces is stored as an empty
-            ' string, not "N/A".
-            If Len(txtAuthor.Text) Then
+            ' Length is tested after trimming, so an author of only spaces is stored as "N/A".
+            If Len(Trim(txtAuthor.Text)) Then
                 .Fields("DrinkAuthor").Value = Trim(txtAuthor.Text)
             Else
                 .Fields("DrinkAuthor").Value = "N/A"
@@ -183,6 +182,7 @@ Public Class frmImportHTMLDrinks
             ' Stored as text with dots, two-digit day and month and a four-digit year, not as a
             ' date value.
             .Fields("DrinkDateInDatabase").Value = Format(Now(), "dd.MM.yyyy")
+            Err.Clear()
             If Len(txtPicturePath.Text) Then
                 m_myStm = New ADODB.Stream
                 m_myStm.Type = StreamTypeEnum.adTypeBinary
@@ -190,8 +190,14 @@ Public Class frmImportHTMLDrinks
                 m_myStm.LoadFromFile(txtPicturePath.Text)
                 ' The whole picture file is read as one byte array into the field.
                 .Fields("DrinkPicture").Value() = m_myStm.Read()
+                m_myStm.Close()
             End If
-            .Update()
+            If Err.Number = 0 Then .Update()
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Information, "")
+                .CancelUpdate()
+                Exit Sub
+            End If
         End With
         txtName.Text = ""
         txtAuthor.Text = ""

@@ -70,6 +70,7 @@ Public Class frmRatings
 
     Private Sub frmRatings_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
+        UpdateRatings()
         rsCigarRatings.Close()
         rsLanguage.Close()
     End Sub
@@ -179,6 +180,7 @@ Public Class frmRatings
         List1.Items.Add("???")
         List1_1.Items.Add(CLng(rsCigarRatings.Fields.Item("RatingID").Value))
         TextBox1.Text = "???"
+        TextBox2.Text = ""
         TextBox1.Focus()
 
     End Sub

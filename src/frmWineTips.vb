@@ -377,6 +377,7 @@ Public Class frmWineTips
     End Sub
     Private Sub btnNewCategory_Click(sender As System.Object, e As System.EventArgs) Handles btnNewCategory.Click
         On Error Resume Next
+        UpdateCategory()
         If rsWineTipsCategory.State = ObjectStateEnum.adStateClosed Then rsWineTipsCategory.Open("WineTipsCategory", m_ConWine, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         With rsWineTipsCategory
             .AddNew()
@@ -500,7 +501,7 @@ Public Class frmWineTips
                 TextBox1.Focus()
                 Exit Sub
             End If
-            If rsWineTips.State = 0 Then rsWineTips.Open("WineTips", Type.Missing, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+            If rsWineTips.State = ObjectStateEnum.adStateClosed Then rsWineTips.Open("WineTips", Type.Missing, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             With rsWineTips
                 .AddNew()
                 .Fields("Language").Value = cboLanguage0.Text
