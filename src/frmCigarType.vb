@@ -89,13 +89,7 @@ Public Class frmCigarType
     Private Sub frmCigarType_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         On Error Resume Next
 
-        If Len(TextBox1.Text) <> 0 Then
-            With rsCigarType
-                .Fields("CigarType").Value = TextBox1.Text
-                .Fields("CigarTypeNote").Value = TextBox2.Text
-                .Update()
-            End With
-        End If
+        UpdateType()
 
         rsLanguage.Close()
         rsCigarType.Close()
@@ -118,10 +112,9 @@ Public Class frmCigarType
         End Try
     End Sub
 
-    Private Sub List1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List1.SelectedIndexChanged
+    ''' <summary>Writes the shown name and note into the current row; a blank name is never saved.</summary>
+    Private Sub UpdateType()
         On Error Resume Next
-        ' The edited text is written to the current row first, because the row is replaced by the
-        ' reopen below. A blank name is never saved.
         If Len(TextBox1.Text) <> 0 Then
             With rsCigarType
                 .Fields("CigarType").Value = TextBox1.Text
@@ -129,6 +122,13 @@ Public Class frmCigarType
                 .Update()
             End With
         End If
+    End Sub
+
+    Private Sub List1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List1.SelectedIndexChanged
+        On Error Resume Next
+        ' The edited text is written to the current row first, because the row is replaced by the
+        ' reopen below. A blank name is never saved.
+        UpdateType()
 
         TextBox1.Text = ""
         TextBox2.Text = ""
@@ -166,13 +166,7 @@ Public Class frmCigarType
 
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         On Error Resume Next
-        If Len(TextBox1.Text) <> 0 Then
-            With rsCigarType
-                .Fields("CigarType").Value = TextBox1.Text
-                .Fields("CigarTypeNote").Value = TextBox2.Text
-                .Update()
-            End With
-        End If
+        UpdateType()
         ' A State of 0 means SelectType left the recordset closed.
         If rsCigarType.State = 0 Then
             rsCigarType.Open("CigarType")
