@@ -200,7 +200,7 @@ Public Class frmRecipeTypes
 
         ' Saves a pending rename of the shown type before the boxes are overwritten.
         UpdateType()
-        If Len(txtLastNumber.Text) = 0 Then txtLastNumber.Text = CStr(Val(txtLastNumber.Text))
+        If Len(txtLastNumber.Text) = 0 Then txtLastNumber.Text = "0"
 
         With rsRecipeTypeLanguage
             .AddNew()

@@ -51,7 +51,6 @@ Public Class frmWriteToMe
 
     Private Sub btnSend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend.Click
         Try
-            Dim client As SmtpClient
             Dim id As String
             Using Msg As MailMessage = New MailMessage()
 
@@ -72,8 +71,7 @@ Public Class frmWriteToMe
                 Msg.IsBodyHtml = False
                 Msg.Priority = MailPriority.Normal
 
-                client = New SmtpClient(id)
-                Using client
+                Using client As New SmtpClient(id)
                     client.Send(Msg)
                 End Using
                 MsgBox("Mail Send !", MsgBoxStyle.Information)
