@@ -401,12 +401,16 @@ Partial Public Class frmInternetLinks
     End Sub
 
     Private Sub btnNewType_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnNewType.Click
+        ' The shown type is saved first, or its edits are lost once the new type is added.
+        UpdateType()
         boolNewRecord = True
 
         txtType_0.Focus()
     End Sub
 
     Private Sub btnNewGroup_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnNewGroup.Click
+        ' The shown group is saved first, or its edits are lost once the new group is added.
+        UpdateGroup()
         boolNewRecord = True
 
         txtGroup_0.Focus()

@@ -108,19 +108,29 @@ Public Class CoreTests
                 links.txtGroup_0.Text = "Cheese"
                 links.txtGroup_1.Focus()
                 links.txtGroup_1.Text = "Ost"
+                links.btnNewGroup.Focus()
+                links.btnNewGroup.PerformClick()
+                links.txtGroup_0.Text = "Bread"
+                links.txtGroup_1.Focus()
+                links.txtGroup_1.Text = "Brod"
                 links.btnNewType.Focus()
                 links.btnNewType.PerformClick()
                 links.txtType_0.Text = "Cheese Shops"
                 links.txtType_1.Focus()
                 links.txtType_1.Text = "Ostebutikker"
+                links.btnNewType.Focus()
+                links.btnNewType.PerformClick()
+                links.txtType_0.Text = "Cheese Knives"
+                links.txtType_1.Focus()
+                links.txtType_1.Text = "Osteknive"
                 links.lstGroup.Focus()
                 links.lstGroup.SelectedIndex = links.lstGroup.Items.IndexOf("Cigars")
                 links.btnDeleteGroup.Focus()
                 links.btnDeleteGroup.PerformClick()
             End Sub)
         Run(Sub() links.Close())
-        Assert.Equal("1Food Recipes,2Wines,3Drinks,5Party,6Cheese|Ost", Sql("Main", "SELECT group_concat(GroupNumber || GroupTextEnglish) FROM InternetGroup") & "|" & Sql("Main", "SELECT GroupTextYourLanguage FROM InternetGroup WHERE GroupTextEnglish = 'Cheese'"))
-        Assert.Equal("6|Ostebutikker", Sql("Main", "SELECT GroupNumber, TypeTextYourLanguage FROM InternetType WHERE TypeTextEnglish = 'Cheese Shops'"))
+        Assert.Equal("1Food Recipes,2Wines,3Drinks,5Party,6Cheese,7Bread|Ost,Brod", Sql("Main", "SELECT group_concat(GroupNumber || GroupTextEnglish) FROM InternetGroup") & "|" & Sql("Main", "SELECT group_concat(GroupTextYourLanguage) FROM InternetGroup WHERE GroupNumber > 5"))
+        Assert.Equal("7|Ostebutikker,7|Osteknive", Sql("Main", "SELECT group_concat(GroupNumber || '|' || TypeTextYourLanguage) FROM InternetType WHERE TypeTextEnglish LIKE 'Cheese %'"))
         Assert.Equal("0", Sql("Main", "SELECT COUNT(*) FROM InternetType WHERE GroupNumber = 5"))
     End Sub
 
