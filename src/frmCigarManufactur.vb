@@ -320,7 +320,7 @@ Public Class frmCigarManufactur
                 If My.Computer.Clipboard.ContainsImage Then
                     curPicture = New Bitmap(My.Computer.Clipboard.GetImage())
                     If Not (curPicture Is Nothing) Then
-                        curPicture.Save(ms, curPicture.RawFormat)
+                        curPicture.Save(ms, Imaging.ImageFormat.Bmp)
                         Dim arrImage() As Byte = ms.ToArray()
                         With rsCigarManufactur
                             .Fields("CigarManufacturPicture").AppendChunk(arrImage)

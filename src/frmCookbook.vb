@@ -923,7 +923,7 @@ Public Class frmCookbook
                 If Not curPicture Is Nothing Then
                     ' The image is re-encoded into memStream, and those bytes, not the raw
                     ' clipboard data, are what get stored.
-                    curPicture.Save(memStream, curPicture.RawFormat)
+                    curPicture.Save(memStream, Imaging.ImageFormat.Bmp)
                     abBytes = memStream.ToArray
                     rs = rsCookbook
                     ' In ADO the first AppendChunk on a field writes over its existing data, so
@@ -953,7 +953,7 @@ Public Class frmCookbook
             If My.Computer.Clipboard.ContainsImage = True Then
                 curPicture = New Bitmap(My.Computer.Clipboard.GetImage)
                 If Not curPicture Is Nothing Then
-                    curPicture.Save(memStream, curPicture.RawFormat)
+                    curPicture.Save(memStream, Imaging.ImageFormat.Bmp)
                     abBytes = memStream.ToArray
                     rs = rsCookbook
                     rs.Fields("WatermarkPicture").AppendChunk(abBytes)

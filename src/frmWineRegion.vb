@@ -370,7 +370,7 @@ Public Class frmWineRegion
             If My.Computer.Clipboard.ContainsImage Then
                 curPicture = New Bitmap(My.Computer.Clipboard.GetImage)
                 If Not curPicture Is Nothing Then
-                    curPicture.Save(ms, curPicture.RawFormat)
+                    curPicture.Save(ms, Imaging.ImageFormat.Bmp)
                     bytes = ms.ToArray
                     With rsWineRegion
                         .Fields("RegionMap").AppendChunk(bytes)
