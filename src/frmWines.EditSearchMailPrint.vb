@@ -186,6 +186,7 @@ Partial Public Class frmWines
     End Sub
 
     Private Sub cboRegion_1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboRegion_1.Click
+        On Error Resume Next
 
         ' Winery choices are limited to the country and the region chosen in the edit combos.
         If rsWineyards.State <> ADODB.ObjectStateEnum.adStateClosed Then

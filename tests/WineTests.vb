@@ -578,6 +578,16 @@ Public Class WineTests
         Run(Sub()
                 Assert.EndsWith(": Chateau Palmer", show.Text)
                 Assert.Equal("Third growth", show.Text1.Text)
+                show.Close()
+                ' A region without wineries leaves the pick empty, and the winery stays.
+                w.cmdWinery.PerformClick()
+                w.cboCountry_1.Text = "Germany"
+                w.cboRegion_1.SelectedItem = "Mosel"
+                Clicked(w.cboRegion_1)
+                Assert.Equal("", Names(w.cboWineyard))
+                w.cboWineyard.Focus()
+                w.btnShow.Focus()
+                Assert.Equal("Chateau Palmer", w.Text4.Text)
             End Sub)
     End Sub
 End Class
