@@ -211,14 +211,15 @@ GoToExit:
 	
 	
 	''' <summary>
-	''' Order matters: UpdateWinery writes the fields back into the record still open, before
-	''' ClearWinery empties them. UpdateWinery skips saving when the name box is empty, so clearing
-	''' first would lose the edits.
+	''' Order matters: UpdateWinery and SavePictureRecord write the fields back into the records
+	''' still open, before ClearWinery empties them. Both skip saving when their name box is empty,
+	''' so clearing first would lose the edits.
 	''' </summary>
 	Private Sub List1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles List1.SelectedIndexChanged
+		On Error Resume Next
 		UpdateWinery()
-		ClearWinery()
 		SavePictureRecord()
+		ClearWinery()
 		' List1_1 holds the WineryCounter at the same index as the name in List1, and SelectWinery
 		' reads List1_1.SelectedItem, so the index must be copied over first.
 		List1_1.SelectedIndex = List1.SelectedIndex

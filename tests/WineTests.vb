@@ -477,6 +477,7 @@ Public Class WineTests
         Dim main = Start(Sub()
                              Seed()
                              Sql("Wine", "INSERT INTO Wineyards (WineryCounter, WineryCountry, WineRegion, WineRegionID, WineryName, WineryEmail, WineryInternet) VALUES (1, 'France', 'Bordeaux', 1, 'Margaux Estate', 'estate@localhost', '" & site & "');" &
+                                 "INSERT INTO WineyardPictures (WineryCounter, PictureName, PictureDescription) VALUES (1, 'Gate', 'The old gate');" &
                                  "UPDATE Wine SET WineryName = 'Margaux Estate', WineryNameID = 1, WineBottlePic = readfile('" & pic & "') WHERE WineCounter = 1")
                          End Sub)
         Dim w = OpenWines(main)
@@ -502,6 +503,10 @@ Public Class WineTests
         Assert.Equal(site, Opened())
         Assert.Equal("Paul Pontallier|Margaux Estate,Chateau Latour", Sql("Wine", "SELECT (SELECT WineryContact FROM Wineyards WHERE WineryCounter = 1), group_concat(WineryName) FROM Wineyards WHERE WineRegionID = 1"))
         Run(Sub()
+                ' A picture's new name and description are kept when another winery is chosen.
+                Assert.Equal("Gate", y.txtPic0.Text)
+                y.txtPic0.Text = "Gate house"
+                y.txtPic1.Text = "Where the tour starts"
                 y.List1.SelectedIndex = 1
                 y.btnDelete.PerformClick()
                 Assert.Equal("Margaux Estate", Names(y.List1))
@@ -513,6 +518,7 @@ Public Class WineTests
                 Assert.NotNull(w.Picture1.Image)
             End Sub)
         Assert.Equal("Margaux Estate", Sql("Wine", "SELECT group_concat(WineryName) FROM Wineyards"))
+        Assert.Equal("Gate house|Where the tour starts", Sql("Wine", "SELECT PictureName, PictureDescription FROM WineyardPictures"))
     End Sub
     <Fact>
     Public Sub WineyardsPrintThisOrAllToThePreviewAndToWord()
