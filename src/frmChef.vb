@@ -47,6 +47,7 @@ Public Class frmChef
                 .MoveNext()
             Loop
         End With
+        LoadlstChef = lstChef.Items.Count > 0
     End Function
 
     Private Sub ReadText()

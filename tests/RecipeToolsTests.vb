@@ -314,6 +314,14 @@ Public Class RecipeToolsTests
         Assert.Contains("Subject: Gordon", sent)
         Assert.Contains("Attachment: ", sent)
         Assert.Contains("Hot kitchens.", sent)
+        ' Choosing a language shows its first chef.
+        Run(Sub() main.ChefToolStripMenuItem1.PerformClick())
+        chef = Shown(Of frmChef)()
+        Run(Sub()
+                chef.cboLanguage1.SelectedItem = "Danish"
+                chef.cboLanguage1.SelectedItem = "English"
+            End Sub)
+        Assert.Equal("Gordon|Hot kitchens.", Run(Function() chef.Text1.Text & "|" & chef.Text2.Text))
     End Sub
 
     <Fact>
