@@ -105,6 +105,12 @@ Public Class frmRecipeControl
             ' An empty picture path skips the picture row entirely.
             If Len(txtPicturePath.Text) Then
                 strPath = txtPicturePath.Text
+                With System.Drawing.Image.FromFile(strPath)
+                    lngWidth = .Width
+                    lngHeight = .Height
+                    strType = New System.Drawing.ImageFormatConverter().ConvertToString(.RawFormat)
+                    .Dispose()
+                End With
                 m_myStm = New ADODB.Stream
                 m_myStm.Open()
                 m_myStm.LoadFromFile(strPath)

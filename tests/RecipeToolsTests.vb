@@ -473,10 +473,13 @@ Public Class RecipeToolsTests
                 html.cboType.SelectedItem = "Fish"
                 html.txtIngredients.Text = "salmon, cream"
                 html.txtServes.Text = "2"
+                html.txtPicturePath.Text = picture
                 html.cmdSave.PerformClick()
                 WindowsApplication1.My.MyProject.Forms.frmRecipeControl.btnWriteOver.PerformClick()
             End Sub)
         Assert.Equal("5|Fish Pie|N/A|England|Fish|3|salmon, cream|2", Sql("Recipe_English", "SELECT RecipeCounter, Name, Author, RecipeCountry, RecipeType, RecipeTypeCounter, Ingredients, Serves FROM Recipe WHERE RecipeCounter = 5"))
+        ' Its picture row has the picture's size and format.
+        Assert.Equal(PictureBytes().Length & "|8|6|Png", Sql("RecipePictures_English", "SELECT Size, Width, Height, Type FROM RecipePictures WHERE RecipeCounter = 5"))
     End Sub
 
     ' The program's start lays only the databases it ships; one made by a test goes again.
