@@ -90,7 +90,7 @@ Public Class frmRecipeTypes
         With rsRecipeTypeLanguage
             If .State <> ADODB.ObjectStateEnum.adStateClosed Then .Close()
             sqlText = "SELECT * FROM RecipeTypeLanguage ORDER BY TypeCounter"
-            .Open(sqlText, mRecipe.m_ConRecipe, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+            .Open(sqlText, mRecipe.m_ConRecipe, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
 
             ' Rows are ordered by TypeCounter, so the last row holds the highest number.
             .MoveLast()
