@@ -112,6 +112,7 @@ Public Class frmRecipeControl
                     .Dispose()
                 End With
                 m_myStm = New ADODB.Stream
+                m_myStm.Type = ADODB.StreamTypeEnum.adTypeBinary
                 m_myStm.Open()
                 m_myStm.LoadFromFile(strPath)
                 If rsRecipePictures.State = ADODB.ObjectStateEnum.adStateClosed Then
