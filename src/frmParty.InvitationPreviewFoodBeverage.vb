@@ -270,10 +270,10 @@ Partial Public Class frmParty
 			Loop
 		End With
 		txtFoodSumCost.Text = Format(sumCost, "###,##0.00")
-		' The food sum is added to the number already in txtTotCatering, so "100.00" plus a sum of
-		' 50 shows "150.00". An empty total cannot be converted, and the line is skipped under On
-		' Error Resume Next.
-		txtTotCatering.Text = Format(txtTotCatering.Text + sumCost, "###,##0.00")
+		' The catering total is the food, beverage and drinks sums, so rebuilding one list does not
+		' count it twice: food 50 with beverages 25.5 and no drinks shows "75.50". A sum box that
+		' cannot be converted skips the line under On Error Resume Next.
+		txtTotCatering.Text = Format(CDbl(txtFoodSumCost.Text) + CDbl(txtBeverageSumCost.Text) + CDbl(txtDrinksSumCost.Text), "###,##0.00")
 	End Sub
 	Private Sub cmdFoodNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFoodNew.Click
 		UpdateFood()

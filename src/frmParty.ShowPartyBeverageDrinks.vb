@@ -172,10 +172,10 @@ ErrorHandler:
         End While
         rs = Nothing
         txtBeverageSumCost.Text = Format(dblSumBeverage, "###,##0.00")
-        ' This adds to whatever txtTotCatering already holds, so the food total must be written
-        ' first. Example: 100.00 there plus beverages of 25.5 gives "125.50". A sum of 1234.5
-        ' shows as "1,234.50".
-        txtTotCatering.Text = Format(CDbl(txtTotCatering.Text) + dblSumBeverage, "###,##0.00")
+        ' The catering total is set from the food, beverage and drinks sums, not added to, so a
+        ' rebuilt list is not counted twice. Example: food 100.00 and beverages of 25.5 give
+        ' "125.50". A sum of 1234.5 shows as "1,234.50".
+        txtTotCatering.Text = Format(CDbl(txtFoodSumCost.Text) + CDbl(txtBeverageSumCost.Text) + CDbl(txtDrinksSumCost.Text), "###,##0.00")
     End Sub
 
     ''' <summary>
@@ -240,8 +240,8 @@ ErrorHandler:
         txtDrinksNotes.Text = ""
     End Sub
     ''' <summary>
-    ''' Same scheme as ShowListBeverage. The drinks sum is added to txtTotCatering after the
-    ''' beverage sum.
+    ''' Same scheme as ShowListBeverage. txtTotCatering is set to the food, beverage and drinks
+    ''' sums.
     ''' </summary>
     Private Sub ShowListDrinks()
         On Error Resume Next
@@ -260,7 +260,7 @@ ErrorHandler:
         rs = Nothing
 
         txtDrinksSumCost.Text = Format(dblSumDrink, "###,##0.00")
-        txtTotCatering.Text = Format(CDbl(txtTotCatering.Text) + dblSumDrink, "###,##0.00")
+        txtTotCatering.Text = Format(CDbl(txtFoodSumCost.Text) + CDbl(txtBeverageSumCost.Text) + CDbl(txtDrinksSumCost.Text), "###,##0.00")
     End Sub
 
     ''' <summary>
@@ -392,8 +392,7 @@ ErrorHandler:
         txtDrinksSumCost.Text = 0
 
         ' This decides which lists load. A catered party gets only the catering row. Otherwise
-        ' food, beverages and drinks load, in that order, so that their sums add up in
-        ' txtTotCatering.
+        ' food, beverages and drinks load, and txtTotCatering shows their sums.
         If rsPartyHeading.Fields("PartyCatering").Value Then
             If SelectCatering() = True Then
                 ShowCatering()
