@@ -149,7 +149,7 @@ Public Class frmTransferCigars
         strSql = "SELECT * FROM Cigars ORDER BY CigarName"
         rsCigarTo.Open((strSql), , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockPessimistic)
         rsCigarTo.MoveFirst()
-        With rsCigarFrom
+        With rsCigarTo
             .MoveFirst()
             Do While Not .EOF
                 cboDrinks1.Items.Add((.Fields("CigarName").Value))
@@ -601,13 +601,13 @@ Public Class frmTransferCigars
     End Sub
     Private Sub frmTransferRecipe_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         On Error Resume Next
-        ' boolFirst is set only after every recordset in Load has opened, and it is never cleared
-        ' here. The lists are therefore reloaded on each activation, which also clears any
-        ' selection made in them.
+        ' boolFirst is set only after every recordset in Load has opened, and it is cleared once
+        ' the lists are filled, so a later activation keeps the databases and selections chosen.
         If boolFirst = False Then Exit Sub
         LoadDatabase()
         LoadCountry()
         LoadBrand()
+        boolFirst = False
         lblDone.Visible = False
     End Sub
     Private Sub frmTransferRecipe_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing

@@ -309,6 +309,14 @@ Public Class CigarTests
         Run(Sub()
                 frm.cboLanguage0.SelectedItem = "English"
                 Assert.Equal("2", frm.txtTransfer.Text)
+            End Sub)
+        ' The user opens the cigar types and closes them again: back in the transfer window, the choices stay.
+        Dim types = OpenFromMenu(Of frmCigarType)(Function(m) m.CigarTypesToolStripMenuItem1, again:=True)
+        Run(Sub() types.Close())
+        Settle()
+        Run(Sub()
+                Assert.Equal("Cigars_Other.accdb", frm.cboDatabase1.SelectedItem)
+                Assert.Equal("English", frm.cboLanguage0.SelectedItem)
                 frm.btnStart1.PerformClick()
                 Assert.True(frm.lblDone.Visible)
             End Sub)
@@ -316,6 +324,12 @@ Public Class CigarTests
                      Other("SELECT CigarLanguage, CigarName, CigarBrand, CigarBrandID, CigarComments FROM Cigars ORDER BY CigarName"))
         Assert.Equal(colour.ToArgb(), ColourOf(Other("SELECT hex(CigarLabelPicture) FROM Cigars WHERE CigarName = 'Lancero'")))
         Assert.Equal("3", Sql("Cigars", "SELECT count(*) FROM Cigars"))
+        ' Chosen the other way round, the target list shows the cigars of the target database.
+        Run(Sub()
+                frm.cboDatabase0.SelectedItem = "Cigars_Other.accdb"
+                frm.cboDatabase1.SelectedItem = "Cigars.accdb"
+                Assert.Equal({"Especial", "Lancero", "Numero 2"}, frm.cboDrinks1.Items.Cast(Of String)())
+            End Sub)
         Assert.Empty(Messages)
     End Sub
 
