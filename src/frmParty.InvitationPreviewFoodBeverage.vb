@@ -249,6 +249,8 @@ Partial Public Class frmParty
 			Else
 				ListFood.Items.Clear()
 				ListFood_1.Items.Clear()
+				ClearFood()
+				If rsPartyFood.State <> 0 Then ShowListFood()
 			End If
 		End If
 	End Sub
