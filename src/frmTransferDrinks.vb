@@ -717,11 +717,13 @@ Public Class frmTransferDrinks
         On Error Resume Next
 
         ' boolFirst is set only after every recordset in Load has opened, so the database and
-        ' country lists are never filled after a failed load.
+        ' country lists are never filled after a failed load. It is cleared once they are filled,
+        ' so a later activation keeps the databases and selections chosen.
         If Not boolFirst Then Exit Sub
 
         Call LoadDatabase()
         Call LoadCountry()
+        boolFirst = False
 
         lblDone.Visible = False
     End Sub

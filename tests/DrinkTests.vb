@@ -428,6 +428,15 @@ Public Class DrinkTests
                     transfer.cboDatabase0.SelectedItem = "Drinks_Bar.accdb"
                     transfer.cboDatabase1.SelectedItem = "Drinks.accdb"
                     transfer.cboLanguage0.SelectedItem = "Swedish"
+                End Sub)
+            ' The user opens the drink groups and closes them again: back in the transfer window, the choices stay.
+            Run(Sub() main.DrinkGroupToolStripMenuItem.PerformClick())
+            Dim groups = Child(Of frmDrinkGroup)()
+            WaitFor(Function() Form.ActiveForm Is groups)
+            Run(Sub() groups.Close())
+            WaitFor(Function() Form.ActiveForm Is transfer)
+            Assert.Equal("Drinks_Bar.accdb|Drinks.accdb|Swedish", Run(Function() transfer.cboDatabase0.SelectedItem & "|" & transfer.cboDatabase1.SelectedItem & "|" & transfer.cboLanguage0.SelectedItem))
+            Run(Sub()
                     transfer.btnStart1.PerformClick()
                     transfer.cboGroup0.SelectedItem = "Punches"
                     transfer.btnStart5.PerformClick()
