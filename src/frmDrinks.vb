@@ -62,9 +62,7 @@ Public Class frmDrinks
             rs = rsDrinks
             Text1.Text = rs.Fields("DrinkName").Value & ""
             Text2.Text = rs.Fields("DrinkRecipe").Value & ""
-            ' Unlike the other fields, this value is not joined with "", so a null here raises.
-            ' The Catch then leaves the fields below unfilled.
-            Text3.Text = rs.Fields("DrinksServes").Value
+            Text3.Text = rs.Fields("DrinksServes").Value & ""
             Text4.Text = rs.Fields("DrinkInstruction").Value & ""
             Text5.Text = rs.Fields("DrinkAuthor").Value & ""
             Text6.Text = rs.Fields("DrinkNotes").Value & ""

@@ -85,7 +85,8 @@ Public Class DrinkTests
 
     <Fact>
     Public Sub AddEditAndDeleteADrinkWithItsPicture()
-        Dim main = Start()
+        ' Gin and Tonic has no number of servings.
+        Dim main = Start(Sub() Sql("Drinks", "UPDATE Drinks SET DrinksServes = NULL"))
         Dim drinks = OpenDrinks(main)
         Run(Sub()
                 drinks.cboGroup_0.Text = "Cocktails"
@@ -124,6 +125,8 @@ Public Class DrinkTests
         Run(Sub() drinks.cmdDelete.PerformClick())
         Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM Drinks WHERE DrinkName = 'Mojito'"))
         Assert.Equal("Gin and Tonic", Names(drinks))
+        ' Shown and left again, Gin and Tonic keeps the fields after its servings.
+        Assert.Equal("Fill a glass with ice, pour in the gin, top up with tonic water and add the lemon.|N/A|Gin|Long Drinks|England|English", Sql("Drinks", "SELECT DrinkInstruction, DrinkAuthor, DrinkType, DrinkGroup, DrinkCountry, DrinkLanguage FROM Drinks WHERE DrinkName = 'Gin and Tonic'"))
     End Sub
 
     <Fact>
