@@ -146,8 +146,8 @@ Public Class frmDrinks
     End Sub
 
     ''' <summary>
-    ''' Runs every time the form gains focus. It reloads the lookups, captions and list, and
-    ''' reselects the first drink.
+    ''' Runs every time the form gains focus. It saves the shown drink, reads the whole table
+    ''' again, reloads the lookups, captions and list, and reselects the first drink.
     ''' </summary>
     Private Sub frmDrinks_Activated( _
     ByVal sender As Object, _
@@ -155,6 +155,11 @@ Public Class frmDrinks
     Handles Me.Activated
         ' Mono activates a maximized MDI child before its Load: the activation runs again once loaded.
         If rsDrinks Is Nothing Then BeginInvoke(New EventHandler(AddressOf frmDrinks_Activated), sender, e) : Exit Sub
+        ' rsDrinks may hold only the shown drink (see SelectDrink): its edits are saved and the
+        ' whole table read again, as in frmDrinks_Load.
+        UpdateRecord()
+        If rsDrinks.State Then rsDrinks.Close()
+        rsDrinks.Open("Drinks", m_ConDrinks, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         rsDrinks.MoveLast()
         rsDrinks.MoveFirst()
         cmdStat.Text = rsDrinks.RecordCount
