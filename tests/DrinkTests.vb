@@ -85,7 +85,8 @@ Public Class DrinkTests
 
     <Fact>
     Public Sub AddEditAndDeleteADrinkWithItsPicture()
-        Dim main = Start()
+        ' Gin and Tonic has no number of servings.
+        Dim main = Start(Sub() Sql("Drinks", "UPDATE Drinks SET DrinksServes = NULL"))
         Dim drinks = OpenDrinks(main)
         Run(Sub()
                 drinks.cboGroup_0.Text = "Cocktails"
@@ -124,6 +125,8 @@ Public Class DrinkTests
         Run(Sub() drinks.cmdDelete.PerformClick())
         Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM Drinks WHERE DrinkName = 'Mojito'"))
         Assert.Equal("Gin and Tonic", Names(drinks))
+        ' Shown and left again, Gin and Tonic keeps the fields after its servings.
+        Assert.Equal("Fill a glass with ice, pour in the gin, top up with tonic water and add the lemon.|N/A|Gin|Long Drinks|England|English", Sql("Drinks", "SELECT DrinkInstruction, DrinkAuthor, DrinkType, DrinkGroup, DrinkCountry, DrinkLanguage FROM Drinks WHERE DrinkName = 'Gin and Tonic'"))
     End Sub
 
     <Fact>
@@ -428,6 +431,15 @@ Public Class DrinkTests
                     transfer.cboDatabase0.SelectedItem = "Drinks_Bar.accdb"
                     transfer.cboDatabase1.SelectedItem = "Drinks.accdb"
                     transfer.cboLanguage0.SelectedItem = "Swedish"
+                End Sub)
+            ' The user opens the drink groups and closes them again: back in the transfer window, the choices stay.
+            Run(Sub() main.DrinkGroupToolStripMenuItem.PerformClick())
+            Dim groups = Child(Of frmDrinkGroup)()
+            WaitFor(Function() Form.ActiveForm Is groups)
+            Run(Sub() groups.Close())
+            WaitFor(Function() Form.ActiveForm Is transfer)
+            Assert.Equal("Drinks_Bar.accdb|Drinks.accdb|Swedish", Run(Function() transfer.cboDatabase0.SelectedItem & "|" & transfer.cboDatabase1.SelectedItem & "|" & transfer.cboLanguage0.SelectedItem))
+            Run(Sub()
                     transfer.btnStart1.PerformClick()
                     transfer.cboGroup0.SelectedItem = "Punches"
                     transfer.btnStart5.PerformClick()
