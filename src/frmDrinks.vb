@@ -474,7 +474,7 @@ Public Class frmDrinks
     ByVal sender As Object, _
     ByVal e As System.EventArgs) _
     Handles cmdLanguage.Click
-
+        UpdateRecord()
         If SelectLanguage() Then LoadList1()
 
     End Sub

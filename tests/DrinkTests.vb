@@ -51,6 +51,13 @@ Public Class DrinkTests
                 drinks.cmdLanguage.PerformClick()
             End Sub)
         Assert.Equal("Akevitt Toddy", Names(drinks))
+        ' An edit to the shown drink is saved before the language filter or a search reloads the list.
+        Run(Sub()
+                drinks.List1.SelectedIndex = 0
+                drinks.Text6.Text = "Serve hot"
+                drinks.cmdLanguage.PerformClick()
+            End Sub)
+        Assert.Equal("Serve hot", Sql("Drinks", "SELECT DrinkNotes FROM Drinks WHERE DrinkName = 'Akevitt Toddy'"))
         Run(Sub()
                 drinks.cboLanguage_0.Text = "ALL"
                 drinks.cboCountry_0.Text = "USA"
