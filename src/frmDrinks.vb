@@ -28,7 +28,7 @@ Public Class frmDrinks
 
     Public Sub FindKeyword(ByVal No As Integer, ByVal strText As String)
         Try
-
+            UpdateRecord()
             ' Open is later called without a connection, so the recordset reuses the connection it
             ' was first opened on in frmDrinks_Load.
             If rsDrinks.State Then rsDrinks.Close()

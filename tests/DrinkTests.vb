@@ -75,12 +75,15 @@ Public Class DrinkTests
             End Sub)
         Assert.Equal("Akevitt Toddy", Names(drinks))
         Run(Sub()
+                drinks.List1.SelectedIndex = 0
+                drinks.Text6.Text = "Serve in a mug"
                 drinks.cmdSearch.PerformClick()
                 drinks.Option1.Checked = True
                 drinks.txtSearch.Text = "olive"
                 drinks.btnFindKeyword.PerformClick()
             End Sub)
         Assert.Equal("Vodka Martini", Names(drinks))
+        Assert.Equal("Serve in a mug", Sql("Drinks", "SELECT DrinkNotes FROM Drinks WHERE DrinkName = 'Akevitt Toddy'"))
         Run(Sub()
                 drinks.cmdSearch.PerformClick()
                 drinks.Option2.Checked = True
