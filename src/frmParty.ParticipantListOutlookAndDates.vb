@@ -106,6 +106,8 @@ Partial Public Class frmParty
 					.Fields("ParticipantLastName").Value = Trim(txtParticipantLastName.Text)
 
 					.Update()
+					' A failed insert lists nothing and keeps the flag set, so no other row's ID is listed.
+					If Err.Number <> 0 Then Exit Sub
 					' MoveLast comes before RecordID is read, so the ID is taken from the row
 					' positioned last after the insert.
 					.MoveLast()
