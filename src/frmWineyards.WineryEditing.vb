@@ -330,7 +330,7 @@ GoToExit:
 					List3.Items.Add(.Fields("WineName").Value)
 					' List3_1 holds the type at the same index as the name in List3; an empty type
 					' is shown as "????".
-					If .Fields("WineType").Value = "" Then
+					If .Fields("WineType").Value & "" = "" Then
 						List3_1.Items.Add("????")
 					Else
 						List3_1.Items.Add(.Fields("WineType").Value)

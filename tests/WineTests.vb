@@ -478,6 +478,7 @@ Public Class WineTests
                              Seed()
                              Sql("Wine", "INSERT INTO Wineyards (WineryCounter, WineryCountry, WineRegion, WineRegionID, WineryName, WineryEmail, WineryInternet) VALUES (1, 'France', 'Bordeaux', 1, 'Margaux Estate', 'estate@localhost', '" & site & "');" &
                                  "INSERT INTO WineyardPictures (WineryCounter, PictureName, PictureDescription) VALUES (1, 'Gate', 'The old gate');" &
+                                 "INSERT INTO Wine (WineCounter, WineName, WineRegionID, WineryName, WineType) VALUES (3, 'Alter Ego', 1, 'Margaux Estate', NULL);" &
                                  "UPDATE Wine SET WineryName = 'Margaux Estate', WineryNameID = 1, WineBottlePic = readfile('" & pic & "') WHERE WineCounter = 1")
                          End Sub)
         Dim w = OpenWines(main)
@@ -487,7 +488,8 @@ Public Class WineTests
         Run(Sub()
                 y.cboCountry.SelectedItem = "France"
                 Assert.Equal("Margaux Estate", Names(y.List1))
-                Assert.Equal("Chateau Margaux", Names(y.List3))
+                ' A wine without a type is listed with the placeholder.
+                Assert.Equal("Alter Ego,Chateau Margaux|????,Red", Names(y.List3) & "|" & Names(y.List3_1))
                 y.txtYard3.Text = "Paul Pontallier"
                 y.btnConnectInternet.PerformClick()
                 y.btnConnectMail.PerformClick()
@@ -511,7 +513,7 @@ Public Class WineTests
                 y.btnDelete.PerformClick()
                 Assert.Equal("Margaux Estate", Names(y.List1))
                 y.Tab1.SelectedTab = y.TabPage5
-                y.List3.SelectedIndex = 0
+                y.List3.SelectedIndex = 1
                 Clicked(y.List3)
                 Assert.Equal("Chateau Margaux", w.Text1.Text)
                 Assert.Equal("Dark and deep|500.00|English", w.txtWineText2.Text & "|" & w.txtWineText0.Text & "|" & Names(w.List2))
