@@ -21,7 +21,7 @@ Private Sub btnNewMap_Click(ByVal sender As System.Object, ByVal e As System.Eve
     Dim msBuffer As New System.IO.MemoryStream
 
     ' With On Error Resume Next in force, a failing step does not stop the handler, and the lines
-    ' after it still run.
+    ' after it still run; only a file that cannot be read as a picture is reported and ends it.
     On Error Resume Next
     With Cmd1
         ' Cleared first so a cancelled dialog leaves FileName empty, which the check below relies
@@ -34,7 +34,9 @@ Private Sub btnNewMap_Click(ByVal sender As System.Object, ByVal e As System.Eve
 
         If Len(.FileName) = 0 Then Exit Sub 'If there's no Filename Then Exit
 
+        Err.Clear()
         curPicture = New Bitmap(.FileName)
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Information, "") : Exit Sub
         Picture2.Image = curPicture
         mRecipe.StretchSourcePictureFromPicture(curPicture, Picture2) 'res=2
         ' RawFormat saves the bytes in the same format as the file they came from.
@@ -255,7 +257,9 @@ Private Sub btnOpen_Click(ByVal sender As System.Object, ByVal e As System.Event
 
         If Len(.FileName) = 0 Then Exit Sub 'If there's no Filename Then Exit
 
+        Err.Clear()
         curPicture = New Bitmap(.FileName)
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Information, "") : Exit Sub
         Picture1.Image = curPicture
         mRecipe.StretchSourcePictureFromPicture(curPicture, Picture1) 'res=2
         curPicture.Save(msBuffer, curPicture.RawFormat)

@@ -474,6 +474,9 @@ Public Class WineTests
         Using b As New Drawing.Bitmap(10, 20)
             b.Save(pic, Drawing.Imaging.ImageFormat.Png)
         End Using
+        ' A file of an offered type that cannot be read as a picture.
+        FileToOpen = Path.ChangeExtension(pic, ".pcx")
+        File.WriteAllText(FileToOpen, "not a picture")
         Dim main = Start(Sub()
                              Seed()
                              Sql("Wine", "INSERT INTO Wineyards (WineryCounter, WineryCountry, WineRegion, WineRegionID, WineryName, WineryEmail, WineryInternet) VALUES (1, 'France', 'Bordeaux', 1, 'Margaux Estate', 'estate@localhost', '" & site & "');" &
@@ -500,15 +503,20 @@ Public Class WineTests
                 y.txtYard0.Text = "Chateau Latour"
                 y.List1.Focus()
                 Assert.Equal("Margaux Estate,Chateau Latour", Names(y.List1))
+                ' A file that cannot be read as a picture stores nothing, as the map here and as the picture below.
+                y.Tab1.SelectedTab = y.TabPage4
+                y.btnNewMap.PerformClick()
                 y.List1.SelectedIndex = 0
             End Sub)
         Assert.Equal(site, Opened())
-        Assert.Equal("Paul Pontallier|Margaux Estate,Chateau Latour", Sql("Wine", "SELECT (SELECT WineryContact FROM Wineyards WHERE WineryCounter = 1), group_concat(WineryName) FROM Wineyards WHERE WineRegionID = 1"))
+        Assert.Equal("Paul Pontallier|Margaux Estate,Chateau Latour|0", Sql("Wine", "SELECT (SELECT WineryContact FROM Wineyards WHERE WineryCounter = 1), group_concat(WineryName), count(WineryMap) FROM Wineyards WHERE WineRegionID = 1"))
         Run(Sub()
                 ' A picture's new name and description are kept when another winery is chosen.
                 Assert.Equal("Gate", y.txtPic0.Text)
                 y.txtPic0.Text = "Gate house"
                 y.txtPic1.Text = "Where the tour starts"
+                y.Tab1.SelectedTab = y.TabPage3
+                y.btnOpen.PerformClick()
                 y.List1.SelectedIndex = 1
                 y.btnDelete.PerformClick()
                 Assert.Equal("Margaux Estate", Names(y.List1))
@@ -520,7 +528,7 @@ Public Class WineTests
                 Assert.NotNull(w.Picture1.Image)
             End Sub)
         Assert.Equal("Margaux Estate", Sql("Wine", "SELECT group_concat(WineryName) FROM Wineyards"))
-        Assert.Equal("Gate house|Where the tour starts", Sql("Wine", "SELECT PictureName, PictureDescription FROM WineyardPictures"))
+        Assert.Equal("Gate house|Where the tour starts|1", Sql("Wine", "SELECT PictureName, PictureDescription, Picture IS NULL FROM WineyardPictures"))
     End Sub
     <Fact>
     Public Sub WineyardsPrintThisOrAllToThePreviewAndToWord()
