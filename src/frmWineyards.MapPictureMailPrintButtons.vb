@@ -225,6 +225,8 @@ End Sub
 ''' </summary>
 Private Sub mPD_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles mPD.BeginPrint
     cPrint.pStartDoc()
+    ' All wineries are printed from the first each run; the preview's pass left them at the end.
+    If Not Option0.Checked And rsWineyards.RecordCount > 0 Then rsWineyards.MoveFirst()
 End Sub
 
 

@@ -536,7 +536,8 @@ Public Class WineTests
         Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
         Dim main = Start(Sub()
                              Seed()
-                             Sql("Wine", "INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName, WineryContact) VALUES ('France', 'Bordeaux', 1, 'Margaux Estate', 'Paul Pontallier'), ('Germany', 'Mosel', 2, 'Weingut Loosen', 'Ernst Loosen')")
+                             Sql("Wine", "INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName, WineryContact) VALUES ('France', 'Bordeaux', 1, 'Margaux Estate', 'Paul Pontallier'), ('Germany', 'Mosel', 2, 'Weingut Loosen', 'Ernst Loosen');" &
+                                 "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 80) INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName) SELECT 'Italy', 'Tuscany', 3, 'Tenuta ' || i FROM n")
                          End Sub)
         OpenWines(main)
         Run(Sub() main.WineyardsToolStripMenuItem.PerformClick())
@@ -557,7 +558,8 @@ Public Class WineTests
                 If Not toPrinter Then docs.Add(String.Join("|", LastDoc(office)))
             Next
         Next
-        Assert.Equal("1,1,1,1", String.Join(",", Previews.Zip(Reprints, Function(a, b) a & "," & b)))
+        ' All, longer than a page, keeps its wineries when printed from the preview.
+        Assert.Equal("2,2,1,1", String.Join(",", Previews.Zip(Reprints, Function(a, b) a & "," & b)))
         Assert.Contains("Margaux Estate" & vbTab & "France", docs(0))
         Assert.Contains("Weingut Loosen" & vbTab & "Germany", docs(0))
         Assert.Contains("Paul Pontallier", docs(1))
