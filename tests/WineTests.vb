@@ -474,10 +474,14 @@ Public Class WineTests
         Using b As New Drawing.Bitmap(10, 20)
             b.Save(pic, Drawing.Imaging.ImageFormat.Png)
         End Using
+        ' A file of an offered type that cannot be read as a picture.
+        FileToOpen = Path.ChangeExtension(pic, ".pcx")
+        File.WriteAllText(FileToOpen, "not a picture")
         Dim main = Start(Sub()
                              Seed()
                              Sql("Wine", "INSERT INTO Wineyards (WineryCounter, WineryCountry, WineRegion, WineRegionID, WineryName, WineryEmail, WineryInternet) VALUES (1, 'France', 'Bordeaux', 1, 'Margaux Estate', 'estate@localhost', '" & site & "');" &
                                  "INSERT INTO WineyardPictures (WineryCounter, PictureName, PictureDescription) VALUES (1, 'Gate', 'The old gate');" &
+                                 "INSERT INTO Wine (WineCounter, WineName, WineRegionID, WineryName, WineType) VALUES (3, 'Alter Ego', 1, 'Margaux Estate', NULL);" &
                                  "UPDATE Wine SET WineryName = 'Margaux Estate', WineryNameID = 1, WineBottlePic = readfile('" & pic & "') WHERE WineCounter = 1")
                          End Sub)
         Dim w = OpenWines(main)
@@ -487,7 +491,8 @@ Public Class WineTests
         Run(Sub()
                 y.cboCountry.SelectedItem = "France"
                 Assert.Equal("Margaux Estate", Names(y.List1))
-                Assert.Equal("Chateau Margaux", Names(y.List3))
+                ' A wine without a type is listed with the placeholder.
+                Assert.Equal("Alter Ego,Chateau Margaux|????,Red", Names(y.List3) & "|" & Names(y.List3_1))
                 y.txtYard3.Text = "Paul Pontallier"
                 y.btnConnectInternet.PerformClick()
                 y.btnConnectMail.PerformClick()
@@ -498,27 +503,32 @@ Public Class WineTests
                 y.txtYard0.Text = "Chateau Latour"
                 y.List1.Focus()
                 Assert.Equal("Margaux Estate,Chateau Latour", Names(y.List1))
+                ' A file that cannot be read as a picture stores nothing, as the map here and as the picture below.
+                y.Tab1.SelectedTab = y.TabPage4
+                y.btnNewMap.PerformClick()
                 y.List1.SelectedIndex = 0
             End Sub)
         Assert.Equal(site, Opened())
-        Assert.Equal("Paul Pontallier|Margaux Estate,Chateau Latour", Sql("Wine", "SELECT (SELECT WineryContact FROM Wineyards WHERE WineryCounter = 1), group_concat(WineryName) FROM Wineyards WHERE WineRegionID = 1"))
+        Assert.Equal("Paul Pontallier|Margaux Estate,Chateau Latour|0", Sql("Wine", "SELECT (SELECT WineryContact FROM Wineyards WHERE WineryCounter = 1), group_concat(WineryName), count(WineryMap) FROM Wineyards WHERE WineRegionID = 1"))
         Run(Sub()
                 ' A picture's new name and description are kept when another winery is chosen.
                 Assert.Equal("Gate", y.txtPic0.Text)
                 y.txtPic0.Text = "Gate house"
                 y.txtPic1.Text = "Where the tour starts"
+                y.Tab1.SelectedTab = y.TabPage3
+                y.btnOpen.PerformClick()
                 y.List1.SelectedIndex = 1
                 y.btnDelete.PerformClick()
                 Assert.Equal("Margaux Estate", Names(y.List1))
                 y.Tab1.SelectedTab = y.TabPage5
-                y.List3.SelectedIndex = 0
+                y.List3.SelectedIndex = 1
                 Clicked(y.List3)
                 Assert.Equal("Chateau Margaux", w.Text1.Text)
                 Assert.Equal("Dark and deep|500.00|English", w.txtWineText2.Text & "|" & w.txtWineText0.Text & "|" & Names(w.List2))
                 Assert.NotNull(w.Picture1.Image)
             End Sub)
         Assert.Equal("Margaux Estate", Sql("Wine", "SELECT group_concat(WineryName) FROM Wineyards"))
-        Assert.Equal("Gate house|Where the tour starts", Sql("Wine", "SELECT PictureName, PictureDescription FROM WineyardPictures"))
+        Assert.Equal("Gate house|Where the tour starts|1", Sql("Wine", "SELECT PictureName, PictureDescription, Picture IS NULL FROM WineyardPictures"))
     End Sub
     <Fact>
     Public Sub WineyardsPrintThisOrAllToThePreviewAndToWord()
@@ -526,7 +536,8 @@ Public Class WineTests
         Environment.SetEnvironmentVariable("OFFICE_STANDIN_DIR", office)
         Dim main = Start(Sub()
                              Seed()
-                             Sql("Wine", "INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName, WineryContact) VALUES ('France', 'Bordeaux', 1, 'Margaux Estate', 'Paul Pontallier'), ('Germany', 'Mosel', 2, 'Weingut Loosen', 'Ernst Loosen')")
+                             Sql("Wine", "INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName, WineryContact) VALUES ('France', 'Bordeaux', 1, 'Margaux Estate', 'Paul Pontallier'), ('Germany', 'Mosel', 2, 'Weingut Loosen', 'Ernst Loosen');" &
+                                 "WITH RECURSIVE n(i) AS (SELECT 1 UNION ALL SELECT i + 1 FROM n WHERE i < 80) INSERT INTO Wineyards (WineryCountry, WineRegion, WineRegionID, WineryName) SELECT 'Italy', 'Tuscany', 3, 'Tenuta ' || i FROM n")
                          End Sub)
         OpenWines(main)
         Run(Sub() main.WineyardsToolStripMenuItem.PerformClick())
@@ -547,7 +558,8 @@ Public Class WineTests
                 If Not toPrinter Then docs.Add(String.Join("|", LastDoc(office)))
             Next
         Next
-        Assert.Equal("1,1,1,1", String.Join(",", Previews.Zip(Reprints, Function(a, b) a & "," & b)))
+        ' All, longer than a page, keeps its wineries when printed from the preview.
+        Assert.Equal("2,2,1,1", String.Join(",", Previews.Zip(Reprints, Function(a, b) a & "," & b)))
         Assert.Contains("Margaux Estate" & vbTab & "France", docs(0))
         Assert.Contains("Weingut Loosen" & vbTab & "Germany", docs(0))
         Assert.Contains("Paul Pontallier", docs(1))
