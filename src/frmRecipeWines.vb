@@ -113,7 +113,7 @@ Public Class frmRecipeWines
 
             End With
 
-            Return True
+            Return Not rsWineText.EOF
 
         Catch
             MsgBox(Err.Description)
@@ -211,7 +211,7 @@ Public Class frmRecipeWines
 
             End With
 
-            Return True
+            Return Not rsWineText.EOF
 
         Catch
             Err.Clear()
@@ -308,6 +308,7 @@ Public Class frmRecipeWines
 
     Private Sub btnTransfer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTransfer.Click
 
+        If List1.SelectedIndex < 0 Then Exit Sub
         List2.Items.Add(Trim(List1.Items(List1.SelectedIndex)))
         List2_1.Items.Add(List1_1.SelectedItem)
         Text2.Text = Text1.Text
@@ -380,8 +381,12 @@ Public Class frmRecipeWines
 
         On Error Resume Next
 
+        SelectWines()
+        Do Until rsRecipeWines.EOF OrElse Trim(rsRecipeWines.Fields("WineName").Value) = Trim(List2.SelectedItem)
+            rsRecipeWines.MoveNext()
+        Loop
         rsRecipeWines.Delete(ADODB.AffectEnum.adAffectCurrent)
-        List2.Items.Remove(List2.SelectedIndex)
+        LoadList2()
 
     End Sub
 

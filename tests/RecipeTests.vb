@@ -250,7 +250,7 @@ Public Class RecipeTests
     <Fact>
     Public Sub AddAWineFromTheListByTypeAndDeleteOne()
         Dim f = OpenRecipes(Sub()
-                                Sql("Wine", "INSERT INTO Wine (WineCounter, WineName, WineType) VALUES (7, 'Chablis', 'White'), (8, 'Rioja', 'Red'), (9, 'Sancerre', 'White'); INSERT INTO WineText (WineCounter, WineLanguage, WineDescription) VALUES (9, 'English', 'Crisp Loire white')")
+                                Sql("Wine", "INSERT INTO Wine (WineCounter, WineName, WineType) VALUES (7, 'Chablis', 'White'), (8, 'Rioja', 'Red'), (9, 'Sancerre', 'White'); INSERT INTO WineText (WineCounter, WineLanguage, WineDescription) VALUES (9, 'English', 'Crisp Loire white'), (8, 'Danish', 'Spansk rodvin')")
                                 Sql("Recipe_English", "INSERT INTO RecipeWines (RecipeCounter, RecipeName, WineCounter, WineName) VALUES (3, 'Fish Pie', 8, 'Rioja')")
                             End Sub)
         Run(Sub()
@@ -260,6 +260,11 @@ Public Class RecipeTests
         Dim w = Child(Of frmRecipeWines)()
         Activate(w, Function() w.List2.Items.Count > 0)
         Run(Sub()
+                ' The transfer bar clicked before a wine is chosen adds nothing (the rows are checked below).
+                w.btnTransfer.PerformClick()
+                ' A wine described in another language only.
+                w.List1.SelectedItem = "Rioja"
+                Assert.Equal("Sorry, no Wine description found ! (2)", w.Text1.Text)
                 w.cboType.SelectedItem = "White"
                 Assert.Equal("Chablis,Sancerre", String.Join(",", w.List1.Items.Cast(Of Object)()))
                 w.List1.SelectedItem = "Sancerre"
@@ -273,10 +278,21 @@ Public Class RecipeTests
         Assert.StartsWith("Crisp Loire white" & vbCrLf & vbCrLf & "Price:", Run(Function() w.Text2.Text))
         Run(Sub()
                 w.List2.SelectedItem = "Rioja"
+                Assert.Equal("Sorry, no Wine description found !", w.Text2.Text)
                 w.btnDelete.PerformClick()
             End Sub)
         Assert.Equal("Sancerre", Sql("Recipe_English", "SELECT WineName FROM RecipeWines"))
         Assert.Equal("Sancerre", Run(Function() String.Join(",", w.List2.Items.Cast(Of Object)())))
+        ' A double-click deletes the clicked wine, not the one added last.
+        Run(Sub()
+                w.cboType.SelectedItem = "White"
+                w.List1.SelectedItem = "Chablis"
+                w.btnTransfer.PerformClick()
+                w.List2.SelectedItem = "Sancerre"
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(w.List2, {EventArgs.Empty})
+            End Sub)
+        Assert.Equal("Chablis", Sql("Recipe_English", "SELECT WineName FROM RecipeWines"))
+        Assert.Equal("Chablis", Run(Function() String.Join(",", w.List2.Items.Cast(Of Object)())))
     End Sub
 
     <Fact>
