@@ -28,7 +28,7 @@ Public Class frmRecipeStatistic
          Do While Not (rsRecipe.EOF)
             ' A row is written only when the trimmed country changes, so names differing only in
             ' outer spaces share a group. The first record only starts its country.
-            If (Trim((rsRecipe.Fields("RecipeCountry").Value)) <> Trim(strName)) Then
+            If iCount2 = 0 OrElse (Trim((rsRecipe.Fields("RecipeCountry").Value)) <> Trim(strName)) Then
                iCount1 = iCount1 + 1
                ' iCount2 grows on every record and becomes the sum row.
                iCount2 = iCount2 + 1
@@ -215,6 +215,7 @@ Public Class frmRecipeStatistic
    Private Sub frmRecipeStatistic_FormClosed(ByVal sender As Object, _
                                              ByVal e As System.Windows.Forms.FormClosedEventArgs) _
                                              Handles MyBase.FormClosed
+      On Error Resume Next
       rsRecipe.Close()
       rsRecipeTypeLanguage.Close()
       rsLanguage.Close()

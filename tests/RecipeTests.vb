@@ -383,6 +383,15 @@ Public Class RecipeTests
         Dim rows = Function(g As DataGridView) Run(Function() String.Join(",", g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Value & "=" & r.Cells(1).Value)))
         Assert.Equal("Soups=1,Fish=2,Sum:=3", rows(s.Grid1))
         Assert.Equal("England=2,USA=1,Sum:=3", rows(s.Grid2))
+        ' A recipe without a country is counted once.
+        Sql("Recipe_English", "INSERT INTO Recipe (RecipeTypeCounter, Name) VALUES (2, 'Toast')")
+        Run(Sub()
+                s.Close()
+                f.btnStat.PerformClick()
+            End Sub)
+        s = Child(Of frmRecipeStatistic)()
+        Activate(s, Function() s.Grid2.Rows.Count > 0)
+        Assert.Equal("=1,England=2,USA=1,Sum:=4", rows(s.Grid2))
     End Sub
 
     <Fact>
