@@ -312,6 +312,7 @@ Public Class frmChef
 
     Private Sub cboLanguage1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboLanguage1.SelectedIndexChanged
         If boolFirst Then Exit Sub
+        UpdateChef()
         If LoadlstChef() Then
             lstChef.SelectedIndex = 0
         End If
@@ -342,7 +343,7 @@ Public Class frmChef
                 .ActiveWindow.Selection.TypeParagraph()
                 .Selection.TypeText(Text:=Text2.Text)
                 ' Paste Image from Picture1
-                If Not IsDBNull(rsChef.Fields("ChefPicture").Value) Then
+                If Not rsChef.EOF AndAlso Not IsDBNull(rsChef.Fields("ChefPicture").Value) Then
                     .ActiveWindow.Selection.TypeParagraph()
                     ' The picture reaches Word through the clipboard, so the user's clipboard
                     ' contents are replaced.
@@ -432,7 +433,7 @@ Public Class frmChef
             .txtSubject.Text = Text1.Text
             If Not rsMyRec.Fields("E-MailAdress").Value = "" Then .txtFrom.Text = rsMyRec.Fields("E-MailAdress").Value
 
-            If IsDBNull(rsChef.Fields("ChefPicture").Value) Then
+            If rsChef.EOF OrElse IsDBNull(rsChef.Fields("ChefPicture").Value) Then
                 .txtAttachment.Text = ""
             Else
                 ' The file uses a fixed name in the application folder, so each mail overwrites

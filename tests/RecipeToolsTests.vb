@@ -318,10 +318,20 @@ Public Class RecipeToolsTests
         Run(Sub() main.ChefToolStripMenuItem1.PerformClick())
         chef = Shown(Of frmChef)()
         Run(Sub()
+                ' Printed and mailed before a chef is chosen: no picture is attached.
+                chef.btnPrint.PerformClick()
+                chef.btnMail.PerformClick()
+                Assert.Equal("", WindowsApplication1.My.MyProject.Forms.frmEmail.txtAttachment.Text)
                 chef.cboLanguage1.SelectedItem = "Danish"
                 chef.cboLanguage1.SelectedItem = "English"
             End Sub)
         Assert.Equal("Gordon|Hot kitchens.", Run(Function() chef.Text1.Text & "|" & chef.Text2.Text))
+        ' The shown chef's edit is kept when another language is chosen.
+        Run(Sub()
+                chef.Text2.Text = "Very hot kitchens."
+                chef.cboLanguage1.SelectedItem = "Danish"
+            End Sub)
+        Assert.Equal("Very hot kitchens.", Sql("Main", "SELECT ChefNote FROM Chef WHERE ChefName = 'Gordon'"))
     End Sub
 
     <Fact>
