@@ -230,6 +230,14 @@ Public Class RecipeToolsTests
                 End Sub)
             Assert.Equal("2|Fish Pie|England|Fish|3|cod", Sql("Recipe_French", "SELECT RecipeCounter, Name, RecipeCountry, RecipeType, RecipeTypeCounter, substr(Ingredients, 1, 3) FROM Recipe WHERE Name <> 'Quiche'"))
             Assert.Equal("2|1", Sql("RecipePictures_French", "SELECT RecipeCounter, length(Picture) > 0 FROM RecipePictures"))
+            ' Copied back, its picture is read from the French picture file.
+            Run(Sub()
+                    f.cboDatabase0.SelectedItem = "Recipe_French.accdb"
+                    f.cboDatabase1.SelectedItem = "Recipe_English.accdb"
+                    f.cboRecipe0.SelectedItem = "Fish Pie"
+                    f.btnStart4.PerformClick()
+                End Sub)
+            Assert.Equal("4|1", Sql("RecipePictures_English", "SELECT RecipeCounter, length(Picture) > 0 FROM RecipePictures WHERE RecipeCounter > 1"))
         Finally
             RemoveDatabases("French")
         End Try
