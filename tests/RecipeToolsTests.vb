@@ -230,6 +230,14 @@ Public Class RecipeToolsTests
                 End Sub)
             Assert.Equal("2|Fish Pie|England|Fish|3|cod", Sql("Recipe_French", "SELECT RecipeCounter, Name, RecipeCountry, RecipeType, RecipeTypeCounter, substr(Ingredients, 1, 3) FROM Recipe WHERE Name <> 'Quiche'"))
             Assert.Equal("2|1", Sql("RecipePictures_French", "SELECT RecipeCounter, length(Picture) > 0 FROM RecipePictures"))
+            ' Copied back, its picture is read from the French picture file.
+            Run(Sub()
+                    f.cboDatabase0.SelectedItem = "Recipe_French.accdb"
+                    f.cboDatabase1.SelectedItem = "Recipe_English.accdb"
+                    f.cboRecipe0.SelectedItem = "Fish Pie"
+                    f.btnStart4.PerformClick()
+                End Sub)
+            Assert.Equal("4|1", Sql("RecipePictures_English", "SELECT RecipeCounter, length(Picture) > 0 FROM RecipePictures WHERE RecipeCounter > 1"))
         Finally
             RemoveDatabases("French")
         End Try
@@ -318,10 +326,20 @@ Public Class RecipeToolsTests
         Run(Sub() main.ChefToolStripMenuItem1.PerformClick())
         chef = Shown(Of frmChef)()
         Run(Sub()
+                ' Printed and mailed before a chef is chosen: no picture is attached.
+                chef.btnPrint.PerformClick()
+                chef.btnMail.PerformClick()
+                Assert.Equal("", WindowsApplication1.My.MyProject.Forms.frmEmail.txtAttachment.Text)
                 chef.cboLanguage1.SelectedItem = "Danish"
                 chef.cboLanguage1.SelectedItem = "English"
             End Sub)
         Assert.Equal("Gordon|Hot kitchens.", Run(Function() chef.Text1.Text & "|" & chef.Text2.Text))
+        ' The shown chef's edit is kept when another language is chosen.
+        Run(Sub()
+                chef.Text2.Text = "Very hot kitchens."
+                chef.cboLanguage1.SelectedItem = "Danish"
+            End Sub)
+        Assert.Equal("Very hot kitchens.", Sql("Main", "SELECT ChefNote FROM Chef WHERE ChefName = 'Gordon'"))
     End Sub
 
     <Fact>
