@@ -35,7 +35,8 @@ Public Class frmChef
         With rsChef
             If .State Then .Close()
             .Open("SELECT * FROM Chef ORDER BY ChefName", m_ConMain, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-            .MoveFirst()
+            ' An empty table leaves both lists empty instead of calling MoveFirst on no rows.
+            If Not .EOF Then .MoveFirst()
             Do While Not .EOF
                 ' Both sides are trimmed so padded database values still match the combo text.
                 If Trim(.Fields("Language").Value) = Trim(cboLanguage1.Text) Then

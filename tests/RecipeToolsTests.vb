@@ -340,6 +340,15 @@ Public Class RecipeToolsTests
                 chef.cboLanguage1.SelectedItem = "Danish"
             End Sub)
         Assert.Equal("Very hot kitchens.", Sql("Main", "SELECT ChefNote FROM Chef WHERE ChefName = 'Gordon'"))
+        ' With every chef deleted, another language lists no chefs.
+        Run(Sub()
+                chef.cboLanguage1.SelectedItem = "English"
+                chef.btnDelete.PerformClick()
+                chef.btnDelete.PerformClick()
+                chef.cboLanguage1.SelectedItem = "Danish"
+            End Sub)
+        Assert.Equal("0", Sql("Main", "SELECT count(*) FROM Chef"))
+        Assert.Equal(0, Run(Function() chef.lstChef.Items.Count))
     End Sub
 
     <Fact>
