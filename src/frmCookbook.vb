@@ -265,10 +265,10 @@ Public Class frmCookbook
                 PrintLine(1, "<br><b>" & rsLanguage2.Fields("Label5").Value & "</b>  " & Trim(rs.Fields("Author").Value & ""))
                 PrintLine(1, "<br><b>" & rsLanguage2.Fields("Label2").Value & "</b>  " & rs.Fields("RecipeType").Value & "")
                 PrintLine(1, "<br><b>" & rsLanguage2.Fields("Label7").Value & "</b>  " & rs.Fields("Serves").Value)
-                str = Trim(rs.Fields("Ingredients").Value)
+                str = Trim(rs.Fields("Ingredients").Value & "")
                 str = Replace(str, vbCrLf, "<br>")
                 PrintLine(1, "<br><br><i><b>" & rsLanguage2.Fields("Label6").Value & "</b></i><br>" & str)
-                str = Trim(rs.Fields("Instructions").Value)
+                str = Trim(rs.Fields("Instructions").Value & "")
                 str = Replace(str, vbCrLf, "<br>")
                 PrintLine(1, "<br><br><i><b>" & rsLanguage2.Fields("Label9").Value & "</b></i><br>" & str)
                 ' A Null Notes field leaves out the notes heading as well.
@@ -595,7 +595,8 @@ Public Class frmCookbook
         rsRecipe.Open(strSql, ,
                  ADODB.CursorTypeEnum.adOpenDynamic,
                  ADODB.LockTypeEnum.adLockOptimistic)
-        rsRecipe.MoveFirst()
+        ' An empty table is left at EOF, which btnPrint_Click reports.
+        If Not rsRecipe.EOF Then rsRecipe.MoveFirst()
     End Sub
     Private Function SelectCountry() As Boolean
         Try
@@ -644,6 +645,11 @@ Public Class frmCookbook
             ' three outputs walk rsRecipe. Me.Close at the end raises FormClosing, which saves the
             ' current choices.
             SelectAll()
+            If rsRecipe.EOF Then
+                Beep()
+                MsgBox("Can'nt find any Recipes!")
+                Exit Sub
+            End If
         ElseIf Option1_1.Checked = True Then
             If SelectType() = False Then
                 Beep()

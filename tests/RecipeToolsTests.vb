@@ -397,7 +397,8 @@ Public Class RecipeToolsTests
 
     <Fact>
     Public Sub ACookbookOfARecipeTypeIsWrittenAsHtmlPagesWithTheStoredSettings()
-        Dim main = OpenRecipes(Sub() Sql("Recipe_English", "UPDATE Cookbook SET FontNameFront = 'Lato', FontNameIn = 'URW Gothic'"))
+        ' Sole Meuniere has no instructions.
+        Dim main = OpenRecipes(Sub() Sql("Recipe_English", "UPDATE Cookbook SET FontNameFront = 'Lato', FontNameIn = 'URW Gothic'; UPDATE Recipe SET Instructions = NULL WHERE Name = 'Sole Meuniere'"))
         Run(Sub() main.CookbookStripMenuItem1.PerformClick())
         Dim book = Shown(Of frmCookbook)()
         Run(Sub()
@@ -416,6 +417,16 @@ Public Class RecipeToolsTests
         Assert.DoesNotContain("Lasagne", index)
         Assert.Contains("cod<br>potatoes<br>milk", File.ReadAllText(Path.Combine(Folder, "Fish_Pie.html")))
         Assert.Equal("0|0|1|Lato|URW Gothic", Sql("Recipe_English", "SELECT UseDefault, UseWord, UseHTML, FontNameFront, FontNameIn FROM Cookbook"))
+        Assert.StartsWith("WindowsApplication1: Printing complete, see ", Messages.Single())
+        ' With no recipes at all, printing all of them says so.
+        main = OpenRecipes(Sub() Sql("Recipe_English", "DELETE FROM Recipe"))
+        Run(Sub() main.CookbookStripMenuItem1.PerformClick())
+        book = Shown(Of frmCookbook)()
+        Run(Sub()
+                book.Option1_0.PerformClick()
+                book.btnPrint.PerformClick()
+            End Sub)
+        Assert.Equal("WindowsApplication1: Can'nt find any Recipes!", Messages.Single())
     End Sub
 
     <Fact>
