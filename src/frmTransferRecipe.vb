@@ -401,10 +401,10 @@ Public Class frmTransferRecipe
             .AddNew()
             .Fields("RecipeLanguage").Value = rsRecipeFrom.Fields("RecipeLanguage").Value & ""
             .Fields("RecipeCountry").Value = rsRecipeFrom.Fields("RecipeCountry").Value & ""
-            ' Unlike WriteRecipe, the type name is the one chosen in cboType1, while
-            ' RecipeTypeCounter is still taken from the source record.
+            ' Unlike WriteRecipe, the type is the one chosen in cboType1: its name, and the
+            ' TypeCounter of the row WriteType wrote for it in the target file.
             .Fields("RecipeType").Value = sType
-            .Fields("RecipeTypeCounter").Value = CLng(rsRecipeFrom.Fields("RecipeTypeCounter").Value)
+            .Fields("RecipeTypeCounter").Value = CLng(rsTempType.Fields("TypeCounter").Value)
             .Fields("Name").Value = rsRecipeFrom.Fields("Name").Value
             .Fields("Author").Value = rsRecipeFrom.Fields("Author").Value & ""
             .Fields("Ingredients").Value = rsRecipeFrom.Fields("Ingredients").Value & ""
@@ -444,6 +444,9 @@ Public Class frmTransferRecipe
         ' Both the source and the target type must be chosen. Otherwise it beeps, focuses the
         ' empty box (source first) and copies nothing.
         If (Not Len(Me.cboType0.Text) = 0) And (Not Len(Me.cboType1.Text) = 0) Then
+            ' The target type row is written once, before the copies, so that they take its
+            ' TypeCounter. No check is made for an existing row with the same TypeName.
+            WriteDatabaseType(Me.cboType1.Text)
             SelectType()
             With rsRecipeFrom
                 .MoveFirst()
@@ -462,9 +465,6 @@ Public Class frmTransferRecipe
             End If
             Exit Sub
         End If
-        ' This runs once per copy, after the loop. No check is made here for an existing row with
-        ' the same TypeName.
-        WriteDatabaseType(Me.cboType1.Text)
     End Sub
 
     Private Sub btnStart1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart1.Click

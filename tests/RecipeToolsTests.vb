@@ -238,6 +238,16 @@ Public Class RecipeToolsTests
                     f.btnStart4.PerformClick()
                 End Sub)
             Assert.Equal("4|1", Sql("RecipePictures_English", "SELECT RecipeCounter, length(Picture) > 0 FROM RecipePictures WHERE RecipeCounter > 1"))
+            ' Copied by type under a new type name, the recipes (Fish Pie is now twice in English) are
+            ' filed under that new type.
+            Run(Sub()
+                    f.cboDatabase0.SelectedItem = "Recipe_English.accdb"
+                    f.cboDatabase1.SelectedItem = "Recipe_French.accdb"
+                    f.cboType0.SelectedItem = "Fish"
+                    f.cboType1.Text = "Poisson"
+                    f.btnStart3.PerformClick()
+                End Sub)
+            Assert.Equal("Fish Pie|Poisson" & vbLf & "Fish Pie|Poisson" & vbLf & "Sole Meuniere|Poisson", Sql("Recipe_French", "SELECT Name, TypeName FROM Recipe JOIN RecipeTypeLanguage ON TypeCounter = RecipeTypeCounter WHERE RecipeType = 'Poisson' ORDER BY Name"))
         Finally
             RemoveDatabases("French")
         End Try
