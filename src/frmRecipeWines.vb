@@ -5,6 +5,7 @@ Public Class frmRecipeWines
     Dim rsWineText As ADODB.Recordset
     Dim rsWineType As ADODB.Recordset
     Dim rsLanguage As ADODB.Recordset
+    Dim strRecipeShown As String 'language and ID of the recipe whose wines are listed
 
     Private Sub LoadCombo()
 
@@ -72,12 +73,15 @@ Public Class frmRecipeWines
 
         On Error Resume Next
 
+        ' The lists are loaded again only for another recipe, so a message box or a switch of
+        ' windows keeps the user's choices.
+        If strRecipeShown = txtRecipeLanguage.Text & "|" & txtRecipeID.Text Then Exit Sub
+        strRecipeShown = txtRecipeLanguage.Text & "|" & txtRecipeID.Text
+
         Call LoadCombo()
         ' Items.Clear left the index at -1, so setting 0 raises cboType_SelectedIndexChanged,
         ' which fills the wine list for the first type.
         cboType.SelectedIndex = 0
-
-        Me.Text = Me.Text & " " & txtRecipeName.Text
 
         If SelectWines() Then
             Call LoadList2()
@@ -85,6 +89,8 @@ Public Class frmRecipeWines
         End If
 
         Call ReadText()
+        ' ReadText sets the caption, so the recipe name is added after it.
+        Me.Text = Me.Text & " " & txtRecipeName.Text
 
     End Sub
 

@@ -273,6 +273,11 @@ Public Class RecipeTests
                 w.btnTransfer.PerformClick()
             End Sub)
         Assert.Equal("3|Fish Pie|8|Rioja" & vbLf & "3|Fish Pie|9|Sancerre", Sql("Recipe_English", "SELECT * FROM RecipeWines ORDER BY WineCounter"))
+        ' Back from the recipe window, the window keeps the chosen type and names the recipe once.
+        Run(Sub() f.Activate())
+        Run(Sub() w.Activate())
+        Idle()
+        Assert.Equal("White|1", Run(Function() w.cboType.Text & "|" & (Split(w.Text, " Fish Pie").Length - 1)))
         ' The linked wine clicked in the recommended list shows its description and price.
         Run(Sub() w.List2.SelectedItem = "Sancerre")
         Assert.StartsWith("Crisp Loire white" & vbCrLf & vbCrLf & "Price:", Run(Function() w.Text2.Text))
