@@ -378,6 +378,7 @@ Partial Public Class frmInternetLinks
 
     Private Sub cboType_0_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboType_0.Click
         List1.Items.Clear()
+        List1_1.Items.Clear()
         If SelectLinks() Then
             LoadList1()
             ' Index 0 is selected only after SelectLinks succeeded, which needs at least one

@@ -40,6 +40,19 @@ Public Class CoreTests
         Assert.Equal("Matprat", names())
         Run(Sub() links.btnFavourites.PerformClick())
         Assert.Equal("BBC Food", names())
+        ' Another group's type without links is picked with the mouse (the combo's click, then the
+        ' choice); a link added there is shown and edited under its own ID.
+        Run(Sub()
+                links.cboGroup_0.SelectedIndex = links.cboGroup_0.Items.IndexOf("Wines")
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(links.cboType_0, {EventArgs.Empty})
+                links.cboType_0.SelectedIndex = links.cboType_0.Items.IndexOf("Wineyards")
+                links.btnNew.PerformClick()
+                links.Text1_0.Text = "Wine Club"
+                links.Text1_2.Focus()
+                links.Text1_2.Text = "Monthly"
+            End Sub)
+        Run(Sub() links.Close())
+        Assert.Equal("Wine Club|Monthly", Sql("Main", "SELECT LinkName, LinkNote FROM InternetLinks WHERE LinkNote = 'Monthly'"))
         Assert.Empty(Messages)
     End Sub
 
