@@ -74,6 +74,7 @@ Partial Public Class frmInternetLinks
     Private Sub SiteConnect()
         Try
             Dim objApp As System.Diagnostics.Process
+            Dim intPosition As Integer
 
             With rsInternetLinks
                 ' The last-used stamp is saved before anything opens. If Update throws, the catch
@@ -84,12 +85,13 @@ Partial Public Class frmInternetLinks
 
             ' When ShowWebInOwnBrowser is set, the built-in browser's address list is filled from
             ' every link in rsInternetLinks, blank hyperlinks skipped. Afterwards the recordset
-            ' sits at EOF, so later field writes need it repositioned first.
+            ' is put back on the link, so later edits are still saved to it.
             If rsMyRec.Fields("ShowWebInOwnBrowser").Value Then
                 'open in Internet Browser
                 frmWeb.cboURL.Text = Text1_1.Text
 
                 With rsInternetLinks
+                    intPosition = .AbsolutePosition
                     .MoveFirst()
                     Do While Not .EOF
                         If .Fields("LinkHyper").Value <> "" Then
@@ -98,6 +100,7 @@ Partial Public Class frmInternetLinks
 
                         .MoveNext()
                     Loop
+                    .AbsolutePosition = intPosition
                 End With
 
                 frmWeb.Show()

@@ -101,8 +101,11 @@ Public Class CoreTests
                 Dim web = Child(Of frmWeb)()
                 Assert.Equal("http://food.example/bbc", web.cboURL.Text)
                 Assert.Contains("http://food.example/bbc", web.cboURL.Items.Cast(Of String)())
+                ' The link stays the current row: a note typed after opening it is kept.
+                links.Text1_2.Text = "Good soups"
+                links.List1.SelectedIndex = links.List1.Items.IndexOf("Matprat")
             End Sub)
-        Assert.Equal("1", Sql("Main", "SELECT LinkLastUsed IS NOT NULL FROM InternetLinks WHERE LinkName = 'BBC Food'"))
+        Assert.Equal("1|Good soups", Sql("Main", "SELECT LinkLastUsed IS NOT NULL, LinkNote FROM InternetLinks WHERE LinkName = 'BBC Food'"))
         Assert.Empty(Messages)
     End Sub
 
