@@ -418,6 +418,8 @@ Partial Public Class frmParty
 				.Fields("PartyCounter").Value = CLng(List1_1.SelectedItem)
 				.Fields("DateToDo").Value = txtDateToDo.Text
 				.Update()
+				' A failed insert lists nothing and keeps the flag set, so no other row's ID is listed.
+				If Err.Number <> 0 Then Exit Sub
 				.MoveLast()
 
 				ListToDo.Items.Add(txtDateToDo.Text)
