@@ -123,6 +123,7 @@ Partial Public Class frmInternetLinks
         cboType_0.Items.Clear()
         cboType_1.Items.Clear()
         List1.Items.Clear()
+        List1_1.Items.Clear()
         lstType0.Items.Clear()
         lstType1.Items.Clear()
 

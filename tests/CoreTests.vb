@@ -53,6 +53,21 @@ Public Class CoreTests
             End Sub)
         Run(Sub() links.Close())
         Assert.Equal("Wine Club|Monthly", Sql("Main", "SELECT LinkName, LinkNote FROM InternetLinks WHERE LinkNote = 'Monthly'"))
+        ' The same with the keys, which raise no click: the group's types are listed afresh.
+        Run(Sub() main.InternetToolStripButton.PerformClick())
+        links = Shown(Of frmInternetLinks)()
+        Run(Sub()
+                links.cboGroup_0.SelectedIndex = 0
+                links.cboType_0.SelectedIndex = links.cboType_0.Items.IndexOf("Recipes")
+                links.cboGroup_0.SelectedIndex = links.cboGroup_0.Items.IndexOf("Drinks")
+                links.cboType_0.SelectedIndex = links.cboType_0.Items.IndexOf("Drink Recipes")
+                links.btnNew.PerformClick()
+                links.Text1_0.Text = "Cocktail Club"
+                links.Text1_2.Focus()
+                links.Text1_2.Text = "Weekly"
+            End Sub)
+        Run(Sub() links.Close())
+        Assert.Equal("Cocktail Club|Weekly", Sql("Main", "SELECT LinkName, LinkNote FROM InternetLinks WHERE LinkNote = 'Weekly'"))
         Assert.Empty(Messages)
     End Sub
 
