@@ -32,7 +32,7 @@ Public Class frmDrinksTips
         List2_1.Items.Clear()
         SelectCategory2()
         With rsDrinksTipsCategory2
-            .MoveFirst()
+            If Not .EOF Then .MoveFirst()
             Do While Not .EOF
                 If Trim$(cboLanguage2.Text) = Trim$(.Fields("Language").Value) Then
                     List2.Items.Add((.Fields("CategoryText").Value))

@@ -349,6 +349,14 @@ Public Class DrinkTests
                 tips.cmdDeleteCat.PerformClick()
             End Sub)
         Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinksTipsCategory WHERE CategoryText = 'Garnish'"))
+        ' With the last category deleted, the window stays with empty lists.
+        Run(Sub()
+                For i = 1 To 3
+                    tips.cmdDeleteCat.PerformClick()
+                Next
+                Assert.Empty(tips.List2.Items)
+            End Sub)
+        Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinksTipsCategory"))
     End Sub
 
     <Fact>
