@@ -151,6 +151,7 @@ Public Class frmPrintDrinks
         ' file named .html.
         strFileName = My.Application.Info.DirectoryPath & "\" & Trim(rsDrinks!DrinkName.Value & "") & ".html"
         FileOpen(1, strFileName, OpenMode.Output)
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Information, "") : Exit Sub
 
         PrintLine(1, "<html>")
         PrintLine(1, "<head>")
@@ -202,6 +203,7 @@ Public Class frmPrintDrinks
         ' File number 1 is used for the whole file and released by FileClose. Each run overwrites
         ' this fixed file name.
         FileOpen(1, strFileName, OpenMode.Output)
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Information, "") : Exit Sub
 
         PrintLine(1, "<html>")
         PrintLine(1, "<head>")

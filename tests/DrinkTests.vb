@@ -172,6 +172,7 @@ Public Class DrinkTests
         Dim colours = {NewColour(), NewColour(), NewColour()}
         Dim main = Start(Sub()
                              AddDrinks()
+                             Sql("Drinks", "INSERT INTO Drinks (DrinkName, DrinkType, DrinkGroup, DrinkLanguage) VALUES ('Zombie/Rum', 'Rum', 'Cocktails', 'English')")
                              Sql("Drinks", "UPDATE Drinks SET DrinkPicture = CASE DrinkName WHEN 'Gin and Tonic' THEN X'" & ColourHex(colours(0)) & "' WHEN 'Akevitt Toddy' THEN X'" & ColourHex(colours(1)) & "' ELSE X'" & ColourHex(colours(2)) & "' END")
                          End Sub)
         Dim drinks = OpenDrinks(main)
@@ -233,6 +234,16 @@ Public Class DrinkTests
             End Sub)
         Assert.Contains("[picture: ", Written(office, "Vodka Martini"))
         Assert.Equal(colours(2).ToArgb(), ColourOf(File.ReadAllBytes(Path.Combine(Folder, "TempPicture.bmp"))))
+        ' A drink whose name cannot be a file name, to HTML: the error is shown, not "Printing complete".
+        Run(Sub()
+                drinks.List1.SelectedItem = "Zombie/Rum"
+                drinks.cmdPrint.PerformClick()
+                print.Option3.Checked = True
+                print.Option2_2.Checked = True
+                print.btnPrint.PerformClick()
+            End Sub)
+        Assert.Contains("Zombie/Rum.html", Messages.Last())
+        Assert.DoesNotContain("Printing complete", Messages.Last())
     End Sub
 
     Private Shared Function Rows(grid As DataGridView) As String
