@@ -326,7 +326,8 @@ Public Class frmCigarTips
 
     Private Sub frmCigarTips_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         On Error Resume Next
-        ' Pending category edits are written before the recordsets are closed.
+        ' Pending tip and category edits are written before the recordsets are closed.
+        UpdateTip()
         UpdateCategory()
         rsCigarTips.Close()
         rsCigarTipsCategory.Close()

@@ -243,6 +243,12 @@ Public Class CigarTests
                 frm.List1.SelectedIndex = 0
             End Sub)
         Assert.Equal("Norwegian|1|Oppbevaring", Sql("Cigars", "SELECT Language, CategoryNo, CategoryText FROM CigarTips WHERE TipsName = 'Fukt'"))
+        ' A tip text edited just before Close is kept.
+        Run(Sub()
+                frm.TextBox3.Text = "Keep it damp"
+                frm.Close()
+            End Sub)
+        Assert.Equal("Keep it damp", Sql("Cigars", "SELECT TipsText FROM CigarTips WHERE TipsName = 'Fukt'"))
     End Sub
 
     <Fact>
