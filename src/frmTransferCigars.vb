@@ -415,6 +415,7 @@ Public Class frmTransferCigars
             End With
             Return True
         Catch
+            rsCigarTo.CancelUpdate()
             MsgBox(Err.Description)
             Err.Clear()
             Return False

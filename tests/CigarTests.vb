@@ -344,8 +344,9 @@ Public Class CigarTests
     <InlineData("Group")>
     <InlineData("Brand")>
     Public Sub EveryCigarOfTheChosenTypeGroupOrBrandIsTransferred(choice As String)
+        ' Petit Corona has no brand number: its copy fails and leaves no half row before the cigars after it.
         Dim frm = OpenTransfer(Sub() Sql("Cigars", "INSERT INTO Cigars (CigarLanguage, CigarName, CigarType, CigarTypeID, CigarGroup, CigarGroupID, CigarBrand, CigarBrandID) VALUES " &
-                                                   "('English', 'Lancero', 'Robusto', 3, 'Hand-made', 1, 'Cohiba', 1), ('English', 'Especial', 'Robusto', 3, 'Hand-made', 1, 'Cohiba', 1), " &
+                                                   "('English', 'Petit Corona', 'Robusto', 3, 'Hand-made', 1, 'Cohiba', NULL), ('English', 'Lancero', 'Robusto', 3, 'Hand-made', 1, 'Cohiba', 1), ('English', 'Especial', 'Robusto', 3, 'Hand-made', 1, 'Cohiba', 1), " &
                                                    "('English', 'Numero 2', 'Torpedo', 6, 'Cigarillos', 3, 'Montecristo', 2)"))
         Run(Sub()
                 Select Case choice
@@ -359,7 +360,7 @@ Public Class CigarTests
                         frm.cboBrand0.SelectedItem = "Cohiba"
                         frm.btnStart6.PerformClick()
                 End Select
-                Assert.Equal("2", frm.txtTransfer.Text)
+                Assert.Equal(If(choice = "Brand", "2", "3"), frm.txtTransfer.Text)
                 Assert.True(frm.lblDone.Visible)
             End Sub)
         Assert.Equal("Especial,Lancero", Other("SELECT group_concat(CigarName) FROM (SELECT CigarName FROM Cigars ORDER BY 1)"))
