@@ -228,6 +228,7 @@ Public Class frmDrinksTips
     End Sub
     Private Sub cmdDeleteCat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteCat.Click
         Dim vbResult As MsgBoxResult
+        On Error Resume Next
         vbResult = MsgBox(Prompt:="Do you really want to delete this Drink Category ?", Buttons:=vbYesNo + vbDefaultButton2 + vbQuestion + vbApplicationModal, Title:="DELETE RECORD")
         If vbResult = vbYes Then
             ' Removes the category last loaded by SelectLanguage2. LoadList2 then reopens the full

@@ -360,9 +360,10 @@ Public Class DrinkTests
                 tips.cmdDeleteCat.PerformClick()
             End Sub)
         Assert.Equal("0", Sql("Drinks", "SELECT count(*) FROM DrinksTipsCategory WHERE CategoryText = 'Garnish'"))
-        ' With the last category deleted, the window stays with empty lists.
+        ' With the last category deleted, the window stays with empty lists, and Delete once more
+        ' deletes nothing.
         Run(Sub()
-                For i = 1 To 3
+                For i = 1 To 4
                     tips.cmdDeleteCat.PerformClick()
                 Next
                 Assert.Empty(tips.List2.Items)
